@@ -1,0 +1,60 @@
+Partial Class Venus
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TP_Green_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents TP_Blue_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents TP_None_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents TP_White_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents TP_Red_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents TP_Green_Btn As System.Windows.Forms.RadioButton
+    Friend WithEvents TP_Blue_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents TP_None_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel_ManualAdjust As System.Windows.Forms.Panel
+    Friend WithEvents MA_ValueMin_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_ValueMax_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_Value_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TableLayoutPanel9 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents MA_Red_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents MA_Green_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents MA_Blue_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents MA_Red_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_CurrentValue_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_Green_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_Blue_Lab As System.Windows.Forms.Label
+    Friend WithEvents Panel_Advance_Buttons As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox_Icon As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_MenuStrip_Top As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_MenuStrip_Bottom As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel_Status As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox_Status_Middle As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox_Status_Top As System.Windows.Forms.PictureBox
+    Friend WithEvents Label_Status_Title As System.Windows.Forms.Label
+    Friend WithEvents Label_fakeButton_CM_Measure As System.Windows.Forms.Label
+    Friend WithEvents Label_fakeButton_CalOne As System.Windows.Forms.Label
+    Friend WithEvents Label_fakeButton_CalAll As System.Windows.Forms.Label
+    Friend WithEvents Label_fakeButton_ManualAdjust As System.Windows.Forms.Label
+    Friend WithEvents Label_fakeButton_TestPattern As System.Windows.Forms.Label
+    Friend WithEvents Label_fakeButton_Colorimeter As System.Windows.Forms.Label
+    Friend WithEvents Label_fakeButton_TP_Set As System.Windows.Forms.Label
+    Friend WithEvents PictureBox_TP_Title_DivLine As System.Windows.Forms.PictureBox
+    Friend WithEvents Label_TP_Title As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_TP_Level As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox_MA_Title_DivLine As System.Windows.Forms.PictureBox
+    Friend WithEvents Label_MA_Title As System.Windows.Forms.Label
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox_LastMeasure As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox_CM_Title_DivLine As System.Windows.Forms.PictureBox
+    Friend WithEvents Label_CM_Title As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_CurrentMeasure As System.Windows.Forms.GroupBox
+
+End Class

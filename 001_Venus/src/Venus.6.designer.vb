@@ -1,0 +1,61 @@
+Partial Class Venus
+    Inherits System.Windows.Forms.Form
+#Region "Controls"
+    Friend WithEvents Label_fakeButton_MA_Set As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_MA_Adjust As System.Windows.Forms.GroupBox
+    Friend WithEvents MA_Others_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_Others_PictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents TP_All_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents TP_Single_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents CM_cIDValue_Lab As System.Windows.Forms.Label
+    Friend WithEvents CM_cID_Lab As System.Windows.Forms.Label
+    Friend WithEvents CM_lIDValue_Lab As System.Windows.Forms.Label
+    Friend WithEvents CM_lID_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_ID_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_ID_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_ID_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_ID_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_ValueMin_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_ValueMax_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents Language_MenuItem_lay2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents English_MenuItem_lay3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TraditionalChinese_MenuItem_lay3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel_Tab_TVWall As System.Windows.Forms.Panel
+    Friend WithEvents Label_Tab_TVWall As System.Windows.Forms.Label
+    Friend WithEvents Panel_Tab_Advance As System.Windows.Forms.Panel
+    Friend WithEvents Label_Tab_Advance As System.Windows.Forms.Label
+    Friend WithEvents TabPage_TVWall As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Adv_Colorimeter As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Adv_TestPattern As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Adv_ManualAdjust As System.Windows.Forms.TabPage
+    Friend WithEvents TP_LevelMin_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_LevelMax_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_White_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_Red_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_Green_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_Blue_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_External_Lab As System.Windows.Forms.Label
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox5 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox4 As System.Windows.Forms.PictureBox
+    Friend WithEvents TP_All_Lab As System.Windows.Forms.Label
+    Friend WithEvents TP_Single_Lab As System.Windows.Forms.Label
+    Friend WithEvents CenterPattern_MenuItem_lay2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SimplifiedChinese_MenuItem_lay3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents States_TarBL_Lab As System.Windows.Forms.Label
+    Friend WithEvents States_TarBL_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents States_Model_v_Lab As System.Windows.Forms.Label
+    Friend WithEvents States_Model_Lab As System.Windows.Forms.Label
+    Friend WithEvents PictureBox_Status_DivLine0 As System.Windows.Forms.PictureBox
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents GG_Value_Lab As System.Windows.Forms.Label
+    Friend WithEvents GO_Value_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_Green_Gain_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_GGain_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents MA_Green_Offset_Lab As System.Windows.Forms.Label
+    Friend WithEvents MA_GOffset_RaBtn As System.Windows.Forms.RadioButton
+    Friend WithEvents TableLayoutPanel10 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Brightness_Value_Lab As System.Windows.Forms.Label
+#End Region
+End Class
