@@ -78,7 +78,7 @@ Public Class CalibratedSelection_Frm
         Me.Close()
         ' The monitor ID must be set before this call, and ShowDialog blocks until the calibration
         ' window closes.
-        Venus.cls_ColorCalibration_frm.ShowDialog()
+        cls_ColorCalibration_frm.ShowDialog()
     End Sub
 
     Private Sub Label_fakeButton_CS_Set_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CS_Set.MouseDown

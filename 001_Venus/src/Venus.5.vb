@@ -282,7 +282,7 @@ Partial Public Class Venus
 
                 Select Case i
                     Case CheckDevice_t.All
-                    Case CheckDevice_t.comPort                                  '[0] comPort
+                    Case CheckDevice_t.RS232                                    '[0] comPort
                         ' The connection dialog also opens for a connected screen when m_bIsReSend
                         ' is set. bIsConnectAll is always False here, so only the current screen
                         ' is retried.
@@ -296,7 +296,7 @@ Partial Public Class Venus
                         If m_TVWall_items(GetCurrentMonitorID()).GetRS232Connect() = False Then     'Still False(NoResponse)
                             Throw New MyException(MyException.Err_Class_t.RS232, 100)
                         End If
-                    Case CheckDevice_t.Meter                                    '[1] i1d3
+                    Case CheckDevice_t.i1D3                                     '[1] i1d3
                         If i1d3.IsOpen = False Then
                             MsgBox(RM.GetString("IDS_i1D3_Retry"))
                             ' A fresh meter object is made before retrying the open.

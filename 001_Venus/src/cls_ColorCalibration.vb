@@ -248,7 +248,7 @@ Public Class cls_ColorCalibration
 
     Public clsAdjBL As cls_AdjustBL
 
-    Private clsGammaGen As ColorCalibration
+    Private clsGammaGen As ColorCalibration.ColorCalibration
     Private m_Err_Msg As String = ""
     Private m_nCalCnt As Integer = 0
 
@@ -878,7 +878,7 @@ Public Class cls_ColorCalibration
             m_xyLvGT(4) = m_CT_value
 
             If clsGammaGen Is Nothing Then
-                clsGammaGen = New ColorCalibration
+                clsGammaGen = New ColorCalibration.ColorCalibration
             End If
 
             For I = 0 To 3
@@ -1339,7 +1339,7 @@ Public Class cls_ColorCalibration
     ''' </summary>
     Private Function BL_Compensate()
         Dim bResult As Boolean = False
-        Dim gamma As New ColorCalibration
+        Dim gamma As New ColorCalibration.ColorCalibration
         Dim J As Integer = 0
         Dim bIsOffset As Boolean = False
         Dim bIsAuto As Boolean = True
@@ -1859,7 +1859,7 @@ Public Class cls_ColorCalibration
     ''' inside both tolerances within AdjTimes + 1 measurements.
     ''' </summary>
     Public Function AdjGamma(ByRef xTarget As Single, ByRef yTarget As Single, ByRef ERROR_RANGE_X As Single, ByRef ERROR_RANGE_Y As Single, ByRef AdjustLevel As Integer, ByRef RefDeltaGamma As sColor, ByRef AdjTimes As Integer)
-        Dim GammaGen As New ColorCalibration
+        Dim GammaGen As New ColorCalibration.ColorCalibration
         Dim Delta As sColor
         Dim gammaDelta As sColor
 

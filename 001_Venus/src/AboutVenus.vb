@@ -1,0 +1,3 @@
+Public Class AboutVenus
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class CenterPattern_Frm
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class cls_ColorCalibration_frm
+    Inherits System.Windows.Forms.Form
+End Class
