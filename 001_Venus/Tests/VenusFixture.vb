@@ -1,0 +1,92 @@
+Imports System.Threading
+
+''' <summary>
+''' Starts Venus as its own My.Application does, on a UI thread of its own, and lets a test run code
+''' on that thread and answer the modal message boxes and dialogs that the code opens.
+''' </summary>
+Public Class VenusFixture
+    Implements IDisposable
+
+    Public ReadOnly Main As Global.Venus.Venus
+    Private ReadOnly m_UiThread As Thread
+
+    Public Sub New()
+        m_UiThread = New Thread(Sub() Global.Venus.My.MyProject.Application.Run(New String() {}))
+        m_UiThread.SetApartmentState(ApartmentState.STA)
+        m_UiThread.IsBackground = True
+        m_UiThread.Start()
+        Dim until As Date = Now.AddSeconds(60)
+        Do While Main Is Nothing AndAlso Now < until
+            Thread.Sleep(100)
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                If TypeOf f Is Global.Venus.Venus AndAlso f.IsHandleCreated Then Main = f
+            Next
+        Loop
+        If Main Is Nothing Then Throw New TimeoutException("Venus did not open")
+    End Sub
+
+    ''' <summary>Runs f on the UI thread and returns its result.</summary>
+    Public Function Ui(Of T)(ByVal f As Func(Of T)) As T
+        Return Main.Invoke(f)
+    End Function
+
+    Public Sub Ui(ByVal a As Action)
+        Main.Invoke(a)
+    End Sub
+
+    ''' <summary>
+    ''' Runs a on the UI thread; while it runs, every modal form it opens is handed to answer (on the
+    ''' UI thread), which fills it in and closes it. Returns the texts of the forms seen, in order.
+    ''' </summary>
+    Public Function Answering(ByVal a As Action, ByVal answer As Action(Of Form), Optional ByVal seconds As Integer = 120) As List(Of String)
+        Dim seen As New List(Of Form)
+        Dim texts As New List(Of String)
+        Dim r As IAsyncResult = Main.BeginInvoke(a)
+        Dim until As Date = Now.AddSeconds(seconds)
+        Do Until r.IsCompleted
+            If Now > until Then Throw New TimeoutException("still running: " & String.Join(" | ", texts))
+            Thread.Sleep(150)
+            Main.Invoke(Sub()
+                            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                If f Is Main OrElse Not f.Visible OrElse Not f.Modal OrElse seen.Contains(f) Then Continue For
+                                seen.Add(f)
+                                texts.Add(TextOf(f))
+                                answer(f)
+                            Next
+                        End Sub)
+        Loop
+        Main.EndInvoke(r)
+        Return texts
+    End Function
+
+    ''' <summary>A message box's text, or a form's caption.</summary>
+    Public Shared Function TextOf(ByVal f As Form) As String
+        Dim fi = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        If fi IsNot Nothing Then Return CStr(fi.GetValue(f))
+        Return f.Text
+    End Function
+
+    ''' <summary>Clicks the button whose text is caption ("OK", "Yes", "No", ...) on f.</summary>
+    Public Shared Sub Click(ByVal f As Form, ByVal caption As String)
+        For Each b As Button In AllControls(f).OfType(Of Button)()
+            If b.Text.Replace("&", "") = caption Then b.PerformClick() : Return
+        Next
+        Throw New InvalidOperationException("no button " & caption & " on " & TextOf(f))
+    End Sub
+
+    Public Shared Function AllControls(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Try
+            Main.BeginInvoke(Sub() Main.Close())
+        Catch
+        End Try
+    End Sub
+End Class
+
+<CollectionDefinition("Venus")>
+Public Class VenusCollection
+    Implements ICollectionFixture(Of VenusFixture)
+End Class

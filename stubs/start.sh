@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Builds Venus and starts it with its stand-ins: the pty pair and PanelSim (stubs/wall.sh), the kernel32
+# replacement and the pty ioctl shim (stubs/native), the meter and gamma-generator stand-ins.
+set -e
+top=$(cd "$(dirname "$0")/.." && pwd)
+dotnet build -nologo -v q "$top/stubs/PanelSim/PanelSim.vbproj" >/dev/null
+dotnet build -nologo -v q "$top/001_Venus/src/Venus.vbproj" >/dev/null
+source "$top/stubs/wall.sh"
+out="$top/001_Venus/src/bin/Debug/net48"
+cd "$out"
+export MONO_IOMAP=all LD_PRELOAD="$out/libptyshim.so"
+if [ -n "${DISPLAY:-}" ]; then mono Venus.exe; else xvfb-run -a -s "-screen 0 1600x1000x24" mono Venus.exe; fi
