@@ -8,5 +8,6 @@ dotnet build -nologo -v q "$top/001_Venus/src/Venus.vbproj" >/dev/null
 source "$top/stubs/wall.sh"
 out="$top/001_Venus/src/bin/Debug/net48"
 cd "$out"
-export MONO_IOMAP=all LD_PRELOAD="$out/libptyshim.so"
-if [ -n "${DISPLAY:-}" ]; then mono Venus.exe; else xvfb-run -a -s "-screen 0 1600x1000x24" mono Venus.exe; fi
+
+export MONO_IOMAP=all
+if [ -n "${DISPLAY:-}" ]; then LD_PRELOAD="$out/libptyshim.so" mono Venus.exe; else xvfb-run -a -s "-screen 0 1600x1000x24" env LD_PRELOAD="$out/libptyshim.so" mono Venus.exe; fi

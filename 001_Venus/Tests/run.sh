@@ -9,7 +9,7 @@ source "$top/stubs/wall.sh"
 out="$top/001_Venus/Tests/bin/Debug/net48"
 cd "$out"
 set +e
-MONO_IOMAP=all LD_PRELOAD="$out/libptyshim.so" xvfb-run -a -s "-screen 0 1600x1000x24" \
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" env LD_PRELOAD="$out/libptyshim.so" \
   mono xunit.console.exe Tests.dll -noshadow -noappdomain -parallel none "$@" | tee /tmp/xunit.log
 rc=${PIPESTATUS[0]}
 sum=$(grep -E "Total: [0-9]+" /tmp/xunit.log | tail -1)

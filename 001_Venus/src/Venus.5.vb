@@ -172,7 +172,7 @@ Partial Public Class Venus
 
     End Sub
 
-    Private Sub Backup_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Backup_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Backup_MenuItem_lay2.Click
         Dim cBackupName As String = ""
         Dim cResult As String = ""
         Try
@@ -345,7 +345,7 @@ Partial Public Class Venus
         End Try
     End Sub
 
-    Private Sub OriginalGamut_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OriginalGamut_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OriginalGamut_MenuItem_lay2.Click
         Try
             m_UIWait_Status = WaitStatus_t.OriginalGamut
 
@@ -395,6 +395,7 @@ Partial Public Class Venus
                     '-------------------------------------------
                     ' Set Gamma Table
                     '-------------------------------------------
+                    m_GammaTable = New String(2) {"", "", ""}      'reading appends to the lines
                     If m_clsColorCalibration.SetGammaTable(bIsMode1, cLineData) = False Then    'Set Gamma Table (0~4096,0~4096,0~4096) 
                         Throw New MyException(MyException.Err_Class_t.Tool, 101)
                     End If
@@ -517,5 +518,362 @@ Partial Public Class Venus
         End Try
 
     End Function
+
+#Region "Load"
+    Private Sub Venus_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim cIniFile As String = Application.StartupPath & INI_FILE_PATH
+
+        ' The list stays empty until a project fills it; SetMonitorID reads an empty list as no
+        ' project.
+        m_TVWall_items = New List(Of ui_TVWall_Item)
+
+        US = My.Resources.Resource_en_US.ResourceManager
+        TW = My.Resources.Resource_zh_TW.ResourceManager
+        CN = My.Resources.Resource_zh_CN.ResourceManager
+        RM = US
+
+        m_clsColorCalibration = New cls_ColorCalibration
+        clsWaitScreen = New WaitingScreen()
+        i1d3 = New cls_i1d3()
+
+        ' R, G, B lines of the backup, and the 3x3 gains with the offsets in row 3.
+        m_GammaTable = New String(2) {"", "", ""}
+        ReDim m_3x3Matrix(3, 2)
+
+        m_cComPort = GetIniInfo("Setting", "ComPort", cIniFile)
+        m_WarmUpTime = CInt(Val(GetIniInfo("Setting", "WarmUpTime", cIniFile)))
+        m_LUTBit_12 = CShort(Val(GetIniInfo("Setting", "LUTBit12", cIniFile)))
+        m_SupportGamutAdj = CInt(Val(GetIniInfo("Setting", "SupportGamutAdj", cIniFile)))
+
+        Directory.CreateDirectory(Application.StartupPath & "\Output")
+        Directory.CreateDirectory(Application.StartupPath & "\Gamma")
+        Directory.CreateDirectory(Application.StartupPath & "\Log")
+
+        Main_MenuStrip.Renderer = New ui_Main_MenuStrip_Renderer
+
+        UI_Change_Language(GetIniInfo("Setting", "Language", cIniFile))
+        setCheckLanguage(m_Language)
+    End Sub
+
+    Private Sub CntSet_MenuItem_lay3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CntSet_MenuItem_lay3.Click
+        Dim form As Connection_Frm = New Connection_Frm(True)
+        form.ShowDialog()
+    End Sub
+#End Region
+
+#Region "Config File"
+    Private Const INI_FILE_PATH As String = "\Resource\Venus.ini"
+
+    ''' <summary>
+    ''' Returns the value of the key, or "" when the file, section or key is missing. Values longer
+    ''' than nSize - 1 characters come back cut.
+    ''' </summary>
+    Public Function GetIniInfo(ByVal cSection As String, ByVal cKey As String, ByVal cFileName As String, Optional ByVal nSize As Integer = 256) As String
+        Dim cBuffer As String = Space(nSize)
+        Dim nLength As Integer = GetPrivateProfileString(cSection, cKey, "", cBuffer, nSize, cFileName)
+
+        Return Microsoft.VisualBasic.Left(cBuffer, nLength)
+    End Function
+
+    Public Sub GetCTConfig(ByVal nCT As Integer, ByRef x As Single, ByRef y As Single)
+        Dim cIniFile As String = Application.StartupPath & INI_FILE_PATH
+
+        x = CSng(Val(GetIniInfo("CT" & nCT, "x", cIniFile)))
+        y = CSng(Val(GetIniInfo("CT" & nCT, "y", cIniFile)))
+    End Sub
+
+    ''' <summary>
+    ''' GamutRGB gets the target primaries in R, G, B order.
+    ''' </summary>
+    Public Sub GetGamutConfig(ByRef ClippingRatio As Single, ByRef GamutRGB() As sxy)
+        Dim cIniFile As String = Application.StartupPath & INI_FILE_PATH
+
+        ClippingRatio = CSng(Val(GetIniInfo("Gamut", "ClippingRatio", cIniFile)))
+        GamutRGB(0).x = CSng(Val(GetIniInfo("Gamut", "Rx", cIniFile)))
+        GamutRGB(0).y = CSng(Val(GetIniInfo("Gamut", "Ry", cIniFile)))
+        GamutRGB(1).x = CSng(Val(GetIniInfo("Gamut", "Gx", cIniFile)))
+        GamutRGB(1).y = CSng(Val(GetIniInfo("Gamut", "Gy", cIniFile)))
+        GamutRGB(2).x = CSng(Val(GetIniInfo("Gamut", "Bx", cIniFile)))
+        GamutRGB(2).y = CSng(Val(GetIniInfo("Gamut", "By", cIniFile)))
+    End Sub
+
+    Public Sub GetPWMConfig(ByRef nMax As Integer, ByRef nMin As Integer)
+        Dim cIniFile As String = Application.StartupPath & INI_FILE_PATH
+
+        nMax = CInt(Val(GetIniInfo("PWM", "Max", cIniFile)))
+        nMin = CInt(Val(GetIniInfo("PWM", "Min", cIniFile)))
+    End Sub
+
+    Public Function CheckTargetBLIsAuto() As Boolean
+        Return m_sTargetBL = "Auto"
+    End Function
+
+    ''' <summary>
+    ''' False when the settings file can't be written, so the caller keeps the current language.
+    ''' </summary>
+    Public Function SetLanguageToConfig(ByVal lang As String) As Boolean
+        Return WritePrivateProfileString("Setting", "Language", lang, Application.StartupPath & INI_FILE_PATH) <> 0
+    End Function
+#End Region
+
+#Region "Language"
+    ''' <summary>
+    ''' Any language other than zh-TW and zh-CN becomes en-US. Every caption keeps its size and
+    ''' style and takes the language's font family.
+    ''' </summary>
+    Public Sub UI_Change_Language(ByVal lang As String)
+        Dim loop_index As Integer
+
+        Select Case lang
+            Case LANG_ZH_TW
+                RM = TW
+            Case LANG_ZH_CN
+                RM = CN
+            Case Else
+                lang = LANG_EN_US
+                RM = US
+        End Select
+        m_Language = lang
+        CI = New Globalization.CultureInfo(lang)
+        Thread.CurrentThread.CurrentUICulture = CI
+
+        Dim cFontFamily As String = RM.GetString("IDS_FontFamily")
+        '-----
+        Dim ctrl_Menu() As ToolStripItem = {File_MenuItem_lay1, NewPrj_MenuItem_lay2, OpenPrj_MenuItem_lay2, Save_MenuItem_lay2, SaveAs_MenuItem_lay2, Exit_MenuItem_lay2,
+                                            Tool_MenuItem_lay1, Backup_MenuItem_lay2, Restore_MenuItem_lay2, OriginalGamut_MenuItem_lay2,
+                                            Setting_MenuItem_lay1, Connection_MenuItem_lay2, CntSet_MenuItem_lay3, ColorMeter_MenuItem_lay2, OpenI1D3_MenuItem_lay3, CenterPattern_MenuItem_lay2,
+                                            Language_MenuItem_lay2, English_MenuItem_lay3, TraditionalChinese_MenuItem_lay3, SimplifiedChinese_MenuItem_lay3, About_MenuItem_lay1}
+        Dim id_Menu() As String = {"IDS_File", "IDS_New_project", "IDS_Open_project", "IDS_Save", "IDS_Save_as_E", "IDS_Exit",
+                                   "IDS_Tools", "IDS_Back_up", "IDS_Restore", "IDS_OriginalGamut",
+                                   "IDS_Settings", "IDS_Connection", "IDS_Connect_to_RS232", "IDS_Color_meter", "IDS_Open_i1D3", "IDS_Center_pattern",
+                                   "IDS_Language", "IDS_English", "IDS_Traditional_Chinese", "IDS_Simplified_Chinese", "IDS_About"}
+        ' The meter item names what it does next, as Seti1d3 sets it.
+        If OpenI1D3_MenuItem_lay3.Checked Then id_Menu(14) = "IDS_Close_i1D3"
+
+        Dim ctrl_Caption() As Control = {Label_Status_Title, States_PrjName_Lab, States_TileEnable_Lab, States_Rows_Lab, States_Cols_Lab, States_ID_Lab, States_Model_Lab,
+                                         States_Connection_Lab, States_ComPort_Lab, States_ContStatus_Lab, States_MeterType_Lab, States_MeterStatus_Lab,
+                                         States_TarCT_Lab, States_TarGA_Lab, States_TarBL_Lab, States_Source_Lab, States_PrjStatus_Lab, States_GamutCalibration_Lab,
+                                         Label_Tab_TVWall, Label_Tab_Advance, Label_fakeButton_CalOne, Label_fakeButton_CalAll,
+                                         Label_fakeButton_Colorimeter, Label_fakeButton_TestPattern, Label_fakeButton_ManualAdjust,
+                                         TabPage_TVWall, TabPage_Adv_Colorimeter, TabPage_Adv_TestPattern, TabPage_Adv_ManualAdjust,
+                                         Label_CM_Title, Label_fakeButton_CM_Measure, GroupBox_CurrentMeasure, GroupBox_LastMeasure,
+                                         CM_cID_Lab, CM_cTP_Lab, CM_cLevel_Lab, CurrentResult_Lab, CM_lID_Lab, CM_lTP_Lab, CM_lLevel_Lab, LastResult_Lab,
+                                         Label_TP_Title, TP_ID_Lab, GroupBox_TP_Level, TP_Single_Lab, TP_All_Lab, TP_LevelMin_Lab, TP_LevelMax_Lab, Label_fakeButton_TP_Set,
+                                         TP_White_Lab, TP_Red_Lab, TP_Green_Lab, TP_Blue_Lab, TP_External_Lab,
+                                         TP_CT_GroupBox, TP_CT_Cool_Label, TP_CT_Neutral_Label, TP_CT_Warm_Label,
+                                         Label_MA_Title, MA_ID_Lab, MA_CurrentValue_Lab, GroupBox_MA_Adjust, MA_ValueMin_Lab, MA_ValueMax_Lab,
+                                         Label_fakeButton_MA_Set, Label_fakeButton_MA_SetDefault, MA_WithoutMesure_CheckBox,
+                                         MA_Red_Lab, MA_Green_Lab, MA_Blue_Lab, MA_Others_Lab,
+                                         MA_Red_Gain_Lab, MA_Red_Offset_Lab, MA_Green_Gain_Lab, MA_Green_Offset_Lab, MA_Blue_Gain_Lab, MA_Blue_Offset_Lab,
+                                         MA_Others_Brightness_Lab, MA_Others_Contrast_Lab}
+        Dim id_Caption() As String = {"IDS_Status", "IDS_Project_Name", "IDS_Tile_Matrix", "IDS_Row", "IDS_Column", "IDS_Monitor_ID", "IDS_Model",
+                                      "IDS_Connection", "IDS_ComPort", "IDS_Connect_Status", "IDS_Meter_Type", "IDS_Meter_Status",
+                                      "IDS_Target_CT", "IDS_Target_Gamma", "IDS_Target_Backlight", "IDS_Video_Source", "IDS_Project_Status", "IDS_GamutCalibration",
+                                      "IDS_TV_Wall", "IDS_Advance", "IDS_Calibration_Single", "IDS_Calibration_All",
+                                      "IDS_Colorimeter", "IDS_Test_Pattern", "IDS_Manual_Adjust",
+                                      "IDS_TV_Wall", "IDS_Colorimeter", "IDS_Test_Pattern", "IDS_Manual_Adjust",
+                                      "IDS_Colorimeter", "IDS_Measure", "IDS_Current_measure", "IDS_Last_measure",
+                                      "IDS_Monitor_ID_C", "IDS_Test_Pattern_C", "IDS_Level_C", "IDS_Result", "IDS_Monitor_ID_C", "IDS_Test_Pattern_C", "IDS_Level_C", "IDS_Result",
+                                      "IDS_Test_Pattern", "IDS_Monitor_ID_C", "IDS_Level", "IDS_Single", "IDS_All", "IDS_Min_C", "IDS_Max_C", "IDS_Set",
+                                      "IDS_White", "IDS_Red", "IDS_Green", "IDS_Blue", "IDS_External",
+                                      "IDS_Color_Temperature", "IDS_Cool", "IDS_Neutral", "IDS_Warm",
+                                      "IDS_Manual_Adjust", "IDS_Monitor_ID_C", "IDS_Current_value_C", "IDS_Adjust", "IDS_Min_C", "IDS_Max_C",
+                                      "IDS_Set", "IDS_SetDefault", "IDS_MA_WithoutMeas",
+                                      "IDS_Red", "IDS_Green", "IDS_Blue", "IDS_Others",
+                                      "IDS_Gain", "IDS_Offset", "IDS_Gain", "IDS_Offset", "IDS_Gain", "IDS_Offset",
+                                      "IDS_Brightness", "IDS_Contrast"}
+        '-----
+        For loop_index = 0 To ctrl_Menu.Length - 1
+            With ctrl_Menu(loop_index)
+                .Font = New Font(cFontFamily, .Font.Size, .Font.Style, GraphicsUnit.Point)
+                .Text = RM.GetString(id_Menu(loop_index))
+            End With
+        Next
+        '-----
+        For loop_index = 0 To ctrl_Caption.Length - 1
+            With ctrl_Caption(loop_index)
+                .Font = New Font(cFontFamily, .Font.Size, .Font.Style, GraphicsUnit.Point)
+                .Text = RM.GetString(id_Caption(loop_index))
+            End With
+        Next
+
+        For Each item As ui_TVWall_Item In m_TVWall_items
+            If item IsNot Nothing Then item.Change_Language(lang)
+        Next
+    End Sub
+#End Region
+
+#Region "Measure"
+    ''' <summary>
+    ''' Reads the meter once; the result is left in i1d3's sx, sy, Lv, X, Y and Z.
+    ''' </summary>
+    Public Sub i1d3Measure()
+        If i1d3.IsOpen = False Then
+            Throw New MyException(MyException.Err_Class_t.i1d3, 100)
+        End If
+        i1d3.Measure()
+    End Sub
+
+    ''' <summary>
+    ''' nStableTime is the monitor's power-on time in minutes. Below the warm-up time the progress
+    ''' window polls it until it reaches m_WarmUpTime or the operator leaves.
+    ''' </summary>
+    Public Sub CheckWarmUpTime(ByVal nStableTime As Integer)
+        If nStableTime < m_WarmUpTime Then
+            Dim frmProgress As New Progress_Frm
+            frmProgress.ShowDialog()
+        End If
+    End Sub
+#End Region
+
+#Region "Restore"
+    ''' <summary>
+    ''' Asks for a backup under Output and loads it into the fields SetBackup fills. Returns False
+    ''' when the operator cancels; a file that is not a backup raises Tool 203.
+    ''' </summary>
+    Public Function SetRestore()
+        Dim dlgOpen As New OpenFileDialog
+        Dim cFileName As String
+        Dim I As Integer
+        Dim J As Integer
+
+        dlgOpen.InitialDirectory = Application.StartupPath & "\Output"
+        dlgOpen.Filter = "LUT (*.lut)|*.lut"
+        If dlgOpen.ShowDialog() <> DialogResult.OK Then
+            Return False
+        End If
+        cFileName = dlgOpen.FileName
+
+        Try
+            m_BackupCT = GetBackupValue("Basic", "Target CT", cFileName)
+
+            ' Each LUT line holds 1024 values, each followed by a comma.
+            m_GammaTable(0) = GetIniInfo("Calibration", "LUT R", cFileName, 8192)
+            m_GammaTable(1) = GetIniInfo("Calibration", "LUT G", cFileName, 8192)
+            m_GammaTable(2) = GetIniInfo("Calibration", "LUT B", cFileName, 8192)
+            For I = 0 To 2
+                If m_GammaTable(I).Split(","c).Length <= cls_ColorCalibration.GAMMA_TABLE_MAX_LENGTH Then
+                    Throw New MyException(MyException.Err_Class_t.Tool, 203)
+                End If
+            Next I
+            m_PWMValue = GetBackupValue("Calibration", "PWM Value", cFileName)
+
+            For I = 0 To 2
+                For J = 0 To 2
+                    m_3x3Matrix(I, J) = CUShort(GetBackupValue("3x3 Matrix Gain", "Gain [" & I & "," & J & "]", cFileName))
+                Next J
+                m_3x3Matrix(3, I) = CUShort(GetBackupValue("3x3 Matrix Offset", "Offset [" & I & "]", cFileName))
+            Next I
+
+            m_R_Gain = GetBackupValue("Gain", "R", cFileName)
+            m_G_Gain = GetBackupValue("Gain", "G", cFileName)
+            m_B_Gain = GetBackupValue("Gain", "B", cFileName)
+            m_R_Offset = GetBackupValue("Offset", "R", cFileName)
+            m_G_Offset = GetBackupValue("Offset", "G", cFileName)
+            m_B_Offset = GetBackupValue("Offset", "B", cFileName)
+            m_Brightness = GetBackupValue("Picture", "Brightness", cFileName)
+            m_Contrast = GetBackupValue("Picture", "Contrast", cFileName)
+        Catch ex As MyException
+            Throw
+        Catch ex As System.Exception
+            Throw New MyException(MyException.Err_Class_t.Tool, 299, ex.Message)
+        End Try
+        Return True
+    End Function
+
+    Private Function GetBackupValue(ByVal cSection As String, ByVal cKey As String, ByVal cFileName As String) As Integer
+        Dim cValue As String = GetIniInfo(cSection, cKey, cFileName)
+
+        If IsNumeric(cValue) = False Then
+            Throw New MyException(MyException.Err_Class_t.Tool, 203)
+        End If
+        Return CInt(cValue)
+    End Function
+
+    ''' <summary>
+    ''' Writes what SetRestore loaded to the current monitor: CT, 3x3 matrix and gamma table of the
+    ''' backup's CT (saved to NVRAM), PWM, gains, offsets, brightness and contrast.
+    ''' </summary>
+    Public Function DoRestore()
+        Dim cLineData As String = ""
+        Dim bIsWrite As Boolean = True
+        Dim nProjectCT As Integer = m_nTargetCT
+        DoRestore = False
+
+        Try
+            If m_TVWall_items(m_CurrnetMonitorID).GetRS232Connect() Then
+                If m_clsColorCalibration.m_CurrentSource = cls_ColorCalibration.SourceSelType.ST_UserMode Then
+                    ' The CT index, the matrix slot and the NVRAM slot follow the backup's CT.
+                    m_nTargetCT = m_BackupCT
+                    m_clsColorCalibration.SetColorParameter()
+
+                    m_clsColorCalibration.clsComPortServ.SETFunction(CUInt(m_clsColorCalibration.m_eCTIdx), cls_ColorCalibration.USER_CT_SELECT)
+                    m_clsColorCalibration.clsComPortServ.Wait(200)
+
+                    If m_clsColorCalibration.SetGammaTable(bIsWrite, cLineData) = False Then
+                        Throw New MyException(MyException.Err_Class_t.Tool, 201)
+                    End If
+                Else
+                    Throw New MyException(MyException.Err_Class_t.Tool, 202)
+                End If
+
+                m_clsColorCalibration.SetPWMValue(bIsWrite, cLineData)
+
+                With m_clsColorCalibration.clsComPortServ
+                    .SETFunction(m_R_Gain, cls_ColorCalibration.USER_R_GAIN)
+                    .SETFunction(m_G_Gain, cls_ColorCalibration.USER_G_GAIN)
+                    .SETFunction(m_B_Gain, cls_ColorCalibration.USER_B_GAIN)
+                    .SETFunction(m_R_Offset, cls_ColorCalibration.USER_R_OFFSET)
+                    .SETFunction(m_G_Offset, cls_ColorCalibration.USER_G_OFFSET)
+                    .SETFunction(m_B_Offset, cls_ColorCalibration.USER_B_OFFSET)
+                    .SETFunction(m_Brightness, cls_ColorCalibration.USER_BRIGHTNES)
+                    .SETFunction(m_Contrast, cls_ColorCalibration.USER_CONTRAST)
+                End With
+
+                DoRestore = True
+            Else
+                Throw New MyException(MyException.Err_Class_t.Tool, 200)
+            End If
+        Catch ex As MyException
+            Throw
+        Catch ex As System.Exception
+            Throw New MyException(MyException.Err_Class_t.Tool, 299, ex.Message)
+        Finally
+            If m_nTargetCT <> nProjectCT Then
+                m_nTargetCT = nProjectCT
+                m_clsColorCalibration.SetColorParameter()
+            End If
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Writes the unity 3x3 matrix (Cal_AdjustGamut's SourceRGB) for the project's CT of the
+    ''' current monitor, undoing a gamut calibration.
+    ''' </summary>
+    Public Function DoOriginalGamut()
+        Dim SourceRGB(,) As UShort = {{256, 0, 0}, {0, 256, 0}, {0, 0, 256}, {0, 0, 0}}
+        Dim nCTSelected As UShort
+        DoOriginalGamut = False
+
+        Try
+            If m_TVWall_items(m_CurrnetMonitorID).GetRS232Connect() Then
+                If m_clsColorCalibration.m_CurrentSource = cls_ColorCalibration.SourceSelType.ST_UserMode Then
+                    m_clsColorCalibration.SetColorParameter()
+                    nCTSelected = m_clsColorCalibration.m_eCTIdx
+                    m_clsColorCalibration.clsComPortServ.SET3x3MatrixFunction(nCTSelected, SourceRGB)
+                    DoOriginalGamut = True
+                Else
+                    Throw New MyException(MyException.Err_Class_t.Tool, 252)
+                End If
+            Else
+                Throw New MyException(MyException.Err_Class_t.Tool, 250)
+            End If
+        Catch ex As MyException
+            Throw
+        Catch ex As System.Exception
+            Throw New MyException(MyException.Err_Class_t.Tool, 299, ex.Message)
+        End Try
+    End Function
+#End Region
 
 End Class

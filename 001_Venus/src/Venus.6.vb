@@ -75,14 +75,138 @@ Partial Public Class Venus
 #End Region
 
 #Region "Parameter"
-
+    ''' <summary>
+    ''' A project is saved as an INI file: [Project] holds the project values and one [MonitorNNN]
+    ''' section per monitor (NNN = ID, "000") holds its calibration status and W/R/G/B x,y results.
+    ''' </summary>
+    Private Const PROJECT_SECTION As String = "Project"
+    Private Const PROJECT_FILE_FILTER As String = "Venus project (*.prj)|*.prj|All files (*.*)|*.*"
+    ''' <summary>
+    ''' Empty until the project is saved or opened, so Save asks for a file the first time.
+    ''' </summary>
+    Private m_cProjectFile As String = ""
+    ''' <summary>
+    ''' Manual adjust items in the order of the UI_MA_RaBtn_CheckedChanged flags.
+    ''' </summary>
+    Private Shared ReadOnly MA_USER_CODE() As Short = {cls_ColorCalibration.USER_R_GAIN, cls_ColorCalibration.USER_R_OFFSET, _
+                                                      cls_ColorCalibration.USER_G_GAIN, cls_ColorCalibration.USER_G_OFFSET, _
+                                                      cls_ColorCalibration.USER_B_GAIN, cls_ColorCalibration.USER_B_OFFSET, _
+                                                      cls_ColorCalibration.USER_BRIGHTNES, cls_ColorCalibration.USER_CONTRAST}
 #End Region
 
 #Region "Controls"
+    ''' <summary>
+    ''' The TV Wall and Advance buttons use the purple set, the buttons inside the Advance pages
+    ''' the light purple one.
+    ''' </summary>
+    Private Sub Label_fakeButton_Purple_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CalOne.MouseDown, Label_fakeButton_CalAll.MouseDown, Label_fakeButton_Colorimeter.MouseDown, Label_fakeButton_TestPattern.MouseDown, Label_fakeButton_ManualAdjust.MouseDown
+        Call ChageFakeButtonBG_Purple(sender, State_t.Press)
+    End Sub
+
+    Private Sub Label_fakeButton_Purple_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CalOne.MouseUp, Label_fakeButton_CalAll.MouseUp, Label_fakeButton_Colorimeter.MouseUp, Label_fakeButton_TestPattern.MouseUp, Label_fakeButton_ManualAdjust.MouseUp
+        Call ChageFakeButtonBG_Purple(sender, State_t.Normal)
+    End Sub
+
+    Private Sub Label_fakeButton_LightPurple_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CM_Measure.MouseDown, Label_fakeButton_TP_Set.MouseDown, Label_fakeButton_MA_Set.MouseDown, Label_fakeButton_MA_SetDefault.MouseDown
+        Call ChageFakeButtonBG_LightPurple(sender, State_t.Press)
+    End Sub
+
+    Private Sub Label_fakeButton_LightPurple_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CM_Measure.MouseUp, Label_fakeButton_TP_Set.MouseUp, Label_fakeButton_MA_Set.MouseUp, Label_fakeButton_MA_SetDefault.MouseUp
+        Call ChageFakeButtonBG_LightPurple(sender, State_t.Normal)
+    End Sub
+
+    Private Sub Label_Tab_TVWall_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_Tab_TVWall.Click
+        Me.Main_TabControl.SelectedTab = Me.TabPage_TVWall
+    End Sub
+
+    ''' <summary>
+    ''' From the TV Wall page the Advance tab opens its first page; on an Advance page it stays.
+    ''' </summary>
+    Private Sub Label_Tab_Advance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_Tab_Advance.Click
+        If Me.Main_TabControl.SelectedTab Is Me.TabPage_TVWall Then
+            Me.Main_TabControl.SelectedTab = Me.TabPage_Adv_Colorimeter
+        End If
+    End Sub
+
+    Private Sub Label_fakeButton_Colorimeter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_Colorimeter.Click
+        Me.Main_TabControl.SelectedTab = Me.TabPage_Adv_Colorimeter
+    End Sub
+
+    Private Sub Label_fakeButton_TestPattern_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_TestPattern.Click
+        Me.Main_TabControl.SelectedTab = Me.TabPage_Adv_TestPattern
+    End Sub
+
+    Private Sub Label_fakeButton_ManualAdjust_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_ManualAdjust.Click
+        Me.Main_TabControl.SelectedTab = Me.TabPage_Adv_ManualAdjust
+    End Sub
+
+    ''' <summary>
+    ''' Calibrates the current monitor in the calibration window.
+    ''' </summary>
+    Private Sub Label_fakeButton_CalOne_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_CalOne.Click
+        Try
+            If m_bIsProjectOpen = False Then
+                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            End If
+            m_clsColorCalibration.bIsCalAll = False
+            cls_ColorCalibration_frm.ShowDialog()
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' CalibratedSelection_Frm asks for the monitor to start with, sets it and opens the
+    ''' calibration window, which then goes on through the whole wall.
+    ''' </summary>
+    Private Sub Label_fakeButton_CalAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_CalAll.Click
+        Try
+            If m_bIsProjectOpen = False Then
+                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            End If
+            m_clsColorCalibration.bIsCalAll = True
+            Dim form As CalibratedSelection_Frm = New CalibratedSelection_Frm(CalibratedSelection_Frm.FirstCalMode_t.Noraml)
+            form.ShowDialog()
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        End Try
+    End Sub
 #End Region
 
 #Region "Color Calibration"
-    Private Sub MA_BGain_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MA_RGain_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_RGain_RaBtn.CheckedChanged
+        If Me.MA_RGain_RaBtn.Checked Then
+            Me.MA_ValueMax_v_Lab.Text = 255
+            Me.MA_Value_TextBox.Text = m_R_Gain
+            UI_MA_RaBtn_CheckedChanged(True, False, False, False, False, False, False, False)
+        End If
+    End Sub
+
+    Private Sub MA_ROffset_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_ROffset_RaBtn.CheckedChanged
+        If Me.MA_ROffset_RaBtn.Checked Then
+            Me.MA_ValueMax_v_Lab.Text = 255
+            Me.MA_Value_TextBox.Text = m_R_Offset
+            UI_MA_RaBtn_CheckedChanged(False, True, False, False, False, False, False, False)
+        End If
+    End Sub
+
+    Private Sub MA_GGain_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_GGain_RaBtn.CheckedChanged
+        If Me.MA_GGain_RaBtn.Checked Then
+            Me.MA_ValueMax_v_Lab.Text = 255
+            Me.MA_Value_TextBox.Text = m_G_Gain
+            UI_MA_RaBtn_CheckedChanged(False, False, True, False, False, False, False, False)
+        End If
+    End Sub
+
+    Private Sub MA_GOffset_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_GOffset_RaBtn.CheckedChanged
+        If Me.MA_GOffset_RaBtn.Checked Then
+            Me.MA_ValueMax_v_Lab.Text = 255
+            Me.MA_Value_TextBox.Text = m_G_Offset
+            UI_MA_RaBtn_CheckedChanged(False, False, False, True, False, False, False, False)
+        End If
+    End Sub
+
+    Private Sub MA_BGain_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_BGain_RaBtn.CheckedChanged
         ' CheckedChanged also fires on the button that loses its check, so work is only done for
         ' the one becoming checked.
         If Me.MA_BGain_RaBtn.Checked Then
@@ -95,7 +219,7 @@ Partial Public Class Venus
             UI_MA_RaBtn_CheckedChanged(False, False, False, False, True, False, False, False)
         End If
     End Sub
-    Private Sub MA_BOffset_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MA_BOffset_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_BOffset_RaBtn.CheckedChanged
         If Me.MA_BOffset_RaBtn.Checked Then
             Me.MA_ValueMax_v_Lab.Text = 255
             Me.MA_Value_TextBox.Text = m_B_Offset
@@ -103,7 +227,7 @@ Partial Public Class Venus
         End If
     End Sub
 
-    Private Sub MA_Bri_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MA_Bri_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_Bri_RaBtn.CheckedChanged
         If Me.MA_Bri_RaBtn.Checked Then
             Me.MA_ValueMax_v_Lab.Text = 100
             Me.MA_Value_TextBox.Text = m_Brightness
@@ -111,12 +235,167 @@ Partial Public Class Venus
         End If
     End Sub
 
-    Private Sub MA_Cont_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MA_Cont_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MA_Cont_RaBtn.CheckedChanged
         If Me.MA_Cont_RaBtn.Checked Then
             Me.MA_ValueMax_v_Lab.Text = 100
             Me.MA_Value_TextBox.Text = m_Contrast
             UI_MA_RaBtn_CheckedChanged(False, False, False, False, False, False, False, True)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The eight radio buttons sit in four panels, so they do not clear one another. The flags (R
+    ''' gain, R offset, G gain, G offset, B gain, B offset, brightness, contrast) set all of them,
+    ''' which leaves only the chosen one checked; its caller has shown its value and range.
+    ''' </summary>
+    Public Sub UI_MA_RaBtn_CheckedChanged(ByVal bRG As Boolean, ByVal bRO As Boolean, ByVal bGG As Boolean, ByVal bGO As Boolean, ByVal bBG As Boolean, ByVal bBO As Boolean, ByVal bBri As Boolean, ByVal bCont As Boolean)
+        Me.MA_RGain_RaBtn.Checked = bRG
+        Me.MA_ROffset_RaBtn.Checked = bRO
+        Me.MA_GGain_RaBtn.Checked = bGG
+        Me.MA_GOffset_RaBtn.Checked = bGO
+        Me.MA_BGain_RaBtn.Checked = bBG
+        Me.MA_BOffset_RaBtn.Checked = bBO
+        Me.MA_Bri_RaBtn.Checked = bBri
+        Me.MA_Cont_RaBtn.Checked = bCont
+    End Sub
+
+    ''' <summary>
+    ''' Index of the checked item in MA_USER_CODE order, or -1 when none is chosen.
+    ''' </summary>
+    Private Function GetMAChosenItem() As Integer
+        Dim aRaBtn() As RadioButton = {Me.MA_RGain_RaBtn, Me.MA_ROffset_RaBtn, Me.MA_GGain_RaBtn, Me.MA_GOffset_RaBtn, Me.MA_BGain_RaBtn, Me.MA_BOffset_RaBtn, Me.MA_Bri_RaBtn, Me.MA_Cont_RaBtn}
+        Dim i As Integer = 0
+        For i = 0 To aRaBtn.Length - 1
+            If aRaBtn(i).Checked Then
+                Return i
+            End If
+        Next i
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' Reads the current monitor's gains, offsets, brightness and contrast into m_R_Gain ..
+    ''' m_Contrast and their labels: all eight when bIsReadAll, otherwise only the item whose USER_
+    ''' code is nType. The chosen item's box shows the value read.
+    ''' </summary>
+    Public Sub MAValue_Update(ByVal bIsReadAll As Boolean, ByVal nType As Short)
+        Dim aValueLab() As Label = {Me.RG_Value_Lab, Me.RO_Value_Lab, Me.GG_Value_Lab, Me.GO_Value_Lab, Me.BG_Value_Lab, Me.BO_Value_Lab, Me.Brightness_Value_Lab, Me.Contrast_Value_Lab}
+        Dim nItem As Integer = 0
+
+        With m_clsColorCalibration.clsComPortServ
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_R_GAIN Then m_R_Gain = .GETFunction(cls_ColorCalibration.USER_R_GAIN)
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_R_OFFSET Then m_R_Offset = .GETFunction(cls_ColorCalibration.USER_R_OFFSET)
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_G_GAIN Then m_G_Gain = .GETFunction(cls_ColorCalibration.USER_G_GAIN)
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_G_OFFSET Then m_G_Offset = .GETFunction(cls_ColorCalibration.USER_G_OFFSET)
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_B_GAIN Then m_B_Gain = .GETFunction(cls_ColorCalibration.USER_B_GAIN)
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_B_OFFSET Then m_B_Offset = .GETFunction(cls_ColorCalibration.USER_B_OFFSET)
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_BRIGHTNES Then m_Brightness = .GETFunction(cls_ColorCalibration.USER_BRIGHTNES)
+            If bIsReadAll Or nType = cls_ColorCalibration.USER_CONTRAST Then m_Contrast = .GETFunction(cls_ColorCalibration.USER_CONTRAST)
+        End With
+
+        Me.RG_Value_Lab.Text = m_R_Gain
+        Me.RO_Value_Lab.Text = m_R_Offset
+        Me.GG_Value_Lab.Text = m_G_Gain
+        Me.GO_Value_Lab.Text = m_G_Offset
+        Me.BG_Value_Lab.Text = m_B_Gain
+        Me.BO_Value_Lab.Text = m_B_Offset
+        Me.Brightness_Value_Lab.Text = m_Brightness
+        Me.Contrast_Value_Lab.Text = m_Contrast
+
+        nItem = GetMAChosenItem()
+        If nItem >= 0 Then
+            Me.MA_Value_TextBox.Text = aValueLab(nItem).Text
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Sends the chosen item's value to the current monitor and, unless "without measure" is
+    ''' checked, measures and plots the point on the CIE 1931 chart.
+    ''' </summary>
+    Private Sub Label_fakeButton_MA_Set_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_MA_Set.Click
+        Dim nItem As Integer = GetMAChosenItem()
+        Dim nValue As Integer = 0
+        Try
+            If m_bIsProjectOpen = False Then
+                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            End If
+            If nItem < 0 Then
+                Throw New MyException(MyException.Err_Class_t.ManualAdjust, 302)
+            End If
+            If Integer.TryParse(Me.MA_Value_TextBox.Text, nValue) = False Then
+                Throw New MyException(MyException.Err_Class_t.ManualAdjust, 300)
+            End If
+            If nValue < 0 Or nValue > CInt(Me.MA_ValueMax_v_Lab.Text) Then
+                Throw New MyException(MyException.Err_Class_t.ManualAdjust, 301)
+            End If
+
+            If Me.MA_WithoutMesure_CheckBox.Checked Then
+                CheckDeviceStatus(CheckDevice_t.RS232)
+            Else
+                CheckDeviceStatus(CheckDevice_t.All)
+            End If
+
+            m_clsColorCalibration.clsComPortServ.SETFunction(nValue, MA_USER_CODE(nItem))
+            ' Read back, so the field and its label keep what the monitor took.
+            MAValue_Update(False, MA_USER_CODE(nItem))
+
+            If Me.MA_WithoutMesure_CheckBox.Checked = False Then
+                i1d3Measure()
+                Me.MA_sx_v_Lab.Text = Format(i1d3.sx, "0.0000")
+                Me.MA_sy_v_Lab.Text = Format(i1d3.sy, "0.0000")
+                Me.MA_L_v_Lab.Text = Format(i1d3.Lv, "0.0000")
+                Me.MA_X_v_Lab.Text = Format(i1d3.X, "0.0000")
+                Me.MA_Y_v_Lab.Text = Format(i1d3.Y, "0.0000")
+                Me.MA_Z_v_Lab.Text = Format(i1d3.Z, "0.0000")
+                MA_PlotPoint(i1d3.sx, i1d3.sy)
+            End If
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        Catch ex As Exception
+            MsgBox("[A - " & CStr(399) & "] " + ex.Message)
+        End Try
+    End Sub
+
+    Private Sub Label_fakeButton_MA_SetDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_MA_SetDefault.Click
+        Dim i As Integer = 0
+        Try
+            If m_bIsProjectOpen = False Then
+                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            End If
+            CheckDeviceStatus(CheckDevice_t.RS232)
+
+            With m_clsColorCalibration.clsComPortServ
+                ' The first six codes are the R/G/B gains and offsets.
+                For i = 0 To 5
+                    .SETFunction(RGB_GAIN_OFFSET_DEFAULT_VALUE, MA_USER_CODE(i))
+                Next i
+                .SETFunction(BRIGHTNESS_CONTRAST_DEFAULT_VALUE, cls_ColorCalibration.USER_BRIGHTNES)
+                .SETFunction(BRIGHTNESS_CONTRAST_DEFAULT_VALUE, cls_ColorCalibration.USER_CONTRAST)
+            End With
+            MAValue_Update(True, 0)
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        Catch ex As Exception
+            MsgBox("[A - " & CStr(399) & "] " + ex.Message)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Marks x,y on the chart: the axes start at (X_AXIS_START, Y_AXIS_START) and 0.1 is 24 pixels;
+    ''' the offsets centre the 4-pixel dot. The points stay on the chart until it is replaced.
+    ''' </summary>
+    Private Sub MA_PlotPoint(ByVal sx As Single, ByVal sy As Single)
+        Dim nX As Integer = X_AXIS_START + CInt(sx / 0.1 * X_SPACING_DELTA_0_1) + X_SPACING_OFFSET
+        Dim nY As Integer = Y_AXIS_START + CInt(sy / 0.1 * Y_SPACING_DELTA_0_1) + Y_SPACING_OFFSET
+        Dim bmp As New Bitmap(Me.MA_CIE1931_PictureBox.ClientSize.Width, Me.MA_CIE1931_PictureBox.ClientSize.Height)
+
+        Using g As Graphics = Graphics.FromImage(bmp)
+            If Me.MA_CIE1931_PictureBox.Image IsNot Nothing Then
+                g.DrawImage(Me.MA_CIE1931_PictureBox.Image, 0, 0, bmp.Width, bmp.Height)
+            End If
+            g.FillEllipse(Brushes.Black, nX, nY, 4, 4)
+        End Using
+        Me.MA_CIE1931_PictureBox.Image = bmp
     End Sub
 #End Region
 
@@ -202,11 +481,11 @@ Partial Public Class Venus
     ''' Each caption label forwards to its radio button, so clicking the text acts on the button
     ''' beside it.
     ''' </summary>
-    Private Sub MA_Red_Gain_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MA_Red_Gain_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Red_Gain_Lab.Click
         Me.MA_RGain_RaBtn.Select()
     End Sub
 
-    Private Sub MA_Red_Offset_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MA_Red_Offset_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Red_Offset_Lab.Click
         Me.MA_ROffset_RaBtn.Select()
     End Sub
 
@@ -218,19 +497,19 @@ Partial Public Class Venus
         Me.MA_GOffset_RaBtn.Select()
     End Sub
 
-    Private Sub MA_Blue_Gain_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MA_Blue_Gain_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Blue_Gain_Lab.Click
         Me.MA_BGain_RaBtn.Select()
     End Sub
 
-    Private Sub MA_Blue_Offset_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MA_Blue_Offset_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Blue_Offset_Lab.Click
         Me.MA_BOffset_RaBtn.Select()
     End Sub
 
-    Private Sub MA_Others_Brightness_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MA_Others_Brightness_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Others_Brightness_Lab.Click
         Me.MA_Bri_RaBtn.Select()
     End Sub
 
-    Private Sub MA_Others_Contrast_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MA_Others_Contrast_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Others_Contrast_Lab.Click
         Me.MA_Cont_RaBtn.Select()
     End Sub
 
@@ -265,21 +544,21 @@ Partial Public Class Venus
         Me.TP_All_RaBtn.Select()
     End Sub
 
-    Private Sub TP_CT_Cool_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TP_CT_Cool_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_CT_Cool_Label.Click
         Me.TP_CT_Cool_RadioButton.Select()
     End Sub
 
-    Private Sub TP_CT_Neutral_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TP_CT_Neutral_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_CT_Neutral_Label.Click
         Me.TP_CT_Neutral_RadioButton.Select()
     End Sub
 
-    Private Sub TP_CT_Warm_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TP_CT_Warm_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_CT_Warm_Label.Click
         Me.TP_CT_Warm_RadioButton.Select()
     End Sub
 #End Region
 
 #Region "Tab Control"
-    Private Sub Main_TabControl_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs)
+    Private Sub Main_TabControl_Selected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles Main_TabControl.Selected
         ' Index 0 is the TV Wall tab, and every other index is treated as Advance. Both panels and
         ' labels are set every time so only one shows the selected look: the *_click image with
         ' dark grey text (57) against light grey (214) on the other.
@@ -299,6 +578,432 @@ Partial Public Class Venus
             Me.Label_Tab_Advance.ForeColor = Color.FromArgb(CType(57, Byte), CType(57, Byte), CType(57, Byte))
         End If
 
+        ' The Advance pages work on the current monitor; Manual adjust starts from its values.
+        If e.TabPage Is Me.TabPage_Adv_ManualAdjust Then
+            Me.MA_ID_v_Lab.Text = GetCurrentMonitorID()
+            Try
+                If m_bIsProjectOpen AndAlso m_TVWall_items(GetCurrentMonitorID()).GetRS232Connect() Then
+                    MAValue_Update(True, 0)
+                End If
+            Catch ex As MyException
+                MsgBox(ex.Err_Msg)
+            Catch ex As Exception
+                MsgBox("[A - " & CStr(399) & "] " + ex.Message)
+            End Try
+        ElseIf e.TabPage Is Me.TabPage_Adv_TestPattern Then
+            Me.TP_ID_v_Lab.Text = GetCurrentMonitorID()
+        End If
+    End Sub
+#End Region
+
+#Region "Project"
+    Private Sub NewPrj_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NewPrj_MenuItem_lay2.Click
+        Try
+            m_ProjectFrm = New cls_Project_Frm()
+            If m_ProjectFrm.ShowDialog() = DialogResult.OK Then
+                m_cProjectName = m_ProjectFrm.PrjName
+                m_nRow = m_ProjectFrm.Rows
+                m_nCol = m_ProjectFrm.Cols
+                m_nTargetCT = m_ProjectFrm.TargetCT
+                m_sTargetGamma = m_ProjectFrm.TargetGamma
+                m_sTargetBL = m_ProjectFrm.TargetBL
+                m_nGamutCal = m_ProjectFrm.GamutCal
+                m_cProjectFile = ""
+
+                SetTVWall()
+                SetProjectStatusLabel()
+                SelectFirstMonitor()
+            End If
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        Catch ex As Exception
+            MsgBox("[P - " & CStr(399) & "] " + ex.Message)
+        End Try
+    End Sub
+
+    Private Sub OpenPrj_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenPrj_MenuItem_lay2.Click
+        Dim dlg As New OpenFileDialog()
+        dlg.Filter = PROJECT_FILE_FILTER
+        If dlg.ShowDialog() <> DialogResult.OK Then
+            Return
+        End If
+
+        Try
+            OpenProject(dlg.FileName)
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        Catch ex As Exception
+            MsgBox("[P - " & CStr(199) & "] " + ex.Message)
+        End Try
+    End Sub
+
+    Private Sub Save_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Save_MenuItem_lay2.Click
+        SaveProject(False)
+    End Sub
+
+    Private Sub SaveAs_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAs_MenuItem_lay2.Click
+        SaveProject(True)
+    End Sub
+
+    Private Sub Exit_MenuItem_lay2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Exit_MenuItem_lay2.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Replaces the wall with m_nRow x m_nCol new tiles, IDs 1..m_nTVWallTotal row by row, each at
+    ''' m_TVWall_items(ID); index 0 is no monitor. All start not calibrated and unconnected.
+    ''' </summary>
+    Private Sub SetTVWall()
+        Dim nID As Integer = 0
+        Dim item As ui_TVWall_Item = Nothing
+
+        Me.Panel_TVWall.Controls.Clear()
+        If m_TVWall_items IsNot Nothing Then
+            For Each item In m_TVWall_items
+                If item IsNot Nothing Then
+                    item.Dispose()
+                End If
+            Next
+        End If
+        Me.Panel_TVWall.AutoScrollPosition = New Point(0, 0)
+
+        m_nTVWallTotal = m_nRow * m_nCol
+        ReDim m_ProjectStatus(m_nTVWallTotal)
+        m_TVWall_items = New List(Of ui_TVWall_Item)
+        m_TVWall_items.Add(Nothing)
+
+        For nID = 1 To m_nTVWallTotal
+            item = New ui_TVWall_Item()
+            ' Adding lays the tile out (InitLayout), so the ID and place come after.
+            Me.Panel_TVWall.Controls.Add(item)
+            item.SetID(nID)
+            item.Location = New Point(6 + ((nID - 1) Mod m_nCol) * (item.Width + 6), 6 + ((nID - 1) \ m_nCol) * (item.Height + 6))
+            item.Show()
+            m_TVWall_items.Add(item)
+            m_ProjectStatus(nID) = ProjectStatus_t.NotCal
+        Next nID
+
+        m_bIsProjectOpen = True
+        Me.Label_fakeButton_CalAll.Enabled = True
+    End Sub
+
+    Private Sub SetProjectStatusLabel()
+        Me.States_PrjName_v_Lab.Text = m_cProjectName
+        If m_nTVWallTotal > 1 Then
+            Me.States_TileEnable_v_Lab.Text = RM.GetString("IDS_Enable")
+        Else
+            Me.States_TileEnable_v_Lab.Text = RM.GetString("IDS_Disable")
+        End If
+        Me.States_Rows_v_Lab.Text = m_nRow
+        Me.States_Cols_v_Lab.Text = m_nCol
+        ' 6500 shows as D65, 9300 as D93, 11000 as D110.
+        Me.States_TarCT_v_Lab.Text = "D" & CStr(m_nTargetCT \ 100)
+        Me.States_TarGA_v_Lab.Text = m_sTargetGamma.ToString()
+        If CheckTargetBLIsAuto() = True Then
+            Me.States_TarBL_v_Lab.Text = RM.GetString("IDS_Auto")
+        Else
+            Me.States_TarBL_v_Lab.Text = m_sTargetBL
+        End If
+        If m_nGamutCal = 1 Then
+            Me.States_GamutCalibration_v_Lab.Text = RM.GetString("IDS_Enable")
+        Else
+            Me.States_GamutCalibration_v_Lab.Text = RM.GetString("IDS_Disable")
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Monitor 1 becomes the current one; selecting its tile fills the rest of the status panel.
+    ''' </summary>
+    Private Sub SelectFirstMonitor()
+        SetMonitorID(1)
+        Me.States_ID_v_Lab.Text = "1"
+        m_TVWall_items(1).Select()
+    End Sub
+
+    ''' <summary>
+    ''' Reads the whole file first and only then replaces the open project, so a file that is not a
+    ''' project (P100) or lacks a project value (P101) or a monitor value (P102) leaves it as it was.
+    ''' </summary>
+    Private Sub OpenProject(ByVal cFile As String)
+        Dim cName As String = GetIniInfo(PROJECT_SECTION, "Name", cFile).Trim()
+        Dim nRow As Integer = 0
+        Dim nCol As Integer = 0
+        Dim nTotal As Integer = 0
+        Dim nID As Integer = 0
+        Dim j As Integer = 0
+        Dim cSection As String = ""
+        Dim cWRGB() As String = {"W", "R", "G", "B"}
+
+        If cName = "" Then
+            Throw New MyException(MyException.Err_Class_t.Project, 100)
+        End If
+        nRow = CInt(GetProjectNumber(PROJECT_SECTION, "Rows", cFile, 101))
+        nCol = CInt(GetProjectNumber(PROJECT_SECTION, "Cols", cFile, 101))
+        If nRow < 1 Or nCol < 1 Then
+            Throw New MyException(MyException.Err_Class_t.Project, 101)
+        End If
+        Dim nTargetCT As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "TargetCT", cFile, 101))
+        Dim sTargetGamma As Single = CSng(GetProjectNumber(PROJECT_SECTION, "TargetGamma", cFile, 101))
+        Dim nGamutCal As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "GamutCal", cFile, 101))
+        Dim sTargetBL As String = GetIniInfo(PROJECT_SECTION, "TargetBL", cFile).Trim()
+        If sTargetBL = "" Then
+            Throw New MyException(MyException.Err_Class_t.Project, 101)
+        End If
+
+        nTotal = nRow * nCol
+        Dim eStatus(nTotal) As ProjectStatus_t
+        Dim sResult(nTotal)() As sxy
+        Dim bHasResult(nTotal) As Boolean
+        For nID = 1 To nTotal
+            cSection = "Monitor" & Format(nID, "000")
+            eStatus(nID) = CInt(GetProjectNumber(cSection, "Status", cFile, 102))
+            If eStatus(nID) < ProjectStatus_t.NotCal Or eStatus(nID) > ProjectStatus_t.Fail Then
+                Throw New MyException(MyException.Err_Class_t.Project, 102)
+            End If
+            sResult(nID) = New sxy(3) {}
+            For j = 0 To 3
+                sResult(nID)(j).x = CSng(GetProjectNumber(cSection, cWRGB(j) & "x", cFile, 102))
+                sResult(nID)(j).y = CSng(GetProjectNumber(cSection, cWRGB(j) & "y", cFile, 102))
+                ' A monitor never checked keeps zeros and shows no result.
+                If sResult(nID)(j).x <> 0 Or sResult(nID)(j).y <> 0 Then
+                    bHasResult(nID) = True
+                End If
+            Next j
+        Next nID
+
+        m_cProjectName = cName
+        m_nRow = nRow
+        m_nCol = nCol
+        m_nTargetCT = nTargetCT
+        m_sTargetGamma = sTargetGamma
+        m_sTargetBL = sTargetBL
+        m_nGamutCal = nGamutCal
+        m_cProjectFile = cFile
+
+        SetTVWall()
+        For nID = 1 To nTotal
+            m_TVWall_items(nID).SetCalStatus(eStatus(nID))
+            m_ProjectStatus(nID) = eStatus(nID)
+            If bHasResult(nID) Then
+                m_TVWall_items(nID).SetCalResult(sResult(nID))
+            End If
+        Next nID
+        SetProjectStatusLabel()
+        SelectFirstMonitor()
+    End Sub
+
+    ''' <summary>
+    ''' A number written with a "." decimal point; a missing or other value raises the Project code.
+    ''' </summary>
+    Private Function GetProjectNumber(ByVal cSection As String, ByVal cKey As String, ByVal cFile As String, ByVal nErrCode As Integer) As Double
+        Dim dValue As Double = 0
+        If Double.TryParse(GetIniInfo(cSection, cKey, cFile), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, dValue) = False Then
+            Throw New MyException(MyException.Err_Class_t.Project, nErrCode)
+        End If
+        Return dValue
+    End Function
+
+    ''' <summary>
+    ''' Save writes to the project's file, asking for one the first time; Save as always asks. The
+    ''' file is written anew, so no section of an earlier wall stays in it.
+    ''' </summary>
+    Private Sub SaveProject(ByVal bIsSaveAs As Boolean)
+        Dim cFile As String = m_cProjectFile
+        Dim nID As Integer = 0
+        Dim j As Integer = 0
+        Dim cSection As String = ""
+        Dim cWRGB() As String = {"W", "R", "G", "B"}
+        Dim sResult() As sxy
+
+        Try
+            If m_bIsProjectOpen = False Then
+                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            End If
+
+            If bIsSaveAs = True Or cFile = "" Then
+                Dim dlg As New SaveFileDialog()
+                dlg.Filter = PROJECT_FILE_FILTER
+                dlg.FileName = m_cProjectName
+                If dlg.ShowDialog() <> DialogResult.OK Then
+                    Return
+                End If
+                cFile = dlg.FileName
+            End If
+
+            If IO.File.Exists(cFile) Then
+                IO.File.Delete(cFile)
+            End If
+            WriteProjectValue(PROJECT_SECTION, "Name", m_cProjectName, cFile)
+            WriteProjectValue(PROJECT_SECTION, "Rows", CStr(m_nRow), cFile)
+            WriteProjectValue(PROJECT_SECTION, "Cols", CStr(m_nCol), cFile)
+            WriteProjectValue(PROJECT_SECTION, "TargetCT", CStr(m_nTargetCT), cFile)
+            WriteProjectValue(PROJECT_SECTION, "TargetGamma", m_sTargetGamma.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
+            WriteProjectValue(PROJECT_SECTION, "TargetBL", m_sTargetBL, cFile)
+            WriteProjectValue(PROJECT_SECTION, "GamutCal", CStr(m_nGamutCal), cFile)
+
+            For nID = 1 To m_nTVWallTotal
+                cSection = "Monitor" & Format(nID, "000")
+                m_ProjectStatus(nID) = m_TVWall_items(nID).GetCalStatus()
+                WriteProjectValue(cSection, "Status", CStr(CInt(m_ProjectStatus(nID))), cFile)
+                sResult = m_TVWall_items(nID).GetCalResult()
+                For j = 0 To 3
+                    WriteProjectValue(cSection, cWRGB(j) & "x", sResult(j).x.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
+                    WriteProjectValue(cSection, cWRGB(j) & "y", sResult(j).y.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
+                Next j
+            Next nID
+
+            m_cProjectFile = cFile
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        Catch ex As Exception
+            MsgBox("[P - " & CStr(299) & "] " + ex.Message)
+        End Try
+    End Sub
+
+    Private Sub WriteProjectValue(ByVal cSection As String, ByVal cKey As String, ByVal cValue As String, ByVal cFile As String)
+        If WritePrivateProfileString(cSection, cKey, cValue, cFile) = 0 Then
+            Throw New MyException(MyException.Err_Class_t.Project, 200)
+        End If
+    End Sub
+#End Region
+
+#Region "Test Pattern"
+    ''' <summary>
+    ''' The external source has no level, so the level box is open only for W/R/G/B.
+    ''' </summary>
+    Private Sub TP_None_RaBtn_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TP_None_RaBtn.CheckedChanged
+        Me.TP_Level_TextBox.Enabled = Not Me.TP_None_RaBtn.Checked
+    End Sub
+
+    ''' <summary>
+    ''' Sends the chosen CT and pattern to the current monitor, or to every monitor through the
+    ''' broadcast ID 99. What was sent is kept for the Colorimeter page.
+    ''' </summary>
+    Private Sub Label_fakeButton_TP_Set_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_TP_Set.Click
+        Dim ePattern As TestPattern_t = TestPattern_t.White
+        Dim nLevel As Integer = 0
+        Dim bIsAll As Boolean = Me.TP_All_RaBtn.Checked
+        Dim bIsBroadcast As Boolean = False
+
+        Try
+            If m_bIsProjectOpen = False Then
+                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            End If
+
+            If Me.TP_Red_RaBtn.Checked Then
+                ePattern = TestPattern_t.Red
+            ElseIf Me.TP_Green_Btn.Checked Then
+                ePattern = TestPattern_t.Green
+            ElseIf Me.TP_Blue_RaBtn.Checked Then
+                ePattern = TestPattern_t.Blue
+            ElseIf Me.TP_None_RaBtn.Checked Then
+                ePattern = TestPattern_t.External
+            End If
+
+            If ePattern <> TestPattern_t.External Then
+                If Integer.TryParse(Me.TP_Level_TextBox.Text, nLevel) = False Then
+                    Throw New MyException(MyException.Err_Class_t.TestPattern, 200)
+                End If
+                If nLevel < CInt(Me.TP_LevelMin_v_Lab.Text) Or nLevel > CInt(Me.TP_LevelMax_v_Lab.Text) Then
+                    Throw New MyException(MyException.Err_Class_t.TestPattern, 201)
+                End If
+            End If
+
+            CheckDeviceStatus(CheckDevice_t.RS232)
+
+            If bIsAll = True Then
+                SetMonitorID(99)
+                bIsBroadcast = True
+            End If
+
+            With m_clsColorCalibration.clsComPortServ
+                ' The CT goes out only once one has been picked.
+                If Me.TP_CT_Cool_RadioButton.Checked Or Me.TP_CT_Neutral_RadioButton.Checked Or Me.TP_CT_Warm_RadioButton.Checked Then
+                    .SETFunction(m_TP_CT, cls_ColorCalibration.USER_CT_SELECT)
+                    m_Last_TP_CT = m_TP_CT
+                End If
+
+                If ePattern = TestPattern_t.External Then
+                    .SetInternalPattern(False)
+                Else
+                    .PatternOut(ePattern, nLevel)
+                End If
+            End With
+
+            m_LastMonitorID = GetCmdMonitorID()
+            m_LastPattern = CType(ePattern, cls_ColorCalibration.ColorType)
+            m_LastLevel = nLevel
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        Catch ex As Exception
+            MsgBox("[A - " & CStr(299) & "] " + ex.Message)
+        Finally
+            ' Back from the broadcast to the current monitor.
+            If bIsBroadcast = True Then
+                SetMonitorID(GetCurrentMonitorID())
+            End If
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Test pattern text for the Colorimeter page.
+    ''' </summary>
+    Private Function GetTestPatternString(ByVal pattern As TestPattern_t) As String
+        Select Case pattern
+            Case TestPattern_t.Red
+                Return RM.GetString("IDS_Red")
+            Case TestPattern_t.Green
+                Return RM.GetString("IDS_Green")
+            Case TestPattern_t.Blue
+                Return RM.GetString("IDS_Blue")
+            Case TestPattern_t.External
+                Return RM.GetString("IDS_External")
+            Case Else
+                Return RM.GetString("IDS_White")
+        End Select
+    End Function
+#End Region
+
+#Region "Colorimeter"
+    ''' <summary>
+    ''' Measures the current monitor. The reading shown so far moves to the Last group; the new one
+    ''' shows with the monitor ID and the pattern and level that Test pattern sent last.
+    ''' </summary>
+    Private Sub Label_fakeButton_CM_Measure_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_CM_Measure.Click
+        Try
+            If m_bIsProjectOpen = False Then
+                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            End If
+            CheckDeviceStatus(CheckDevice_t.All)
+
+            i1d3Measure()
+
+            m_CM_lTP = m_CM_cTP
+            Me.L_sx_v_Lab.Text = Me.C_sx_v_Lab.Text
+            Me.L_sy_v_Lab.Text = Me.C_sy_v_Lab.Text
+            Me.L_L_v_Lab.Text = Me.C_L_v_Lab.Text
+            Me.L_X_v_Lab.Text = Me.C_X_v_Lab.Text
+            Me.L_Y_v_Lab.Text = Me.C_Y_v_Lab.Text
+            Me.L_Z_v_Lab.Text = Me.C_Z_v_Lab.Text
+            Me.CM_lIDValue_Lab.Text = Me.CM_cIDValue_Lab.Text
+            Me.CM_lLevelValue_Lab.Text = Me.CM_cLevelValue_Lab.Text
+            Me.CM_lTPValue_Lab.Text = GetTestPatternString(m_CM_lTP)
+
+            m_CM_cTP = CType(m_LastPattern, TestPattern_t)
+            Me.C_sx_v_Lab.Text = Format(i1d3.sx, "0.0000")
+            Me.C_sy_v_Lab.Text = Format(i1d3.sy, "0.0000")
+            Me.C_L_v_Lab.Text = Format(i1d3.Lv, "0.0000")
+            Me.C_X_v_Lab.Text = Format(i1d3.X, "0.0000")
+            Me.C_Y_v_Lab.Text = Format(i1d3.Y, "0.0000")
+            Me.C_Z_v_Lab.Text = Format(i1d3.Z, "0.0000")
+            Me.CM_cIDValue_Lab.Text = GetCurrentMonitorID()
+            Me.CM_cLevelValue_Lab.Text = m_LastLevel
+            Me.CM_cTPValue_Lab.Text = GetTestPatternString(m_CM_cTP)
+        Catch ex As MyException
+            MsgBox(ex.Err_Msg)
+        Catch ex As Exception
+            MsgBox("[i1d3 - " & CStr(199) & "] " + ex.Message)
+        End Try
     End Sub
 #End Region
 
@@ -373,15 +1078,15 @@ Partial Public Class Venus
     ''' <summary>
     ''' m_TP_CT changes only on a click, so setting Checked from code does not update it.
     ''' </summary>
-    Private Sub TP_CT_Cool_RadioButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TP_CT_Cool_RadioButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TP_CT_Cool_RadioButton.Click
         Me.m_TP_CT = cls_ColorCalibration.OSD_CTSelType.Cool
     End Sub
 
-    Private Sub TP_CT_Neutral_RadioButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TP_CT_Neutral_RadioButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TP_CT_Neutral_RadioButton.Click
         Me.m_TP_CT = cls_ColorCalibration.OSD_CTSelType.Neutral
     End Sub
 
-    Private Sub TP_CT_Warm_RadioButton_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub TP_CT_Warm_RadioButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles TP_CT_Warm_RadioButton.Click
         Me.m_TP_CT = cls_ColorCalibration.OSD_CTSelType.Warm
     End Sub
 

@@ -322,6 +322,8 @@ Public Class ui_TVWall_Item
 
     Protected Overrides Sub InitLayout()
         MyBase.InitLayout()
+        ' A Panel cannot take focus by default; the tile must, since focus is its selection.
+        Me.SetStyle(ControlStyles.Selectable, True)
 
         Me.Controls.Add(Me.PictureBox_RS232Status)
         Me.Controls.Add(Me.Label_Title)
