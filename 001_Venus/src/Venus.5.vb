@@ -715,13 +715,15 @@ Partial Public Class Venus
     End Sub
 
     ''' <summary>
-    ''' nStableTime is the monitor's power-on time in minutes. Below the warm-up time the progress
-    ''' window polls it until it reaches m_WarmUpTime or the operator leaves.
+    ''' nStableTime is the monitor's power-on time in minutes. Below the warm-up time the operator
+    ''' may wait in the progress window, which polls it until it reaches m_WarmUpTime.
     ''' </summary>
     Public Sub CheckWarmUpTime(ByVal nStableTime As Integer)
         If nStableTime < m_WarmUpTime Then
-            Dim frmProgress As New Progress_Frm
-            frmProgress.ShowDialog()
+            If MsgBox(RM.GetString("IDS_WarmUpTime_001") & vbCrLf & RM.GetString("IDS_WarmUpTime_002") & " " & m_WarmUpTime & " " & RM.GetString("IDS_WarmUpTime_003") & vbCrLf & RM.GetString("IDS_WarmUpTime_004"), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                Dim frmProgress As New Progress_Frm
+                frmProgress.ShowDialog()
+            End If
         End If
     End Sub
 #End Region
@@ -729,7 +731,7 @@ Partial Public Class Venus
 #Region "Restore"
     ''' <summary>
     ''' Asks for a backup under Output and loads it into the fields SetBackup fills. Returns False
-    ''' when the operator cancels; a file that is not a backup raises Tool 203.
+    ''' when the operator cancels; a file that is not a backup raises Tool 202.
     ''' </summary>
     Public Function SetRestore()
         Dim dlgOpen As New OpenFileDialog
@@ -753,7 +755,7 @@ Partial Public Class Venus
             m_GammaTable(2) = GetIniInfo("Calibration", "LUT B", cFileName, 8192)
             For I = 0 To 2
                 If m_GammaTable(I).Split(","c).Length <= cls_ColorCalibration.GAMMA_TABLE_MAX_LENGTH Then
-                    Throw New MyException(MyException.Err_Class_t.Tool, 203)
+                    Throw New MyException(MyException.Err_Class_t.Tool, 202)
                 End If
             Next I
             m_PWMValue = GetBackupValue("Calibration", "PWM Value", cFileName)
@@ -785,7 +787,7 @@ Partial Public Class Venus
         Dim cValue As String = GetIniInfo(cSection, cKey, cFileName)
 
         If IsNumeric(cValue) = False Then
-            Throw New MyException(MyException.Err_Class_t.Tool, 203)
+            Throw New MyException(MyException.Err_Class_t.Tool, 202)
         End If
         Return CInt(cValue)
     End Function
@@ -811,10 +813,10 @@ Partial Public Class Venus
                     m_clsColorCalibration.clsComPortServ.Wait(200)
 
                     If m_clsColorCalibration.SetGammaTable(bIsWrite, cLineData) = False Then
-                        Throw New MyException(MyException.Err_Class_t.Tool, 201)
+                        Throw New MyException(MyException.Err_Class_t.Tool, 203)
                     End If
                 Else
-                    Throw New MyException(MyException.Err_Class_t.Tool, 202)
+                    Throw New MyException(MyException.Err_Class_t.Tool, 102)
                 End If
 
                 m_clsColorCalibration.SetPWMValue(bIsWrite, cLineData)
@@ -863,7 +865,7 @@ Partial Public Class Venus
                     m_clsColorCalibration.clsComPortServ.SET3x3MatrixFunction(nCTSelected, SourceRGB)
                     DoOriginalGamut = True
                 Else
-                    Throw New MyException(MyException.Err_Class_t.Tool, 252)
+                    Throw New MyException(MyException.Err_Class_t.Tool, 102)
                 End If
             Else
                 Throw New MyException(MyException.Err_Class_t.Tool, 250)

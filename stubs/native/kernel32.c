@@ -40,6 +40,8 @@ static char *read_file(const char *path)
     b = malloc(n + 1);
     n = (long)fread(b, 1, n, f);
     b[n] = 0;
+    if (n >= 3 && (unsigned char)b[0] == 0xEF && (unsigned char)b[1] == 0xBB && (unsigned char)b[2] == 0xBF)
+        memmove(b, b + 3, n - 2); /* a UTF-8 mark, as Mono's Encoding.Default writes one */
     fclose(f);
     return b;
 }
