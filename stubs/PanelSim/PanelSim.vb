@@ -64,6 +64,7 @@ Module PanelSim
             Strength(1) = 1.0
             Strength(2) = 1.07 + 0.02 * (nID Mod 4)
             Lmax = 300 + 10 * (nID Mod 4)
+            ' Minutes on at start: monitor 1 (28) is still under a 30-minute warm-up.
             PowerOnStart = 24 + 4 * nID
         End Sub
 
