@@ -145,8 +145,8 @@ Partial Public Class Venus
     ''' </summary>
     Private Sub Label_fakeButton_CalOne_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_CalOne.Click
         Try
-            If m_bIsProjectOpen = False Then
-                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            If CheckProjectOpen() = False Then
+                Return
             End If
             m_clsColorCalibration.bIsCalAll = False
             cls_ColorCalibration_frm.ShowDialog()
@@ -161,8 +161,8 @@ Partial Public Class Venus
     ''' </summary>
     Private Sub Label_fakeButton_CalAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_CalAll.Click
         Try
-            If m_bIsProjectOpen = False Then
-                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            If CheckProjectOpen() = False Then
+                Return
             End If
             m_clsColorCalibration.bIsCalAll = True
             Dim form As CalibratedSelection_Frm = New CalibratedSelection_Frm(CalibratedSelection_Frm.FirstCalMode_t.Noraml)
@@ -316,23 +316,20 @@ Partial Public Class Venus
         Dim nItem As Integer = GetMAChosenItem()
         Dim nValue As Integer = 0
         Try
-            If m_bIsProjectOpen = False Then
-                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            If CheckProjectOpen() = False Then
+                Return
             End If
             If nItem < 0 Then
                 Throw New MyException(MyException.Err_Class_t.ManualAdjust, 302)
             End If
-            If Integer.TryParse(Me.MA_Value_TextBox.Text, nValue) = False Then
-                Throw New MyException(MyException.Err_Class_t.ManualAdjust, 300)
-            End If
-            If nValue < 0 Or nValue > CInt(Me.MA_ValueMax_v_Lab.Text) Then
+            If Integer.TryParse(Me.MA_Value_TextBox.Text, nValue) = False OrElse nValue < 0 OrElse nValue > CInt(Me.MA_ValueMax_v_Lab.Text) Then
                 Throw New MyException(MyException.Err_Class_t.ManualAdjust, 301)
             End If
-
-            If Me.MA_WithoutMesure_CheckBox.Checked Then
-                CheckDeviceStatus(CheckDevice_t.RS232)
-            Else
-                CheckDeviceStatus(CheckDevice_t.All)
+            If m_TVWall_items(GetCurrentMonitorID()).GetRS232Connect() = False Then
+                Throw New MyException(MyException.Err_Class_t.ManualAdjust, 300)
+            End If
+            If Me.MA_WithoutMesure_CheckBox.Checked = False Then
+                CheckDeviceStatus(CheckDevice_t.i1D3)
             End If
 
             m_clsColorCalibration.clsComPortServ.SETFunction(nValue, MA_USER_CODE(nItem))
@@ -359,10 +356,12 @@ Partial Public Class Venus
     Private Sub Label_fakeButton_MA_SetDefault_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_MA_SetDefault.Click
         Dim i As Integer = 0
         Try
-            If m_bIsProjectOpen = False Then
-                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            If CheckProjectOpen() = False Then
+                Return
             End If
-            CheckDeviceStatus(CheckDevice_t.RS232)
+            If m_TVWall_items(GetCurrentMonitorID()).GetRS232Connect() = False Then
+                Throw New MyException(MyException.Err_Class_t.ManualAdjust, 300)
+            End If
 
             With m_clsColorCalibration.clsComPortServ
                 ' The first six codes are the R/G/B gains and offsets.
@@ -381,17 +380,24 @@ Partial Public Class Venus
     End Sub
 
     ''' <summary>
-    ''' Marks x,y on the chart: the axes start at (X_AXIS_START, Y_AXIS_START) and 0.1 is 24 pixels;
-    ''' the offsets centre the 4-pixel dot. The points stay on the chart until it is replaced.
+    ''' Marks x,y on the chart: the axes start at (X_AXIS_START, Y_AXIS_START) and 0.1 is 24 pixels
+    ''' of the chart image, which the picture box stretches; the offsets centre the 4-pixel dot.
+    ''' The points stay on the chart.
     ''' </summary>
     Private Sub MA_PlotPoint(ByVal sx As Single, ByVal sy As Single)
         Dim nX As Integer = X_AXIS_START + CInt(sx / 0.1 * X_SPACING_DELTA_0_1) + X_SPACING_OFFSET
         Dim nY As Integer = Y_AXIS_START + CInt(sy / 0.1 * Y_SPACING_DELTA_0_1) + Y_SPACING_OFFSET
-        Dim bmp As New Bitmap(Me.MA_CIE1931_PictureBox.ClientSize.Width, Me.MA_CIE1931_PictureBox.ClientSize.Height)
+        Dim chart As Image = Me.MA_CIE1931_PictureBox.Image
+        Dim bmp As Bitmap
 
+        If chart Is Nothing Then
+            bmp = New Bitmap(Me.MA_CIE1931_PictureBox.ClientSize.Width, Me.MA_CIE1931_PictureBox.ClientSize.Height)
+        Else
+            bmp = New Bitmap(chart.Width, chart.Height)
+        End If
         Using g As Graphics = Graphics.FromImage(bmp)
-            If Me.MA_CIE1931_PictureBox.Image IsNot Nothing Then
-                g.DrawImage(Me.MA_CIE1931_PictureBox.Image, 0, 0, bmp.Width, bmp.Height)
+            If chart IsNot Nothing Then
+                g.DrawImage(chart, 0, 0, bmp.Width, bmp.Height)
             End If
             g.FillEllipse(Brushes.Black, nX, nY, 4, 4)
         End Using
@@ -482,78 +488,80 @@ Partial Public Class Venus
     ''' beside it.
     ''' </summary>
     Private Sub MA_Red_Gain_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Red_Gain_Lab.Click
-        Me.MA_RGain_RaBtn.Select()
+        ' PerformClick, not Select: Mono does not check a radio button on entering it while a
+        ' sibling is checked, and m_TP_CT follows the CT buttons' Click.
+        Me.MA_RGain_RaBtn.PerformClick()
     End Sub
 
     Private Sub MA_Red_Offset_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Red_Offset_Lab.Click
-        Me.MA_ROffset_RaBtn.Select()
+        Me.MA_ROffset_RaBtn.PerformClick()
     End Sub
 
     Private Sub MA_Green_Gain_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Green_Gain_Lab.Click
-        Me.MA_GGain_RaBtn.Select()
+        Me.MA_GGain_RaBtn.PerformClick()
     End Sub
 
     Private Sub MA_Green_Offset_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Green_Offset_Lab.Click
-        Me.MA_GOffset_RaBtn.Select()
+        Me.MA_GOffset_RaBtn.PerformClick()
     End Sub
 
     Private Sub MA_Blue_Gain_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Blue_Gain_Lab.Click
-        Me.MA_BGain_RaBtn.Select()
+        Me.MA_BGain_RaBtn.PerformClick()
     End Sub
 
     Private Sub MA_Blue_Offset_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Blue_Offset_Lab.Click
-        Me.MA_BOffset_RaBtn.Select()
+        Me.MA_BOffset_RaBtn.PerformClick()
     End Sub
 
     Private Sub MA_Others_Brightness_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Others_Brightness_Lab.Click
-        Me.MA_Bri_RaBtn.Select()
+        Me.MA_Bri_RaBtn.PerformClick()
     End Sub
 
     Private Sub MA_Others_Contrast_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MA_Others_Contrast_Lab.Click
-        Me.MA_Cont_RaBtn.Select()
+        Me.MA_Cont_RaBtn.PerformClick()
     End Sub
 
     Private Sub TP_White_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_White_Lab.Click
-        Me.TP_White_RaBtn.Select()
+        Me.TP_White_RaBtn.PerformClick()
     End Sub
 
     Private Sub TP_Red_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_Red_Lab.Click
-        Me.TP_Red_RaBtn.Select()
+        Me.TP_Red_RaBtn.PerformClick()
     End Sub
 
     Private Sub TP_Green_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_Green_Lab.Click
-        Me.TP_Green_Btn.Select()
+        Me.TP_Green_Btn.PerformClick()
     End Sub
 
     Private Sub TP_Blue_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_Blue_Lab.Click
-        Me.TP_Blue_RaBtn.Select()
+        Me.TP_Blue_RaBtn.PerformClick()
     End Sub
 
     ''' <summary>
     ''' The External label is paired with TP_None_RaBtn. No button is named for External.
     ''' </summary>
     Private Sub TP_External_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_External_Lab.Click
-        Me.TP_None_RaBtn.Select()
+        Me.TP_None_RaBtn.PerformClick()
     End Sub
 
     Private Sub TP_Single_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_Single_Lab.Click
-        Me.TP_Single_RaBtn.Select()
+        Me.TP_Single_RaBtn.PerformClick()
     End Sub
 
     Private Sub TP_All_Lab_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_All_Lab.Click
-        Me.TP_All_RaBtn.Select()
+        Me.TP_All_RaBtn.PerformClick()
     End Sub
 
     Private Sub TP_CT_Cool_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_CT_Cool_Label.Click
-        Me.TP_CT_Cool_RadioButton.Select()
+        Me.TP_CT_Cool_RadioButton.PerformClick()
     End Sub
 
     Private Sub TP_CT_Neutral_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_CT_Neutral_Label.Click
-        Me.TP_CT_Neutral_RadioButton.Select()
+        Me.TP_CT_Neutral_RadioButton.PerformClick()
     End Sub
 
     Private Sub TP_CT_Warm_Label_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TP_CT_Warm_Label.Click
-        Me.TP_CT_Warm_RadioButton.Select()
+        Me.TP_CT_Warm_RadioButton.PerformClick()
     End Sub
 #End Region
 
@@ -617,7 +625,7 @@ Partial Public Class Venus
         Catch ex As MyException
             MsgBox(ex.Err_Msg)
         Catch ex As Exception
-            MsgBox("[P - " & CStr(399) & "] " + ex.Message)
+            MsgBox("[P - " & CStr(199) & "] " + ex.Message)
         End Try
     End Sub
 
@@ -633,7 +641,7 @@ Partial Public Class Venus
         Catch ex As MyException
             MsgBox(ex.Err_Msg)
         Catch ex As Exception
-            MsgBox("[P - " & CStr(199) & "] " + ex.Message)
+            MsgBox("[P - " & CStr(299) & "] " + ex.Message)
         End Try
     End Sub
 
@@ -687,6 +695,16 @@ Partial Public Class Venus
         Me.Label_fakeButton_CalAll.Enabled = True
     End Sub
 
+    ''' <summary>
+    ''' False, after asking for a project, while none is open.
+    ''' </summary>
+    Private Function CheckProjectOpen() As Boolean
+        If m_bIsProjectOpen = False Then
+            MsgBox(RM.GetString("IDS_PopMsg_001"))
+        End If
+        Return m_bIsProjectOpen
+    End Function
+
     Private Sub SetProjectStatusLabel()
         Me.States_PrjName_v_Lab.Text = m_cProjectName
         If m_nTVWallTotal > 1 Then
@@ -712,17 +730,18 @@ Partial Public Class Venus
     End Sub
 
     ''' <summary>
-    ''' Monitor 1 becomes the current one; selecting its tile fills the rest of the status panel.
+    ''' Monitor 1 becomes the current one; focusing its tile fills the rest of the status panel.
+    ''' Focus, unlike Select, works even while the window is not the active one.
     ''' </summary>
     Private Sub SelectFirstMonitor()
         SetMonitorID(1)
         Me.States_ID_v_Lab.Text = "1"
-        m_TVWall_items(1).Select()
+        m_TVWall_items(1).Focus()
     End Sub
 
     ''' <summary>
     ''' Reads the whole file first and only then replaces the open project, so a file that is not a
-    ''' project (P100) or lacks a project value (P101) or a monitor value (P102) leaves it as it was.
+    ''' project (P200) or lacks a value (P201) leaves it as it was.
     ''' </summary>
     Private Sub OpenProject(ByVal cFile As String)
         Dim cName As String = GetIniInfo(PROJECT_SECTION, "Name", cFile).Trim()
@@ -735,19 +754,19 @@ Partial Public Class Venus
         Dim cWRGB() As String = {"W", "R", "G", "B"}
 
         If cName = "" Then
-            Throw New MyException(MyException.Err_Class_t.Project, 100)
+            Throw New MyException(MyException.Err_Class_t.Project, 200)
         End If
-        nRow = CInt(GetProjectNumber(PROJECT_SECTION, "Rows", cFile, 101))
-        nCol = CInt(GetProjectNumber(PROJECT_SECTION, "Cols", cFile, 101))
+        nRow = CInt(GetProjectNumber(PROJECT_SECTION, "Rows", cFile))
+        nCol = CInt(GetProjectNumber(PROJECT_SECTION, "Cols", cFile))
         If nRow < 1 Or nCol < 1 Then
-            Throw New MyException(MyException.Err_Class_t.Project, 101)
+            Throw New MyException(MyException.Err_Class_t.Project, 201)
         End If
-        Dim nTargetCT As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "TargetCT", cFile, 101))
-        Dim sTargetGamma As Single = CSng(GetProjectNumber(PROJECT_SECTION, "TargetGamma", cFile, 101))
-        Dim nGamutCal As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "GamutCal", cFile, 101))
+        Dim nTargetCT As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "TargetCT", cFile))
+        Dim sTargetGamma As Single = CSng(GetProjectNumber(PROJECT_SECTION, "TargetGamma", cFile))
+        Dim nGamutCal As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "GamutCal", cFile))
         Dim sTargetBL As String = GetIniInfo(PROJECT_SECTION, "TargetBL", cFile).Trim()
         If sTargetBL = "" Then
-            Throw New MyException(MyException.Err_Class_t.Project, 101)
+            Throw New MyException(MyException.Err_Class_t.Project, 201)
         End If
 
         nTotal = nRow * nCol
@@ -756,14 +775,14 @@ Partial Public Class Venus
         Dim bHasResult(nTotal) As Boolean
         For nID = 1 To nTotal
             cSection = "Monitor" & Format(nID, "000")
-            eStatus(nID) = CInt(GetProjectNumber(cSection, "Status", cFile, 102))
+            eStatus(nID) = CInt(GetProjectNumber(cSection, "Status", cFile))
             If eStatus(nID) < ProjectStatus_t.NotCal Or eStatus(nID) > ProjectStatus_t.Fail Then
-                Throw New MyException(MyException.Err_Class_t.Project, 102)
+                Throw New MyException(MyException.Err_Class_t.Project, 201)
             End If
             sResult(nID) = New sxy(3) {}
             For j = 0 To 3
-                sResult(nID)(j).x = CSng(GetProjectNumber(cSection, cWRGB(j) & "x", cFile, 102))
-                sResult(nID)(j).y = CSng(GetProjectNumber(cSection, cWRGB(j) & "y", cFile, 102))
+                sResult(nID)(j).x = CSng(GetProjectNumber(cSection, cWRGB(j) & "x", cFile))
+                sResult(nID)(j).y = CSng(GetProjectNumber(cSection, cWRGB(j) & "y", cFile))
                 ' A monitor never checked keeps zeros and shows no result.
                 If sResult(nID)(j).x <> 0 Or sResult(nID)(j).y <> 0 Then
                     bHasResult(nID) = True
@@ -793,12 +812,12 @@ Partial Public Class Venus
     End Sub
 
     ''' <summary>
-    ''' A number written with a "." decimal point; a missing or other value raises the Project code.
+    ''' A number written with a "." decimal point; a missing or other value means a damaged file.
     ''' </summary>
-    Private Function GetProjectNumber(ByVal cSection As String, ByVal cKey As String, ByVal cFile As String, ByVal nErrCode As Integer) As Double
+    Private Function GetProjectNumber(ByVal cSection As String, ByVal cKey As String, ByVal cFile As String) As Double
         Dim dValue As Double = 0
         If Double.TryParse(GetIniInfo(cSection, cKey, cFile), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, dValue) = False Then
-            Throw New MyException(MyException.Err_Class_t.Project, nErrCode)
+            Throw New MyException(MyException.Err_Class_t.Project, 201)
         End If
         Return dValue
     End Function
@@ -816,8 +835,8 @@ Partial Public Class Venus
         Dim sResult() As sxy
 
         Try
-            If m_bIsProjectOpen = False Then
-                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            If CheckProjectOpen() = False Then
+                Return
             End If
 
             If bIsSaveAs = True Or cFile = "" Then
@@ -853,16 +872,17 @@ Partial Public Class Venus
             Next nID
 
             m_cProjectFile = cFile
+            MsgBox(RM.GetString("IDS_PopMsg_006"))
         Catch ex As MyException
             MsgBox(ex.Err_Msg)
         Catch ex As Exception
-            MsgBox("[P - " & CStr(299) & "] " + ex.Message)
+            MsgBox("[P - " & CStr(399) & "] " + ex.Message)
         End Try
     End Sub
 
     Private Sub WriteProjectValue(ByVal cSection As String, ByVal cKey As String, ByVal cValue As String, ByVal cFile As String)
         If WritePrivateProfileString(cSection, cKey, cValue, cFile) = 0 Then
-            Throw New MyException(MyException.Err_Class_t.Project, 200)
+            Throw New MyException(MyException.Err_Class_t.Project, 300)
         End If
     End Sub
 #End Region
@@ -886,8 +906,8 @@ Partial Public Class Venus
         Dim bIsBroadcast As Boolean = False
 
         Try
-            If m_bIsProjectOpen = False Then
-                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            If CheckProjectOpen() = False Then
+                Return
             End If
 
             If Me.TP_Red_RaBtn.Checked Then
@@ -901,15 +921,13 @@ Partial Public Class Venus
             End If
 
             If ePattern <> TestPattern_t.External Then
-                If Integer.TryParse(Me.TP_Level_TextBox.Text, nLevel) = False Then
-                    Throw New MyException(MyException.Err_Class_t.TestPattern, 200)
-                End If
-                If nLevel < CInt(Me.TP_LevelMin_v_Lab.Text) Or nLevel > CInt(Me.TP_LevelMax_v_Lab.Text) Then
+                If Integer.TryParse(Me.TP_Level_TextBox.Text, nLevel) = False OrElse nLevel < CInt(Me.TP_LevelMin_v_Lab.Text) OrElse nLevel > CInt(Me.TP_LevelMax_v_Lab.Text) Then
                     Throw New MyException(MyException.Err_Class_t.TestPattern, 201)
                 End If
             End If
-
-            CheckDeviceStatus(CheckDevice_t.RS232)
+            If m_TVWall_items(GetCurrentMonitorID()).GetRS232Connect() = False Then
+                Throw New MyException(MyException.Err_Class_t.TestPattern, 200)
+            End If
 
             If bIsAll = True Then
                 SetMonitorID(99)
@@ -926,6 +944,11 @@ Partial Public Class Venus
                 If ePattern = TestPattern_t.External Then
                     .SetInternalPattern(False)
                 Else
+                    ' On the broadcast only one monitor answers PatternOut's query of the internal
+                    ' pattern, so it is switched on for all first.
+                    If bIsAll = True Then
+                        .SetInternalPattern(True)
+                    End If
                     .PatternOut(ePattern, nLevel)
                 End If
             End With
@@ -971,8 +994,8 @@ Partial Public Class Venus
     ''' </summary>
     Private Sub Label_fakeButton_CM_Measure_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label_fakeButton_CM_Measure.Click
         Try
-            If m_bIsProjectOpen = False Then
-                Throw New MyException(MyException.Err_Class_t.Project, 300)
+            If CheckProjectOpen() = False Then
+                Return
             End If
             CheckDeviceStatus(CheckDevice_t.All)
 

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The calibration window, used through its default instance. Run starts
-''' Venus.m_clsColorCalibration.Cal_Process for the current monitor (or, when m_bIsCalAll is set,
-''' for every monitor starting with it); cls_ColorCalibration reports back through
+''' Venus.m_clsColorCalibration.Cal_Process for the current monitor (or, when opened with bIsCalAll
+''' set, for every monitor starting with it); cls_ColorCalibration reports back through
 ''' SetStatusLabel, SetGridView, ClearGridView, CalFlow_PicBox_Changed and Cal_UI_Initial.
 ''' Cal_Process runs on the UI thread, so the messages are pumped in SetStatusLabel and by
 ''' Cal_ProduceLUT's wait.
@@ -9,10 +9,11 @@
 Public Class cls_ColorCalibration_frm
 
     ''' <summary>
-    ''' Set by the opener before ShowDialog: True for "calibrate all" (the first monitor is picked in
-    ''' CalibratedSelection_Frm), False for the current monitor only. Cleared when the window closes.
+    ''' How the window was opened, read at Load from Venus.m_clsColorCalibration.bIsCalAll, which
+    ''' the opener sets: True for "calibrate all" (the first monitor picked in
+    ''' CalibratedSelection_Frm), False for the current monitor only.
     ''' </summary>
-    Public m_bIsCalAll As Boolean = False
+    Private m_bIsCalAll As Boolean = False
     ''' <summary>
     ''' Cal_ProduceLUT resets it to 0, enables Cal_Timer and waits until it reaches
     ''' PRODUCE_COUNT_MAX.
@@ -151,6 +152,7 @@ Public Class cls_ColorCalibration_frm
 #End Region
 
     Private Sub cls_ColorCalibration_frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        m_bIsCalAll = Venus.m_clsColorCalibration.bIsCalAll
         UI_UpdateString()
         Cal_UI_Initial(Venus.GetCurrentMonitorID)
     End Sub
@@ -204,10 +206,6 @@ Public Class cls_ColorCalibration_frm
             Venus.m_clsColorCalibration.SetCancel(True)
             e.Cancel = True
         End If
-    End Sub
-
-    Private Sub cls_ColorCalibration_frm_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        m_bIsCalAll = False
     End Sub
 
     Private Sub Label_fakeButton_CF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CF_Run.MouseDown, Label_fakeButton_CF_Cancel.MouseDown
