@@ -78,6 +78,39 @@ Public Class VenusFixture
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
     End Function
 
+    ''' <summary>Raises Click on a control, as the fake buttons (labels) get it from the mouse.</summary>
+    Public Shared Sub Press(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>File > New project with the given values; returns the texts of the message boxes seen.</summary>
+    Public Function NewProject(ByVal rows As Integer, ByVal cols As Integer, Optional ByVal ct As String = "6500", Optional ByVal gamma As String = "2.2", Optional ByVal backlight As String = "Auto", Optional ByVal gamut As Integer = 0) As List(Of String)
+        Return Answering(Sub() Main.NewPrj_MenuItem_lay2.PerformClick(),
+                         Sub(f)
+                             Dim p = TryCast(f, Global.Venus.cls_Project_Frm)
+                             If p Is Nothing Then Click(f, "OK") : Return
+                             p.PJ_Name_TextBox.Text = "Wall" & rows & "x" & cols
+                             p.PJ_Row_NumericUpDown.Value = rows
+                             p.PJ_Column_NumericUpDown.Value = cols
+                             p.PJ_TargetCT_ComboBox.SelectedItem = ct
+                             p.PJ_TargetGamma_ComboBox.SelectedItem = gamma
+                             p.PJ_TargetBL_ComboBox.Text = backlight
+                             p.PJ_GamutCal_ComboBox.SelectedIndex = gamut
+                             Press(p.Label_fakeButton_PJ_OK)
+                         End Sub)
+    End Function
+
+    ''' <summary>Setting > Connection > Connect to RS232, all monitors, on the port of the settings.</summary>
+    Public Function ConnectAll() As List(Of String)
+        Return Answering(Sub() Main.CntSet_MenuItem_lay3.PerformClick(),
+                         Sub(f)
+                             Dim c = TryCast(f, Global.Venus.Connection_Frm)
+                             If c Is Nothing Then Click(f, "OK") : Return
+                             c.CN_All_RadioButton.Checked = True
+                             Press(c.Label_fakeButton_CN_Connect)
+                         End Sub)
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             Main.BeginInvoke(Sub() Main.Close())
