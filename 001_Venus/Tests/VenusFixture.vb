@@ -105,10 +105,31 @@ Public Class VenusFixture
         Return Answering(Sub() Main.CntSet_MenuItem_lay3.PerformClick(),
                          Sub(f)
                              Dim c = TryCast(f, Global.Venus.Connection_Frm)
+                             If TypeOf f Is Global.Venus.WaitingScreen Then Return ' it closes itself
                              If c Is Nothing Then Click(f, "OK") : Return
                              c.CN_All_RadioButton.Checked = True
                              Press(c.Label_fakeButton_CN_Connect)
                          End Sub)
+    End Function
+
+    ''' <summary>A register of PanelSim's monitor nID, read as Venus reads it (the monitor becomes the current one).</summary>
+    Public Function Reg(ByVal nID As Integer, ByVal nCode As Short) As Integer
+        Return Ui(Function()
+                      Main.SetMonitorID(nID)
+                      Return Main.m_clsColorCalibration.clsComPortServ.GETFunction(nCode)
+                  End Function)
+    End Function
+
+    ''' <summary>Advance > Test pattern: Set, for the current monitor, colour at level; returns the message boxes seen.</summary>
+    Public Function TestPattern(ByVal colour As RadioButton, ByVal level As String) As List(Of String)
+        Ui(Sub()
+               Press(Main.Label_Tab_Advance)
+               Press(Main.Label_fakeButton_TestPattern)
+               colour.Checked = True
+               Main.TP_Single_RaBtn.Checked = True
+               Main.TP_Level_TextBox.Text = level
+           End Sub)
+        Return Answering(Sub() Press(Main.Label_fakeButton_TP_Set), Sub(f) Click(f, "OK"))
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -229,6 +229,7 @@ Partial Public Class Venus
 
             'update connection status
             States_ContStatus_v_Lab.Text = m_TVWall_items(index).GetRS232ConnectString()
+            States_Model_v_Lab.Text = m_TVWall_items(index).GetModel_Name()
         End If
     End Sub
 
@@ -387,6 +388,7 @@ Partial Public Class Venus
                     '-------------------------------------------
                     ' Set CT to User Mode 
                     '-------------------------------------------
+                    m_clsColorCalibration.SetColorParameter()       'CT index and matrix slot of the project's CT, as DoRestore uses
                     m_clsColorCalibration.clsComPortServ.SETFunction(CUInt(m_clsColorCalibration.m_eCTIdx), 12)
                     ' The CT is set to user mode and given 200 ms before the gamma table is read.
                     ' A failed SetGammaTable raises Tool 101.
@@ -700,6 +702,16 @@ Partial Public Class Venus
         For Each item As ui_TVWall_Item In m_TVWall_items
             If item IsNot Nothing Then item.Change_Language(lang)
         Next
+
+        ' The values already shown follow the language too.
+        Me.CM_cTPValue_Lab.Text = GetTestPatternString(m_CM_cTP)
+        Me.CM_lTPValue_Lab.Text = GetTestPatternString(m_CM_lTP)
+        If States_MeterStatus_v_Lab.Text <> "-" Then States_MeterStatus_v_Lab.Text = RM.GetString(If(OpenI1D3_MenuItem_lay3.Checked, "IDS_Open", "IDS_Close"))
+        If m_bIsProjectOpen = True Then
+            SetProjectStatusLabel()
+            SetMonitorID(GetCurrentMonitorID())
+            m_TVWall_items(GetCurrentMonitorID()).SetSourceStatusString()
+        End If
     End Sub
 #End Region
 

@@ -46,6 +46,7 @@ Partial Public Class cls_CustomerPort
     ''' selection.
     ''' </summary>
     Private LastColor As Byte = 255
+    Private LastColorID As Integer
     Private ColorCodeClass As Byte = &H0
 
     <System.Runtime.InteropServices.DllImport("kernel32", EntryPoint:="Sleep", ExactSpelling:=True, CharSet:=System.Runtime.InteropServices.CharSet.Ansi, SetLastError:=True)> _
@@ -102,6 +103,9 @@ Partial Public Class cls_CustomerPort
 
     End Sub
     Public Sub PatternOut(ByVal Color As Integer, ByVal Level As Integer) Implements cls_ComPortServ.PatternOut
+        ' The colour kept is the one of the monitor addressed last; another monitor gets its own.
+        If LastColorID <> Venus.GetCmdMonitorID Then LastColor = 255
+        LastColorID = Venus.GetCmdMonitorID
         ' A nonzero value in register 0x12 means the internal pattern is off, so it is switched on
         ' before drawing.
         If (GETFunction(&H12S) <> 0S) Then

@@ -37,7 +37,11 @@ static char *read_file(const char *path)
     fseek(f, 0, SEEK_END);
     n = ftell(f);
     fseek(f, 0, SEEK_SET);
-    b = malloc(n + 1);
+    b = n >= 0 && n < 0x7fffffff ? malloc(n + 1) : NULL; /* a directory has no such size */
+    if (!b) {
+        fclose(f);
+        return NULL;
+    }
     n = (long)fread(b, 1, n, f);
     b[n] = 0;
     if (n >= 3 && (unsigned char)b[0] == 0xEF && (unsigned char)b[1] == 0xBB && (unsigned char)b[2] == 0xBF)
