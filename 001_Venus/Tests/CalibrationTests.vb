@@ -23,14 +23,16 @@ Public Class CalibrationTests
 
     ''' <summary>
     ''' Presses button (Calibrate one or all) and answers as the operator: Run in the calibration
-    ''' window (closing it when the run is over), the first listed monitor in the selection, Yes to the sensor placement and to going on
-    ''' with the next monitor, No to waiting for warm-up (or onForm's choice), OK to the rest.
+    ''' window (closing it when the run is over), the first listed monitor in the selection, Yes to
+    ''' the sensor placement and to going on with the next monitor, No to waiting for warm-up, OK to
+    ''' the rest; onForm may answer a form first (True when it did).
     ''' </summary>
     Private Function Calibrate(ByVal button As Label, Optional ByVal onForm As Func(Of Form, Boolean) = Nothing) As List(Of String)
         Dim RM = V.Main.RM
         Return V.Answering(Sub() VenusFixture.Press(button),
                            Sub(f)
                                If onForm IsNot Nothing AndAlso onForm(f) Then Return
+                               If TypeOf f Is Global.Venus.WaitingScreen Then Return ' it closes itself
                                Dim c = TryCast(f, Global.Venus.cls_ColorCalibration_frm)
                                Dim s = TryCast(f, Global.Venus.CalibratedSelection_Frm)
                                Dim t As String = VenusFixture.TextOf(f)
@@ -88,6 +90,7 @@ Public Class CalibrationTests
 
     <Fact>
     Public Sub CalibrateOneBringsAnOffTargetWhiteToTheTarget()
+        ' With gamut calibration on, so the gamut step runs too.
         Setup(1, 1, 1, gamut:=1)
         ' Native white (linear LUT of the custom CT that calibration starts from) is off target.
         V.Ui(Sub() V.Main.m_clsColorCalibration.clsComPortServ.SETFunction(3, Global.Venus.cls_ColorCalibration.USER_CT_SELECT))
