@@ -82,6 +82,10 @@ Partial Public Class Venus
     Private Const PROJECT_SECTION As String = "Project"
     Private Const PROJECT_FILE_FILTER As String = "Venus project (*.prj)|*.prj|All files (*.*)|*.*"
     ''' <summary>
+    ''' Key prefixes of the W, R, G, B results in a monitor's section.
+    ''' </summary>
+    Private Shared ReadOnly PROJECT_WRGB_KEY() As String = {"W", "R", "G", "B"}
+    ''' <summary>
     ''' Empty until the project is saved or opened, so Save asks for a file the first time.
     ''' </summary>
     Private m_cProjectFile As String = ""
@@ -751,7 +755,6 @@ Partial Public Class Venus
         Dim nID As Integer = 0
         Dim j As Integer = 0
         Dim cSection As String = ""
-        Dim cWRGB() As String = {"W", "R", "G", "B"}
 
         If cName = "" Then
             Throw New MyException(MyException.Err_Class_t.Project, 200)
@@ -774,15 +777,15 @@ Partial Public Class Venus
         Dim sResult(nTotal)() As sxy
         Dim bHasResult(nTotal) As Boolean
         For nID = 1 To nTotal
-            cSection = "Monitor" & Format(nID, "000")
+            cSection = GetProjectMonitorSection(nID)
             eStatus(nID) = CInt(GetProjectNumber(cSection, "Status", cFile))
             If eStatus(nID) < ProjectStatus_t.NotCal Or eStatus(nID) > ProjectStatus_t.Fail Then
                 Throw New MyException(MyException.Err_Class_t.Project, 201)
             End If
             sResult(nID) = New sxy(3) {}
             For j = 0 To 3
-                sResult(nID)(j).x = CSng(GetProjectNumber(cSection, cWRGB(j) & "x", cFile))
-                sResult(nID)(j).y = CSng(GetProjectNumber(cSection, cWRGB(j) & "y", cFile))
+                sResult(nID)(j).x = CSng(GetProjectNumber(cSection, PROJECT_WRGB_KEY(j) & "x", cFile))
+                sResult(nID)(j).y = CSng(GetProjectNumber(cSection, PROJECT_WRGB_KEY(j) & "y", cFile))
                 ' A monitor never checked keeps zeros and shows no result.
                 If sResult(nID)(j).x <> 0 Or sResult(nID)(j).y <> 0 Then
                     bHasResult(nID) = True
@@ -811,6 +814,10 @@ Partial Public Class Venus
         SelectFirstMonitor()
     End Sub
 
+    Private Shared Function GetProjectMonitorSection(ByVal nID As Integer) As String
+        Return "Monitor" & Format(nID, "000")
+    End Function
+
     ''' <summary>
     ''' A number written with a "." decimal point; a missing or other value means a damaged file.
     ''' </summary>
@@ -831,7 +838,6 @@ Partial Public Class Venus
         Dim nID As Integer = 0
         Dim j As Integer = 0
         Dim cSection As String = ""
-        Dim cWRGB() As String = {"W", "R", "G", "B"}
         Dim sResult() As sxy
 
         Try
@@ -861,13 +867,13 @@ Partial Public Class Venus
             WriteProjectValue(PROJECT_SECTION, "GamutCal", CStr(m_nGamutCal), cFile)
 
             For nID = 1 To m_nTVWallTotal
-                cSection = "Monitor" & Format(nID, "000")
+                cSection = GetProjectMonitorSection(nID)
                 m_ProjectStatus(nID) = m_TVWall_items(nID).GetCalStatus()
                 WriteProjectValue(cSection, "Status", CStr(CInt(m_ProjectStatus(nID))), cFile)
                 sResult = m_TVWall_items(nID).GetCalResult()
                 For j = 0 To 3
-                    WriteProjectValue(cSection, cWRGB(j) & "x", sResult(j).x.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
-                    WriteProjectValue(cSection, cWRGB(j) & "y", sResult(j).y.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
+                    WriteProjectValue(cSection, PROJECT_WRGB_KEY(j) & "x", sResult(j).x.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
+                    WriteProjectValue(cSection, PROJECT_WRGB_KEY(j) & "y", sResult(j).y.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
                 Next j
             Next nID
 
