@@ -6,17 +6,8 @@ Public Class ProjectTests
         V = f
     End Sub
 
-    ''' <summary>Fills in the (Mono) file dialog with a full path and presses Open/Save; OK on a message box.</summary>
-    Private Shared Sub AnswerFile(ByVal f As Form, ByVal path As String)
-        If TypeOf f Is Global.Venus.cls_Project_Frm Then Return
-        Dim box = VenusFixture.AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-        If box Is Nothing Then VenusFixture.Click(f, "OK") : Return
-        box.Text = path
-        VenusFixture.AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save").PerformClick()
-    End Sub
-
     Private Function OpenFile(ByVal path As String) As List(Of String)
-        Return V.Answering(Sub() V.Main.OpenPrj_MenuItem_lay2.PerformClick(), Sub(f) AnswerFile(f, path))
+        Return V.Answering(Sub() V.Main.OpenPrj_MenuItem_lay2.PerformClick(), Sub(f) VenusFixture.AnswerFile(f, path))
     End Function
 
     ''' <summary>The TV Wall tab, as the user picks it; another test may have left an Advance page open.</summary>
@@ -74,7 +65,7 @@ Public Class ProjectTests
                      V.Main.m_TVWall_items(5).SetCalResult(wrgb)
                      V.Main.m_TVWall_items(2).SetCalStatus(Global.Venus.Venus.ProjectStatus_t.Fail)
                  End Sub)
-            Dim seen = V.Answering(Sub() V.Main.SaveAs_MenuItem_lay2.PerformClick(), Sub(f) AnswerFile(f, file))
+            Dim seen = V.Answering(Sub() V.Main.SaveAs_MenuItem_lay2.PerformClick(), Sub(f) VenusFixture.AnswerFile(f, file))
             Assert.Equal(V.Main.RM.GetString("IDS_PopMsg_006"), seen.Last())
             Assert.True(IO.File.Exists(file))
 

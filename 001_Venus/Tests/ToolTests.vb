@@ -18,17 +18,7 @@ Public Class ToolTests
 
     ''' <summary>Runs a Tool menu item, answering a file dialog with fileName and OK to the rest.</summary>
     Private Function Tool(ByVal item As ToolStripMenuItem, Optional ByVal fileName As String = "") As List(Of String)
-        Return V.Answering(Sub() item.PerformClick(),
-                           Sub(f)
-                               If TypeOf f Is Global.Venus.WaitingScreen Then Return
-                               Dim name = VenusFixture.AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                               If name IsNot Nothing Then
-                                   name.Text = fileName
-                                   VenusFixture.Click(f, "Open")
-                               Else
-                                   VenusFixture.Click(f, "OK")
-                               End If
-                           End Sub)
+        Return V.Answering(Sub() item.PerformClick(), Sub(f) VenusFixture.AnswerFile(f, fileName))
     End Function
 
     ''' <summary>Monitor id's gains, the 3x3 matrix of the project's CT (6500 K, warm) and LUT entries 512..543.</summary>

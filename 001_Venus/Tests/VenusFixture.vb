@@ -83,6 +83,18 @@ Public Class VenusFixture
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>
+    ''' Fills in the (Mono) file dialog with path and presses Open or Save; OK to a message box. The
+    ''' waiting screen closes itself.
+    ''' </summary>
+    Public Shared Sub AnswerFile(ByVal f As Form, ByVal path As String)
+        If TypeOf f Is Global.Venus.WaitingScreen Then Return
+        Dim box = AllControls(f).OfType(Of ComboBox)().FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+        If box Is Nothing Then Click(f, "OK") : Return
+        box.Text = path
+        AllControls(f).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save").PerformClick()
+    End Sub
+
     ''' <summary>File > New project with the given values; returns the texts of the message boxes seen.</summary>
     Public Function NewProject(ByVal rows As Integer, ByVal cols As Integer, Optional ByVal ct As String = "6500", Optional ByVal gamma As String = "2.2", Optional ByVal backlight As String = "Auto", Optional ByVal gamut As Integer = 0) As List(Of String)
         Return Answering(Sub() Main.NewPrj_MenuItem_lay2.PerformClick(),
