@@ -104,6 +104,8 @@ Public Class AdvanceTests
                  Assert.Equal(Drawing.Color.Black.ToArgb(), DirectCast(m.MA_CIE1931_PictureBox.Image, Drawing.Bitmap).GetPixel(nX, nY).ToArgb())
              End Sub)
         Assert.Equal(200, V.Reg(1, Global.Venus.cls_ColorCalibration.USER_R_GAIN))
+        ' Back to unity gain, so that red does not clip in the calibrations that follow.
+        V.Answering(Sub() VenusFixture.Press(V.Main.Label_fakeButton_MA_SetDefault), AddressOf OK)
     End Sub
 
     <Fact>

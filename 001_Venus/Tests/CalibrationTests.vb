@@ -12,8 +12,8 @@ Public Class CalibrationTests
     ''' <summary>
     ''' Opens the wall, connects it and opens the meter, then selects monitor ID.
     ''' </summary>
-    Private Sub Setup(ByVal rows As Integer, ByVal cols As Integer, ByVal id As Integer, Optional ByVal gamut As Integer = 0)
-        V.NewProject(rows, cols, gamut:=gamut)
+    Private Sub Setup(ByVal rows As Integer, ByVal cols As Integer, ByVal id As Integer, Optional ByVal gamut As Integer = 0, Optional ByVal backlight As String = "Auto")
+        V.NewProject(rows, cols, backlight:=backlight, gamut:=gamut)
         V.ConnectAll()
         If Not V.Ui(Function() V.Main.i1d3.IsOpen) Then
             V.Answering(Sub() V.Main.OpenI1D3_MenuItem_lay3.PerformClick(), Sub(f) VenusFixture.Click(f, "OK"))
@@ -103,10 +103,24 @@ Public Class CalibrationTests
         Assert.Contains(V.Main.RM.GetString("IDS_Cal_Done"), seen)
         AssertCalibrated(1)
         Assert.Equal(V.Main.RM.GetString("IDS_Calibrated"), V.Ui(Function() V.Main.States_PrjStatus_v_Lab.Text))
-        For Each pattern As String In {"Log/Wall1x1_*_Log.txt", "Log/Wall1x1_*_RawData.csv", "Gamma/Wall1x1_*.txt", "Gamma/Wall1x1_*_Gamma.csv"}
+        For Each pattern As String In {"Log/Wall1x1_*_M01_Log.txt", "Log/Wall1x1_*_RawData.csv", "Gamma/Wall1x1_*.txt", "Gamma/Wall1x1_*_Gamma.csv"}
             Dim files = IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, IO.Path.GetDirectoryName(pattern)), IO.Path.GetFileName(pattern))
             Assert.Contains(files, Function(f) IO.File.GetLastWriteTime(f) >= started)
         Next
+    End Sub
+
+    <Fact>
+    Public Sub GamutOnFinishesAMonitorThatCannotAdjustItsGamut()
+        Setup(1, 1, 1, gamut:=1)
+        Dim saved As Integer = V.Main.m_SupportGamutAdj
+        V.Main.m_SupportGamutAdj = 2
+        Try
+            Dim seen = Calibrate(V.Main.Label_fakeButton_CalOne)
+            Assert.Contains(V.Main.RM.GetString("IDS_Cal_Done"), seen)
+            Assert.Equal(Global.Venus.Venus.ProjectStatus_t.CalSuccess, V.Main.m_TVWall_items(1).GetCalStatus())
+        Finally
+            V.Main.m_SupportGamutAdj = saved
+        End Try
     End Sub
 
     <Fact>
@@ -151,5 +165,50 @@ Public Class CalibrationTests
                              End Function)
         Assert.Contains("[RS232 - 100] " & RM.GetString("IDS_ErrMsg_RS232_100"), seen)
         Assert.Equal(Global.Venus.Venus.ProjectStatus_t.Fail, V.Main.m_TVWall_items(4).GetCalStatus())
+    End Sub
+
+    <Fact>
+    Public Sub WhiteThatMissesTheCTCheckFailsWithC501()
+        Setup(1, 1, 1)
+        Dim ini As String = IO.Path.Combine(Application.StartupPath, "Resource", "Venus.ini")
+        Dim saved As String = IO.File.ReadAllText(ini)
+        ' No reading is within a tolerance of 0.
+        IO.File.WriteAllText(ini, Text.RegularExpressions.Regex.Replace(saved, "(?m)^CTCheckErrorRangeX=[^\r\n]*", "CTCheckErrorRangeX=0"))
+        Try
+            Dim seen = Calibrate(V.Main.Label_fakeButton_CalOne)
+            Assert.Contains("[C501] " & V.Main.RM.GetString("IDS_ErrMsg_C_501"), seen)
+            Assert.Equal(Global.Venus.Venus.ProjectStatus_t.Fail, V.Main.m_TVWall_items(1).GetCalStatus())
+        Finally
+            IO.File.WriteAllText(ini, saved)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ManualBacklightBelowTheLowestLevelFailsWithC121()
+        ' Monitor 1 gives about 60 cd/m2 at the lowest PWM level the search may set.
+        Setup(1, 1, 1, backlight:="40")
+        Dim seen = Calibrate(V.Main.Label_fakeButton_CalOne)
+        Assert.Contains("[C121] " & V.Main.RM.GetString("IDS_ErrMsg_C_121"), seen)
+        Assert.Equal(Global.Venus.Venus.ProjectStatus_t.Fail, V.Main.m_TVWall_items(1).GetCalStatus())
+    End Sub
+
+    <Fact>
+    Public Sub WarmUpWindowOpensForAMonitorThatWarmedUpMeanwhile()
+        Setup(1, 1, 1)
+        Dim saved As Integer = V.Main.m_WarmUpTime
+        ' Monitor 1 has been on for 28 minutes or more; the question was asked at 0.
+        V.Main.m_WarmUpTime = 20
+        Dim p As Global.Venus.Progress_Frm = Nothing
+        Try
+            ' The window closes itself at its first reading, 20 s on.
+            V.Answering(Sub() V.Main.CheckWarmUpTime(0),
+                        Sub(f)
+                            p = TryCast(f, Global.Venus.Progress_Frm)
+                            If p Is Nothing Then VenusFixture.Click(f, "Yes")
+                        End Sub)
+            Assert.Equal(20, V.Ui(Function() p.PF_ProgressBar.Value))
+        Finally
+            V.Main.m_WarmUpTime = saved
+        End Try
     End Sub
 End Class

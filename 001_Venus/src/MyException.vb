@@ -229,10 +229,8 @@ Public Class MyException
 				End Select
 			Case Err_Class_t.Tool
 				Select Case Err_code
-					' Tool uses the "A" prefix here, so "[A - 299]" can come from either Tool or
-					' TestPattern.
 					Case 299
-						msg = "[A - " & Err_code & "] " & ErrMsg
+						msg = "[T - " & Err_code & "] " & ErrMsg
 				End Select
 			Case Err_Class_t.TestPattern
 				Select Case Err_code

@@ -67,9 +67,10 @@ Public Class Progress_Frm
         Warmtime = Venus.m_clsColorCalibration.clsComPortServ.GETFunction(&H21)
         Call SetCenterPattern(True)
         ' Maximum is set before Value so the first reading is bounded by the required warm-up time
-        ' rather than the designer's 60.
+        ' rather than the designer's 60. A monitor that warmed up while the question was open shows
+        ' a full bar, and the first tick closes the window.
         PF_ProgressBar.Maximum = Venus.m_WarmUpTime
-        PF_ProgressBar.Value = Warmtime
+        PF_ProgressBar.Value = Math.Min(Warmtime, Venus.m_WarmUpTime)
         PF_Time_v_Lab.Text = Warmtime
         Progress_Timer.Enabled = True
     End Sub

@@ -18,7 +18,7 @@ Public Class cls_AdjustBL
 
 #Region "Detail adjust"
     Private Function Get_PWM_Adjust_Detail(ByVal TargetLv As Single, ByVal iPWM As Integer, ByVal OP_Code As Integer, ByRef Lv As Single) As Integer
-        Dim LvDiff As Integer = 0
+        Dim LvDiff As Single = 0
         Dim IsContinue As Boolean = False
         Dim count As String = 0
         Dim tPWM As Integer
@@ -33,8 +33,6 @@ Public Class cls_AdjustBL
             Lv = Get_Lv()
             Venus.m_clsColorCalibration.SetLog("-> (Detail)Get Lux : " & Lv & ", PWM = " & iPWM)
             tPWM = iPWM
-            ' LvDiff is an Integer, so the difference is rounded before it is compared with the
-            ' integer error range.
             LvDiff = Lv - TargetLv
             If Math.Abs(LvDiff) <= m_ErrorRange Then Exit Do
             If LvDiff >= 0 Then
@@ -103,6 +101,7 @@ Public Class cls_AdjustBL
         Dim Aver_Value As Single
         Dim MesaureCnt As Integer
         Dim AutoIncrease As Integer = 0
+        Dim LvDiffRange As Single = m_LvDiffRange
 
         MesaureCnt = 10   '*** User must set 10 time in this function
         ReDim Lv_x(MesaureCnt - 1)
@@ -112,30 +111,31 @@ Public Class cls_AdjustBL
 Check:
         ' Takes up to 10 readings, 200 ms apart. It returns as soon as the mean of the last two
         ' successive differences is within m_LvDiffRange. For example, readings 100, 101, 102 give
-        ' differences 1 and 1, mean 1, so 102 is returned after three readings.
+        ' differences 1 and 1, mean 1, so 102 is returned after three readings. LvDiffRange starts
+        ' at m_LvDiffRange on every call.
         For i = 0 To MesaureCnt - 1
             Venus.m_clsColorCalibration.clsComPortServ.Wait(200)
             Venus.i1d3Measure()
             Lv_x(i) = Venus.i1d3.Lv
-            ' m_LvDiffRange is also the lowest reading accepted. Any sample below it aborts the
+            ' LvDiffRange is also the lowest reading accepted. Any sample below it aborts the
             ' whole measurement with error &H6F.
-            If Lv_x(i) < m_LvDiffRange Then
+            If Lv_x(i) < LvDiffRange Then
                 Throw New MyException(MyException.Err_Class_t.Calibration, &H6F)
             End If
             If i > 0 Then
                 Aver_Lv(i) = Math.Abs(Lv_x(i) - Lv_x(i - 1))
                 If i > 1 Then
                     Aver_Value = (Aver_Lv(i) + Aver_Lv(i - 1)) / 2     '*** Get average value to check backlight bleeding
-                    If Aver_Value <= m_LvDiffRange Then
+                    If Aver_Value <= LvDiffRange Then
                         Return Lv_x(i)
                     End If
                 End If
 
             End If
         Next
-        ' This raises the field itself, so the wider threshold stays for every later reading in
-        ' this object. It goes 1.5, then 4.5, then 7.5, and the floor checked above rises with it.
-        m_LvDiffRange = m_LvDiffRange + 3            '*** Change m_LvDiffRange value because it still can't get fine Lv value.
+        ' The wider threshold holds for the rest of this call only. It goes 1.5, then 4.5, then
+        ' 7.5, and the floor checked above rises with it.
+        LvDiffRange = LvDiffRange + 3            '*** Change m_LvDiffRange value because it still can't get fine Lv value.
         AutoIncrease = AutoIncrease + 1
         ' The pass runs three times in all before error &H78 is thrown.
         If AutoIncrease <= 2 Then GoTo Check
@@ -159,7 +159,7 @@ Check:
         Dim MinPWM_Code As Integer
         Dim isAdjust_PWMMin As Boolean = False
         Dim cnt As Integer
-        Dim LvDiff As Integer
+        Dim LvDiff As Single
         Dim AdjResult As Boolean
         Dim Current_Lv As Single
         Dim Detail_Lv As Single
@@ -195,12 +195,12 @@ Check:
 
                 If LvDiff >= 0 Then
                     ' A step of 5 has to stay above the configured limit. Reaching the limit skips
-                    ' the detail stage with AdjResult already True.
+                    ' the detail stage; the result is whether that last reading is within range.
                     If iPWM > Venus.m_clsColorCalibration.m_BLAdj_PWM_Min + 5 Then
                         iPWM = iPWM - 5
                     Else
                         Venus.m_clsColorCalibration.SetLog("Waring : The PWM already set minimum value, but it still can't meet target lux ")
-                        AdjResult = True
+                        AdjResult = Math.Abs(LvDiff) <= ErrorRange
                         GoTo EndOf_Algorithm
                     End If
                 Else
@@ -208,7 +208,7 @@ Check:
                         iPWM = iPWM + 5
                     Else
                         Venus.m_clsColorCalibration.SetLog("Waring : The PWM already set maximum value, but it still can't meet target lux ")
-                        AdjResult = True
+                        AdjResult = Math.Abs(LvDiff) <= ErrorRange
                         GoTo EndOf_Algorithm
                     End If
                 End If
@@ -237,7 +237,7 @@ CheckMin:
                         iPWM = iPWM - 5
                     Else
                         Venus.m_clsColorCalibration.SetLog("Waring : The PWM already set minimum value, but it still can't meet target lux ")
-                        AdjResult = True
+                        AdjResult = Math.Abs(LvDiff) <= ErrorRange
                         GoTo EndOf_Algorithm
                     End If
                 Else
@@ -245,7 +245,7 @@ CheckMin:
                         iPWM = iPWM + 5
                     Else
                         Venus.m_clsColorCalibration.SetLog("Waring : The PWM already set maximum value, but it still can't meet target lux ")
-                        AdjResult = True
+                        AdjResult = Math.Abs(LvDiff) <= ErrorRange
                         GoTo EndOf_Algorithm
                     End If
                 End If
@@ -265,7 +265,7 @@ CheckMin:
                 End If
 
                 '*** 2. check backlight luminance had deviation range [normal]
-                If (TPWM < Venus.m_clsColorCalibration.m_BLAdj_PWM_Min Or TPWM > Venus.m_clsColorCalibration.m_BLAdj_PWM_Min) AndAlso (Detail_Lv > TargetLV And cnt > 1) Then
+                If (TPWM < Venus.m_clsColorCalibration.m_BLAdj_PWM_Min Or TPWM > Venus.m_clsColorCalibration.m_BLAdj_PWM_Max) AndAlso (Detail_Lv > TargetLV And cnt > 1) Then
                     Exit For
                 End If
                 If Math.Abs(TargetLV - Detail_Lv) <= ErrorRange Then

@@ -294,6 +294,7 @@ Public Class cls_ColorCalibration
 
     Private m_xyLvGT(4) As Single
     Private m_bThreadResult As Boolean = False
+    Private m_bThreadDone As Boolean = False
 
 
     Private m_nProduceCounter As Integer
@@ -587,13 +588,13 @@ Public Class cls_ColorCalibration
             ' stored unchecked. A rejected sample is not counted, so the retry overwrites the same
             ' index.
             If m_nMeasureCnt > 3 Then
-                If CalDataList(m_nCalCnt - 1).RawData(ColorType.White, m_nMeasureCnt).Lv <= 0 Then
+                If CalDataList(m_nCalCnt - 1).RawData(nCurrentColor, m_nMeasureCnt).Lv <= 0 Then
                     SetLog("(Measurement)LV <= 0")
                     Return False
                 End If
 
                 ' Check delta LV
-                dDeltaRaw = CalDataList(m_nCalCnt - 1).RawData(ColorType.White, m_nMeasureCnt).Lv - CalDataList(m_nCalCnt - 1).RawData(ColorType.White, m_nMeasureCnt - 1).Lv
+                dDeltaRaw = CalDataList(m_nCalCnt - 1).RawData(nCurrentColor, m_nMeasureCnt).Lv - CalDataList(m_nCalCnt - 1).RawData(nCurrentColor, m_nMeasureCnt - 1).Lv
                 If dDeltaRaw < 0 Then
                     SetLog("(Delta LV = " & dDeltaRaw & ") is Fail")
                     Return False
@@ -852,10 +853,11 @@ Public Class cls_ColorCalibration
 
     ''' <summary>
     ''' Runs on a pool thread. Its result reaches Cal_ProduceLUT only through m_bThreadResult and
-    ''' clsGammaGen.
+    ''' clsGammaGen, once m_bThreadDone is set.
     ''' </summary>
     Private Sub ThreadGenerateGamma()
         m_bThreadResult = clsGammaGen.GenGamma(m_Raw, m_nRefLevel, m_nMeasureCnt, m_xyLvGT, m_bOption, m_GaFormat, m_Slot)
+        m_bThreadDone = True
     End Sub
 
     Private Sub Cal_ProduceLUT(ByRef eNextState As CalStateType)
@@ -895,13 +897,14 @@ Public Class cls_ColorCalibration
             cls_ColorCalibration_frm.Cal_Timer.Enabled = True
             cls_ColorCalibration_frm.m_nProduceCounter = 0
 
+            m_bThreadDone = False
             Dim dData As Object = New WaitCallback(AddressOf ThreadGenerateGamma)
             ThreadPool.QueueUserWorkItem(dData)
 
-            ' The wait ends only when the form's m_nProduceCounter, reset above, reaches exactly
-            ' 20; it does not watch the worker. DoEvents keeps the message loop, and with it the
-            ' form's timer, running while this thread polls every 50 ms.
-            While cls_ColorCalibration_frm.m_nProduceCounter <> 20
+            ' The wait ends when the form's m_nProduceCounter, reset above, reaches exactly 20
+            ' and the worker is done. DoEvents keeps the message loop, and with it the form's
+            ' timer, running while this thread polls every 50 ms.
+            While cls_ColorCalibration_frm.m_nProduceCounter <> 20 Or Not m_bThreadDone
 
                 Application.DoEvents()
                 Thread.Sleep(50)
@@ -1007,6 +1010,9 @@ Public Class cls_ColorCalibration
                 ' m_Gamma_Table_Num_Max on entry.
                 SetGammaRange(m_CTCheckAdjustPoint(I))
                 bResult = AdjGamma(m_CT.x, m_CT.y, m_CTCheckErrorRangeX, m_CTCheckErrorRangeY, m_CTCheck(I), CT_AdjustDelta(m_eCTIdx, I), m_CTCheckAdjustTime / 2)
+                If bResult = False Then
+                    Throw New MyException(MyException.Err_Class_t.Calibration, 501)
+                End If
 
             Next
 
@@ -1127,8 +1133,8 @@ Public Class cls_ColorCalibration
             cls_ColorCalibration_frm.SetStatusLabel("")
 
             SetLog("===== Calibration setting =====")
-            SetLog("ID = " & Format("00", CalDataList(m_nCalCnt - 1).ID))
-            SetLog("SN = " & Format("00000", CalDataList(m_nCalCnt - 1).SN))
+            SetLog("ID = " & Format(CalDataList(m_nCalCnt - 1).ID, "00"))
+            SetLog("SN = " & Format(CalDataList(m_nCalCnt - 1).SN, "00000"))
             SetLog("Target CIE xy = " & m_CT.x.ToString & " , " & m_CT.y.ToString)
             SetLog("Target brightness = " & Venus.m_sTargetBL)
             SetLog("Warm up time = " & nStableTime.ToString)
@@ -1507,7 +1513,7 @@ Public Class cls_ColorCalibration
         If m_bIsCalAll Then
             strFinalPath = "\Log\" & Venus.m_cProjectName & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & "_CalibrateAll_Log.txt"
         Else
-            strFinalPath = "\Log\" & Venus.m_cProjectName & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & "_M" & Format("{0:#00}", Venus.GetCurrentMonitorID) & "_Log.txt"
+            strFinalPath = "\Log\" & Venus.m_cProjectName & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & "_M" & Format(Venus.GetCurrentMonitorID, "00") & "_Log.txt"
         End If
         ' Names are stamped to the second and WriteAllText replaces the file. Two saves in the
         ' same second leave only the later log, as when a cancel saves in CheckCalCancel and again
@@ -1819,13 +1825,15 @@ Public Class cls_ColorCalibration
                     End While
 
                 Catch ex As Exception
-
+                    Throw
+                Finally
+                    .Close()
                 End Try
             End With
 
             ' Each CSV row is one colour (R, G, B in rows 0..2) and each column a level, so every
-            ' row needs 1024 fields. Level 0 is forced to 0 whatever the file holds. Parse errors
-            ' are swallowed, leaving arrResult with the rows read so far.
+            ' row needs 1024 fields. Level 0 is forced to 0 whatever the file holds. A parse error
+            ' reaches the caller before the table is touched.
             For ColorIdx As Integer = 0 To 2
                 For LevelIdx As Integer = 0 To 1023
 
@@ -2720,6 +2728,10 @@ TempReturn:
             ' again.
             eNextState = CalStateType.AdjustBL
 
+        Else
+            ' A panel without gamut adjustment keeps its gamut; AdjustBL finishes the monitor.
+            CalibrationResult = True
+            eNextState = CalStateType.AdjustBL
         End If
 
     End Sub

@@ -320,7 +320,7 @@ Partial Public Class cls_CustomerPort
             For j = 0 To bIn.Length - 1
                 ' If no start byte is found, the index ends on the last byte.
                 InBuf_index = j
-                If (bIn(j) = 252 Or bIn(j) = 70 Or bIn(j) = 60 Or bIn(j) = 205 Or bIn(j) = 55) Then
+                If (bIn(j) = 252 Or bIn(j) = 70 Or bIn(j) = 60 Or bIn(j) = 80 Or bIn(j) = 55) Then
                     Exit For
                 End If
             Next

@@ -158,6 +158,7 @@ Repeat:
             GETFunction = ReturnInt(0)
         ElseIf (ComStatus = "ERR") Then
             m_ErrMsg = "GET Command [ERR] Type: " + CStr(GetOPType)
+            GETFunction = -1
         Else
             If (ReturnCount < 10) Then
                 ReturnCount = ReturnCount + 1
@@ -277,7 +278,7 @@ Repeat:
 
     ''' <summary>
     ''' Sends one packet, skipping slot 0, then reads the reply. The port is opened on demand and
-    ''' closed after each exchange, but not on the send-error path.
+    ''' closed after each exchange, the send-error path included.
     ''' </summary>
     Private Sub SendCommand(ByRef ReturnStatus As String, ByRef ReturnData() As Short, ByRef PCoutData() As Byte, ByRef ReturnNumber As Short)
         Dim cTemp(0) As Byte
@@ -297,6 +298,7 @@ Repeat:
         Catch ex As Exception
             ' A send failure shows a message box and reports ERR, which the callers do not retry.
             MsgBox("Error: " + ex.Message)
+            mMSCom.Close()
             ReturnStatus = "ERR"
             Exit Sub
         End Try
@@ -313,8 +315,9 @@ Repeat:
     End Sub
 
     ''' <summary>
-    ''' Decides the status from the first reply byte: 1D is a read ACK, 06 a write ACK, 1C "Error",
-    ''' 15 NAK and 1E an ACK with data. Anything else is NAK.
+    ''' Decides the status from the first reply byte: 1D is a read ACK (NAK while its value byte 17
+    ''' has not arrived), 06 a write ACK, 1C "Error", 15 NAK and 1E an ACK with data. Anything else
+    ''' is NAK.
     ''' </summary>
     Private Sub WaitForReply(ByRef Status As String, ByRef Data() As Short, ByRef ReturnNumber As Short)
         Dim cTempArray() As Byte
@@ -325,21 +328,22 @@ Repeat:
         ie = 0
         cTempArray = New Byte() {0} 'This is to force the byte into a cTempArray() with 1 item
         ic = mMSCom.BytesToRead
-        ' Sized to the bytes waiting at this point. With nothing waiting, this is an empty array.
-        ReDim cTempArray(ic - 1) 'Dimension the array to the number of bytes expected back from the port
 
         'loop here
         While (ic < ReturnNumber) And (ie <= WaitTimes)
             System.Windows.Forms.Application.DoEvents()
             ie += 1 'increment the loop counter to avoid an infinite loop
+            ic = mMSCom.BytesToRead
         End While
+        ' Sized to the bytes waiting at this point. With nothing waiting, this is an empty array.
+        ReDim cTempArray(ic - 1) 'Dimension the array to the number of bytes expected back from the port
         If ic >= ReturnNumber Then
             'get the bytes
             mMSCom.Read(cTempArray, 0, cTempArray.Length)
             ' Hex gives no leading zero, so &H06 compares as "6".
             TempVal = Hex(Int(cTempArray(0)))
             'process returned data
-            If TempVal = "1D" Then 'Read process ACK
+            If TempVal = "1D" And ic > 17 Then 'Read process ACK
                 Data(0) = Int(cTempArray(17))
                 Status = "ACK"
             ElseIf TempVal = "6" Then 'Write process ACK

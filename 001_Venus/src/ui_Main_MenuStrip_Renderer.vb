@@ -37,6 +37,7 @@ Public Class ui_Main_MenuStrip_Renderer
                     If item.Checked Then
                         Dim bmp As Image = My.Resources.menu_bar_subitem_focus_checked_bg
                         e.Graphics.DrawImage(bmp, Point.Empty)
+                        bmp.Dispose()
 
                     End If
                 Else
@@ -52,12 +53,15 @@ Public Class ui_Main_MenuStrip_Renderer
                         ' The image is drawn at the origin without being sized to the item, so it
                         ' must already cover the item's width and height.
                         e.Graphics.DrawImage(bmp, Point.Empty)
+                        bmp.Dispose()
                     Else
                         Dim bmp As Image
                         bmp = My.Resources.menu_bar_subitem_bg
                         e.Graphics.DrawImage(bmp, Point.Empty)
+                        bmp.Dispose()
                     End If
                 End If
+                penborder.Dispose()
             Else
                 Dim bounds = New Point((Point.Empty.X + 1), Point.Empty.Y)
                 Dim sizemain As Size = New Size((e.Item.Width - 2), e.Item.Size.Height)
@@ -73,6 +77,7 @@ Public Class ui_Main_MenuStrip_Renderer
                     ' Only the side edges are drawn, with no top or bottom line.
                     e.Graphics.DrawLine(BorderRect, 0, 0, 0, e.Item.Height)
                     e.Graphics.DrawLine(BorderRect, e.Item.Width - 1, 0, e.Item.Width - 1, e.Item.Height)
+                    BorderRect.Dispose()
                 ElseIf (e.Item.Selected And e.Item.Enabled) Then
                     Dim BorderRect As Pen = New Pen(Color.FromArgb(190, 190, 190), 1)
                     Dim selectedcolor As Color = Color.FromArgb(69, 69, 69)
@@ -80,6 +85,7 @@ Public Class ui_Main_MenuStrip_Renderer
                         e.Graphics.FillRectangle(pressedbrush, rectangle)
                     End Using
                     e.Graphics.DrawRectangle(BorderRect, New Rectangle(0, 0, e.Item.Width - 1, e.Item.Height - 1))
+                    BorderRect.Dispose()
                 End If
             End If
 
@@ -92,15 +98,15 @@ Public Class ui_Main_MenuStrip_Renderer
         Try
             If e.Item.IsOnDropDown Then
                 If e.Item.Enabled Then
-                    ' IIf evaluates both arguments, so the larger font is created even when the
-                    ' item is not selected.
-                    Dim text As Font = IIf(e.Item.Selected, New Font(e.Item.Font.FontFamily, e.Item.Font.SizeInPoints + 2, FontStyle.Regular, GraphicsUnit.Point), e.Item.Font)
+                    ' A selected item gets its own larger font, released after drawing.
+                    Dim text As Font = If(e.Item.Selected, New Font(e.Item.Font.FontFamily, e.Item.Font.SizeInPoints + 2, FontStyle.Regular, GraphicsUnit.Point), e.Item.Font)
                     Dim fc As Color = IIf(e.Item.Selected, Color.FromArgb(51, 51, 51), Color.FromArgb(51, 51, 51))
                     Using b As New SolidBrush(fc)
                         ' Text starts at x=38 to clear the image margin; separator lines start at
                         ' 34.
                         e.Graphics.DrawString(e.Item.Text, text, b, 38, 0)
                     End Using
+                    If e.Item.Selected Then text.Dispose()
                 Else
                     Dim fc As Color = Color.FromArgb(172, 168, 153)
                     Using b As New SolidBrush(fc)
@@ -128,6 +134,7 @@ Public Class ui_Main_MenuStrip_Renderer
             Dim bmp As Image = My.Resources.menu_bar_subitem_bg
             ' The separator repaints the plain item background, shifted 2 px left.
             e.Graphics.DrawImage(bmp, New Point(-2, 0))
+            bmp.Dispose()
             e.Graphics.DrawLine(Pens.Black, 34, 4, e.Item.Size.Width - 2, 4)
         Catch ex As Exception
         End Try
@@ -147,6 +154,8 @@ Public Class ui_Main_MenuStrip_Renderer
                     e.Graphics.DrawLine(BorderColor, e.AffectedBounds.X, e.AffectedBounds.Height - 1, e.AffectedBounds.Width, e.AffectedBounds.Height - 1)
                     e.Graphics.DrawLine(BorderColor, e.AffectedBounds.Width - 1, e.AffectedBounds.Y, e.AffectedBounds.Width - 1, e.AffectedBounds.Height)
                 End Using
+                BorderColor.Dispose()
+                barBorderColor.Dispose()
             Catch ex As Exception
             End Try
         End If
