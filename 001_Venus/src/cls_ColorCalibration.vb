@@ -1824,8 +1824,6 @@ Public Class cls_ColorCalibration
                         arrResult.Add(.ReadFields)
                     End While
 
-                Catch ex As Exception
-                    Throw
                 Finally
                     .Close()
                 End Try

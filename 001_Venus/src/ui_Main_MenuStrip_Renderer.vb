@@ -145,17 +145,13 @@ Public Class ui_Main_MenuStrip_Renderer
         If e.ToolStrip.IsDropDown Then
             Try
                 Dim ActualBorderColor As Color = Color.FromArgb(128, 128, 128)
-                Dim BorderColor As Pen = New Pen(ActualBorderColor, 1)
-                Dim barBorderColor As Pen = New Pen(Color.FromArgb(252, 252, 252), 1)
-                Using KeylineBrush As New SolidBrush(ActualBorderColor)
+                Using KeylineBrush As New SolidBrush(ActualBorderColor), BorderColor As New Pen(ActualBorderColor, 1), barBorderColor As New Pen(Color.FromArgb(252, 252, 252), 1)
                     ' The lighter line sits one pixel inside the left edge and starts 2 px lower.
                     e.Graphics.DrawLine(barBorderColor, e.AffectedBounds.X + 1, e.AffectedBounds.Y + 2, e.AffectedBounds.X + 1, e.AffectedBounds.Height)
                     e.Graphics.DrawLine(BorderColor, e.AffectedBounds.X, e.AffectedBounds.Y, e.AffectedBounds.X, e.AffectedBounds.Height)
                     e.Graphics.DrawLine(BorderColor, e.AffectedBounds.X, e.AffectedBounds.Height - 1, e.AffectedBounds.Width, e.AffectedBounds.Height - 1)
                     e.Graphics.DrawLine(BorderColor, e.AffectedBounds.Width - 1, e.AffectedBounds.Y, e.AffectedBounds.Width - 1, e.AffectedBounds.Height)
                 End Using
-                BorderColor.Dispose()
-                barBorderColor.Dispose()
             Catch ex As Exception
             End Try
         End If
