@@ -4,9 +4,9 @@
 set -e
 top=$(cd "$(dirname "$0")/.." && pwd)
 dotnet build -nologo -v q "$top/stubs/PanelSim/PanelSim.vbproj" >/dev/null
-dotnet build -nologo -v q "$top/001_Venus/src/Venus.vbproj" >/dev/null
+dotnet build -nologo -v q "$top/Venus/src/Venus.vbproj" >/dev/null
 source "$top/stubs/wall.sh"
-out="$top/001_Venus/src/bin/Debug/net48"
+out="$top/Venus/src/bin/Debug/net48"
 cd "$out"
 
 export MONO_IOMAP=all

@@ -1,4 +1,4 @@
-# Stand-in wall for Venus (sourced by stubs/start.sh and 001_Venus/Tests/run.sh): a pty pair in place of
+# Stand-in wall for Venus (sourced by stubs/start.sh and Venus/Tests/run.sh): a pty pair in place of
 # the RS-232 line (Venus on /tmp/ttyVenusA) and stubs/PanelSim answering on /tmp/ttyVenusB for the
 # monitors given in PANELSIM_MONITORS. Stops both when the sourcing shell exits.
 top=$(cd "$(dirname "${BASH_SOURCE[0]}")/.." && pwd)

@@ -2,11 +2,11 @@
 # Builds everything and runs the tests under Xvfb with the stand-in wall running.
 set -e
 top=$(cd "$(dirname "$0")/../.." && pwd)
-dotnet build -nologo -v q "$top/002_std/src/std.csproj"
+dotnet build -nologo -v q "$top/std/src/std.csproj"
 dotnet build -nologo -v q "$top/stubs/PanelSim/PanelSim.vbproj"
-dotnet build -nologo -v q "$top/001_Venus/Tests/Tests.vbproj"
+dotnet build -nologo -v q "$top/Venus/Tests/Tests.vbproj"
 source "$top/stubs/wall.sh"
-out="$top/001_Venus/Tests/bin/Debug/net48"
+out="$top/Venus/Tests/bin/Debug/net48"
 cd "$out"
 set +e
 MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" env LD_PRELOAD="$out/libptyshim.so" \
