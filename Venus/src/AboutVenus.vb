@@ -28,11 +28,11 @@ Public Class AboutVenus
     End Sub
 
     Private Sub Label_fakeButton_AB_OK_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_AB_OK.MouseDown
-        Call ChageFakeButtonBG_Gray(sender, 1)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Press)
     End Sub
 
     Private Sub Label_fakeButton_AB_OK_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_AB_OK.MouseUp
-        Call ChageFakeButtonBG_Gray(sender, 0)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Normal)
     End Sub
 
 End Class

@@ -82,11 +82,11 @@ Public Class CalibratedSelection_Frm
     End Sub
 
     Private Sub Label_fakeButton_CS_Set_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CS_Set.MouseDown
-        Call ChageFakeButtonBG_Gray(sender, 1)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Press)
     End Sub
 
     Private Sub Label_fakeButton_CS_Set_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CS_Set.MouseUp
-        Call ChageFakeButtonBG_Gray(sender, 0)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Normal)
     End Sub
 
     Private Sub Label_fakeButton_CS_Exit_Click(sender As System.Object, e As System.EventArgs) Handles Label_fakeButton_CS_Exit.Click
@@ -95,11 +95,11 @@ Public Class CalibratedSelection_Frm
 
 
     Private Sub Label_fakeButton_CS_Exit_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CS_Exit.MouseDown
-        Call ChageFakeButtonBG_Gray(sender, 1)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Press)
     End Sub
 
     Private Sub Label_fakeButton_CS_Exit_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CS_Exit.MouseUp
-        Call ChageFakeButtonBG_Gray(sender, 0)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Normal)
     End Sub
 
     Sub New()

@@ -48,11 +48,11 @@ Public Class CenterPattern_Frm
     End Sub
 
     Private Sub Label_fakeButton_CP_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CP_Set.MouseDown, Label_fakeButton_CP_Exit.MouseDown
-        Call ChageFakeButtonBG_Gray(sender, 1)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Press)
     End Sub
 
     Private Sub Label_fakeButton_CP_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CP_Set.MouseUp, Label_fakeButton_CP_Exit.MouseUp
-        Call ChageFakeButtonBG_Gray(sender, 0)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Normal)
     End Sub
 
 End Class

@@ -53,11 +53,11 @@ Public Class Connection_Frm
     End Sub
 
     Private Sub Label_fakeButton_CN_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CN_Connect.MouseDown, Label_fakeButton_CN_Cancel.MouseDown
-        Call ChageFakeButtonBG_Gray(sender, 1)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Press)
     End Sub
 
     Private Sub Label_fakeButton_CN_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CN_Connect.MouseUp, Label_fakeButton_CN_Cancel.MouseUp
-        Call ChageFakeButtonBG_Gray(sender, 0)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Normal)
     End Sub
 
     Sub New(ByVal bIsConnectAll As Boolean)

@@ -209,11 +209,11 @@ Public Class cls_ColorCalibration_frm
     End Sub
 
     Private Sub Label_fakeButton_CF_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CF_Run.MouseDown, Label_fakeButton_CF_Cancel.MouseDown
-        Call ChageFakeButtonBG_Gray(sender, 1)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Press)
     End Sub
 
     Private Sub Label_fakeButton_CF_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_CF_Run.MouseUp, Label_fakeButton_CF_Cancel.MouseUp
-        Call ChageFakeButtonBG_Gray(sender, 0)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Normal)
     End Sub
 
     Sub New()

@@ -149,11 +149,11 @@ Public Class cls_Project_Frm
     End Sub
 
     Private Sub Label_fakeButton_PJ_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_PJ_OK.MouseDown, Label_fakeButton_PJ_Cancel.MouseDown
-        Call ChageFakeButtonBG_Gray(sender, 1)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Press)
     End Sub
 
     Private Sub Label_fakeButton_PJ_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label_fakeButton_PJ_OK.MouseUp, Label_fakeButton_PJ_Cancel.MouseUp
-        Call ChageFakeButtonBG_Gray(sender, 0)
+        Call ChageFakeButtonBG_Gray(sender, State_t.Normal)
     End Sub
 
 End Class
