@@ -38,7 +38,7 @@ Public Class Progress_Frm
     End Sub
 
     Private Sub Progress_Timer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Progress_Timer.Tick
-        Warmtime = Venus.m_clsColorCalibration.clsComPortServ.GETFunction(&H21)
+        Warmtime = Venus.m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_POWER_ON_TIME)
         ' On this branch Warmtime is below m_WarmUpTime, which is also the bar's Maximum, so the
         ' assignment below stays in range.
         If Warmtime < Venus.m_WarmUpTime Then
@@ -56,7 +56,7 @@ Public Class Progress_Frm
     Private Sub SetCenterPattern(ByVal Enable As Boolean)
         Dim temp As Short
         If Enable = True Then temp = &H3 Else temp = &H0
-        Venus.m_clsColorCalibration.clsComPortServ.SETFunction(temp, &H20)
+        Venus.m_clsColorCalibration.clsComPortServ.SETFunction(temp, cls_ColorCalibration.USER_CENTER_PATTERN)
     End Sub
     Private Sub Progress_Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Manual lets the Location below override the designer's CenterParent.
@@ -64,7 +64,7 @@ Public Class Progress_Frm
         Me.Location = New Point(Venus.Location.X + 300, Venus.Location.Y + 300)
         UI_UpdateString()
         ' Read once here because the timer's first tick comes only after its 20-second interval.
-        Warmtime = Venus.m_clsColorCalibration.clsComPortServ.GETFunction(&H21)
+        Warmtime = Venus.m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_POWER_ON_TIME)
         Call SetCenterPattern(True)
         ' Maximum is set before Value so the first reading is bounded by the required warm-up time
         ' rather than the designer's 60. A monitor that warmed up while the question was open shows
