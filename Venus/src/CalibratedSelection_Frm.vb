@@ -72,7 +72,7 @@ Public Class CalibratedSelection_Frm
 
         ' Items read "ID : 007", so splitting on ":" leaves " 007" at index 1, and CInt turns that
         ' into 7.
-        Dim ad() As String = CS_SelFirstCal_ListBox.SelectedItem.Split(CType(":", String))
+        Dim ad() As String = CS_SelFirstCal_ListBox.SelectedItem.Split(":")
 
         Venus.SetMonitorID(CInt(ad(1)))
         Me.Close()

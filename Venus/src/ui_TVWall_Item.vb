@@ -67,7 +67,7 @@ Public Class ui_TVWall_Item
     ''' focus gain.
     ''' </summary>
     Public Sub SetCalStatus(ByVal status As ProjectStatus_t)
-        m_CalStatus = CType(status, ProjectStatus_t)
+        m_CalStatus = status
         SetCalStatusString()
         BG_ImageChanged(status, False)
 
@@ -80,8 +80,7 @@ Public Class ui_TVWall_Item
     ''' </summary>
     Public Sub SetCalStatusString()
         Dim strCalStatus As String
-        Dim iCalStatus As ProjectStatus_t = CType(m_CalStatus, ProjectStatus_t)
-        Select Case iCalStatus
+        Select Case m_CalStatus
             Case ProjectStatus_t.NotCal
                 strCalStatus = My.Forms.Venus.RM.GetString("IDS_Not_Calibration")
             Case ProjectStatus_t.CalSuccess

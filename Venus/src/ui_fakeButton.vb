@@ -53,7 +53,7 @@ Public Class ui_fakeButton
 
             Case State_t.Press
                 labelObj.Image = My.Resources.button_purple_bg_press
-                labelObj.ForeColor = Color.FromArgb(CInt(&HC0S), CInt(&HC0S), CInt(&HC0S))
+                labelObj.ForeColor = Color.FromArgb(192, 192, 192)
 
             Case State_t.Hover
                 labelObj.Image = My.Resources.button_purple_bg_normal
