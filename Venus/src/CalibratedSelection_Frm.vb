@@ -21,22 +21,22 @@ Public Class CalibratedSelection_Frm
 
         '-- Set string
         Dim xfont As New Font(fontsn, fs, FontStyle.Regular, GraphicsUnit.Point)
-        Dim ar() As Label = {Me.CS_SelFirstCal_Lab, _
+        Dim labs() As Label = {Me.CS_SelFirstCal_Lab, _
                              Me.Label_fakeButton_CS_Set, _
                              Me.Label_fakeButton_CS_Exit _
                              }
-        ' Each key here pairs by index with the label in ar, so both arrays must keep the same
+        ' Each key here pairs by index with the label in labs, so both arrays must keep the same
         ' order and length.
-        Dim str() As String = {"IDS_FirstCal", _
+        Dim ids() As String = {"IDS_FirstCal", _
                                "IDS_Set", _
                                "IDS_Exit" _
                                }
         Dim lab As Label = Nothing
         i = 0
-        For i = 0 To ar.Length - 1
-            lab = ar(i)
+        For i = 0 To labs.Length - 1
+            lab = labs(i)
             lab.Font = xfont
-            lab.Text = VENUS.RM.GetString(str(i))
+            lab.Text = VENUS.RM.GetString(ids(i))
         Next i
 
 
@@ -72,9 +72,9 @@ Public Class CalibratedSelection_Frm
 
         ' Items read "ID : 007", so splitting on ":" leaves " 007" at index 1, and CInt turns that
         ' into 7.
-        Dim ad() As String = CS_SelFirstCal_ListBox.SelectedItem.Split(":")
+        Dim parts() As String = CS_SelFirstCal_ListBox.SelectedItem.Split(":")
 
-        Venus.SetMonitorID(CInt(ad(1)))
+        Venus.SetMonitorID(CInt(parts(1)))
         Me.Close()
         ' The monitor ID must be set before this call, and ShowDialog blocks until the calibration
         ' window closes.

@@ -7,14 +7,14 @@ Public Class CenterPattern_Frm
     Private Sub UI_UpdateString()
         Dim i As Integer = 0
         Dim xfont As New Font(Venus.RM.GetString("IDS_FontFamily"), 11.25!, FontStyle.Regular, GraphicsUnit.Point)
-        ' Each key pairs by index with the control in ar.
-        Dim ar() As Control = {Me.CP_Pattern_Lab, Me.CP_Monitor_Lab, Me.CP_Single_RadioButton, Me.CP_All_RadioButton, _
+        ' Each key pairs by index with the control in ctrls.
+        Dim ctrls() As Control = {Me.CP_Pattern_Lab, Me.CP_Monitor_Lab, Me.CP_Single_RadioButton, Me.CP_All_RadioButton, _
                                Me.Label_fakeButton_CP_Set, Me.Label_fakeButton_CP_Exit}
-        Dim str() As String = {"IDS_Center_pattern", "IDS_Monitor", "IDS_Single", "IDS_All", _
+        Dim ids() As String = {"IDS_Center_pattern", "IDS_Monitor", "IDS_Single", "IDS_All", _
                                "IDS_Set", "IDS_Exit"}
-        For i = 0 To ar.Length - 1
-            ar(i).Font = xfont
-            ar(i).Text = Venus.RM.GetString(str(i))
+        For i = 0 To ctrls.Length - 1
+            ctrls(i).Font = xfont
+            ctrls(i).Text = Venus.RM.GetString(ids(i))
         Next i
         CP_Pattern_ComboBox.Font = xfont
 

@@ -9,14 +9,14 @@ Public Class Connection_Frm
     Private Sub UI_UpdateString()
         Dim i As Integer = 0
         Dim xfont As New Font(Venus.RM.GetString("IDS_FontFamily"), 11.25!, FontStyle.Regular, GraphicsUnit.Point)
-        ' Each key pairs by index with the control in ar.
-        Dim ar() As Control = {Me.CN_ComPort_Lab, Me.CN_Method_Lab, Me.CN_All_RadioButton, Me.CN_Single_RadioButton, _
+        ' Each key pairs by index with the control in ctrls.
+        Dim ctrls() As Control = {Me.CN_ComPort_Lab, Me.CN_Method_Lab, Me.CN_All_RadioButton, Me.CN_Single_RadioButton, _
                                Me.Label_fakeButton_CN_Connect, Me.Label_fakeButton_CN_Cancel}
-        Dim str() As String = {"IDS_ComPort", "IDS_Connect_Method", "IDS_All", "IDS_Single", _
+        Dim ids() As String = {"IDS_ComPort", "IDS_Connect_Method", "IDS_All", "IDS_Single", _
                                "IDS_Connect", "IDS_Cancel"}
-        For i = 0 To ar.Length - 1
-            ar(i).Font = xfont
-            ar(i).Text = Venus.RM.GetString(str(i))
+        For i = 0 To ctrls.Length - 1
+            ctrls(i).Font = xfont
+            ctrls(i).Text = Venus.RM.GetString(ids(i))
         Next i
         CN_ComPort_ComboBox.Font = xfont
 

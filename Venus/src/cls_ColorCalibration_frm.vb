@@ -39,18 +39,18 @@ Public Class cls_ColorCalibration_frm
         Dim fontsn As String = Venus.RM.GetString("IDS_FontFamily")
         Dim xfont As New Font(fontsn, 11.25!, FontStyle.Regular, GraphicsUnit.Point)
         Dim sfont As New Font(fontsn, 9.0!, FontStyle.Regular, GraphicsUnit.Point)
-        ' Each key pairs by index with the label in ar.
-        Dim ar() As Label = {Me.CF_MonitorID_Lab, Me.CF_CalStatus_Lab, Me.CF_RawData_Lab, _
+        ' Each key pairs by index with the label in labs.
+        Dim labs() As Label = {Me.CF_MonitorID_Lab, Me.CF_CalStatus_Lab, Me.CF_RawData_Lab, _
                              Me.CF_Initial_Lab, Me.CF_Prepare_Lab, Me.CF_Measure_Lab, Me.CF_ProduceLUT_Lab, Me.CF_WriteLUT_Lab, _
                              Me.CF_AdjustBL_Lab, Me.CF_AdjustLUT_Lab, Me.CF_AdjustGamut_Lab, Me.CF_Finish_Lab, _
                              Me.Label_fakeButton_CF_Run, Me.Label_fakeButton_CF_Cancel}
-        Dim str() As String = {"IDS_Monitor_ID_C", "IDS_Calibration_Status", "IDS_Raw_data", _
+        Dim ids() As String = {"IDS_Monitor_ID_C", "IDS_Calibration_Status", "IDS_Raw_data", _
                                "IDS_Initial", "IDS_Track", "IDS_Measure", "IDS_Produce", "IDS_Write", _
                                "IDS_Adjust", "IDS_Fine_M_tune", "IDS_GamutCalibration", "IDS_Result", _
                                "IDS_Run", "IDS_Cancel"}
-        For i = 0 To ar.Length - 1
-            ar(i).Font = xfont
-            ar(i).Text = Venus.RM.GetString(str(i))
+        For i = 0 To labs.Length - 1
+            labs(i).Font = xfont
+            labs(i).Text = Venus.RM.GetString(ids(i))
         Next i
         CF_MonitorID_v_Lab.Font = xfont
         CF_Status_Lab.Font = xfont
@@ -82,12 +82,12 @@ Public Class cls_ColorCalibration_frm
     ''' </summary>
     Public Sub SetGridView(ByVal nLevel As Integer, ByVal nRow As Integer, ByVal DrawColor As Color)
         With Venus.i1d3
-            Dim ar() As Object = {nLevel, Format(.sx, "0.0000"), Format(.sy, "0.0000"), Format(.Lv, "0.000"), _
+            Dim values() As Object = {nLevel, Format(.sx, "0.0000"), Format(.sy, "0.0000"), Format(.Lv, "0.000"), _
                                   Format(.X, "0.000"), Format(.Y, "0.000"), Format(.Z, "0.000")}
             While CF_RawData_DataGridView.Rows.Count <= nRow
                 CF_RawData_DataGridView.Rows.Add()
             End While
-            CF_RawData_DataGridView.Rows(nRow).SetValues(ar)
+            CF_RawData_DataGridView.Rows(nRow).SetValues(values)
             CF_RawData_DataGridView.Rows(nRow).DefaultCellStyle.BackColor = DrawColor
         End With
         If Me.Visible Then

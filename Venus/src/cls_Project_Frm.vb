@@ -67,16 +67,16 @@ Public Class cls_Project_Frm
     Private Sub UI_UpdateString()
         Dim i As Integer = 0
         Dim xfont As New Font(Venus.RM.GetString("IDS_FontFamily"), 11.25!, FontStyle.Regular, GraphicsUnit.Point)
-        ' Each key pairs by index with the label in ar.
-        Dim ar() As Label = {Me.PJ_Name_Lab, Me.PJ_TileMatrix_Lab, Me.PJ_Row_Lab, Me.PJ_Column_Lab, _
+        ' Each key pairs by index with the label in labs.
+        Dim labs() As Label = {Me.PJ_Name_Lab, Me.PJ_TileMatrix_Lab, Me.PJ_Row_Lab, Me.PJ_Column_Lab, _
                              Me.PJ_TargetCT_Lab, Me.PJ_TargetGamma_Lab, Me.PJ_TargetBL_Lab, Me.PJ_GamutCal_Lab, _
                              Me.Label_fakeButton_PJ_OK, Me.Label_fakeButton_PJ_Cancel}
-        Dim str() As String = {"IDS_Project_Name", "IDS_Tile_Matrix", "IDS_Row", "IDS_Column", _
+        Dim ids() As String = {"IDS_Project_Name", "IDS_Tile_Matrix", "IDS_Row", "IDS_Column", _
                                "IDS_Target_CT", "IDS_Target_Gamma", "IDS_Target_Backlight", "IDS_GamutCalibration", _
                                "IDS_OK", "IDS_Cancel"}
-        For i = 0 To ar.Length - 1
-            ar(i).Font = xfont
-            ar(i).Text = Venus.RM.GetString(str(i))
+        For i = 0 To labs.Length - 1
+            labs(i).Font = xfont
+            labs(i).Text = Venus.RM.GetString(ids(i))
         Next i
 
         Dim ctrl() As Control = {PJ_Name_TextBox, PJ_Row_NumericUpDown, PJ_Column_NumericUpDown, PJ_TargetCT_ComboBox, _
