@@ -54,12 +54,12 @@ Public Class ui_TVWall_Item
     ''' <summary>
     ''' "d3" pads to three digits: 7 becomes "007", while 1234 stays "1234".
     ''' </summary>
-    Public Sub SetID(ByVal num As Integer)
-        Me.ID = num
+    Public Sub SetID(ByVal nID As Integer)
+        Me.ID = nID
         Me.Label_Title.Text = My.Forms.Venus.RM.GetString("IDS_Monitor") + String.Format(" {0:d3}", Me.ID)
     End Sub
-    Public Sub SetTitleText(ByVal str As String)
-        Me.Label_Title.Text = str
+    Public Sub SetTitleText(ByVal sTitle As String)
+        Me.Label_Title.Text = sTitle
     End Sub
 
     ''' <summary>
@@ -101,18 +101,18 @@ Public Class ui_TVWall_Item
     ''' The text is fixed English, not taken from resources, so it does not follow the UI language.
     ''' </summary>
     Public Function GetCalStatusStr() As String
-        Dim str As String = ""
+        Dim strCalStatus As String = ""
         Select Case m_CalStatus
             Case ProjectStatus_t.NotCal
-                str = "Not Calibration"
+                strCalStatus = "Not Calibration"
             Case ProjectStatus_t.CalSuccess
-                str = "Calibrated"
+                strCalStatus = "Calibrated"
             Case ProjectStatus_t.Fail
-                str = "Fail"
+                strCalStatus = "Fail"
             Case Else
                 Throw New Exception
         End Select
-        Return str
+        Return strCalStatus
     End Function
 
     Public Sub SetSourceStatus(ByVal status As SourceStatus_t)
@@ -265,21 +265,21 @@ Public Class ui_TVWall_Item
 
     ''' <summary>
     ''' All three branches build the same font. Only the title and status labels get it; the grid
-    ''' keeps font2. SetID rebuilds the title, replacing any text set through SetTitleText.
+    ''' keeps gridFont. SetID rebuilds the title, replacing any text set through SetTitleText.
     ''' </summary>
     Public Sub Change_Language(ByVal lang As String)
-        Dim font As Font
+        Dim labelFont As Font
         Select Case lang
             Case "zh-TW"
-                font = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+                labelFont = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
             Case "zh-CN"
-                font = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+                labelFont = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
             Case Else
-                font = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+                labelFont = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
         End Select
 
-        Me.Label_Title.Font = font
-        Me.Label_CalStatus.Font = font
+        Me.Label_Title.Font = labelFont
+        Me.Label_CalStatus.Font = labelFont
 
         SetID(Me.ID)
         SetCalStatusString()
@@ -328,9 +328,9 @@ Public Class ui_TVWall_Item
         Me.Controls.Add(Me.Label_Title)
         Me.Controls.Add(Me.Label_CalStatus)
         Me.Controls.Add(Me.Table_CalResult)
-        Dim font As Font
-        font = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
-        Dim font2 As New Font("Gill Sans MT", 11.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+        Dim labelFont As Font
+        labelFont = New Font(My.Forms.Venus.RM.GetString("IDS_FontFamily"), 9.75, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+        Dim gridFont As New Font("Gill Sans MT", 11.25, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
 
         With Me
             .BackgroundImage = My.Resources.TVWall_item_None_normal
@@ -352,7 +352,7 @@ Public Class ui_TVWall_Item
             .Text = My.Forms.Venus.RM.GetString("IDS_Monitor") + " 000"
             .AutoSize = True
             .BackColor = Color.Transparent
-            .Font = font
+            .Font = labelFont
             .Location = New Point(9, 7)
         End With
 
@@ -360,7 +360,7 @@ Public Class ui_TVWall_Item
             .Text = My.Forms.Venus.RM.GetString("IDS_Not_Calibration")
             .AutoSize = True
             .BackColor = Color.Transparent
-            .Font = font
+            .Font = labelFont
             .Location = New Point(9, 24)
         End With
 
@@ -411,13 +411,13 @@ Public Class ui_TVWall_Item
             .Text = "x"
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
         With Me.Label_y
             .Text = "y"
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
 
@@ -425,28 +425,28 @@ Public Class ui_TVWall_Item
             .Text = "R"
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
         With Me.Label_G
             .Text = "G"
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
         With Me.Label_B
             .Text = "B"
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
         With Me.Label_W
             .Text = "W"
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
 
@@ -454,26 +454,26 @@ Public Class ui_TVWall_Item
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
         With Me.Label_Value_xG
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
         With Me.Label_Value_xB
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
         With Me.Label_Value_xW
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
 
@@ -481,26 +481,26 @@ Public Class ui_TVWall_Item
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
         With Me.Label_Value_yG
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
         With Me.Label_Value_yB
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
         With Me.Label_Value_yW
             .Text = ""
             .Dock = DockStyle.Fill
             .TextAlign = ContentAlignment.TopCenter
-            .Font = font2
+            .Font = gridFont
         End With
 
 
