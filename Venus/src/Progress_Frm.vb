@@ -54,9 +54,9 @@ Public Class Progress_Frm
         End If
     End Sub
     Private Sub SetCenterPattern(ByVal Enable As Boolean)
-        Dim temp As Short
-        If Enable = True Then temp = &H3 Else temp = &H0
-        Venus.m_clsColorCalibration.clsComPortServ.SETFunction(temp, cls_ColorCalibration.USER_CENTER_PATTERN)
+        Dim nPattern As Short
+        If Enable = True Then nPattern = &H3 Else nPattern = &H0
+        Venus.m_clsColorCalibration.clsComPortServ.SETFunction(nPattern, cls_ColorCalibration.USER_CENTER_PATTERN)
     End Sub
     Private Sub Progress_Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Manual lets the Location below override the designer's CenterParent.
