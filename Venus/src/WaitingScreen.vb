@@ -25,7 +25,7 @@ Public NotInheritable Class WaitingScreen
 
     End Sub
 
-    Private Sub SplashScreen1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub WaitingScreen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
             UI_UpdateString()
 
