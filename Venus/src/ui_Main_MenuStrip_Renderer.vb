@@ -21,16 +21,16 @@ Public Class ui_Main_MenuStrip_Renderer
                 Dim item As ToolStripMenuItem = e.Item
                 ' Insets the hover fill 2 px on each side, e.g. a 200 px item is filled from x=2
                 ' with width 196.
-                Dim bounds = New Point((Point.Empty.X + 2), Point.Empty.Y)
-                Dim sizemain As Size = New Size((e.Item.Width - 4), e.Item.Size.Height)
-                Dim rectangle As Rectangle = New Rectangle(bounds, sizemain)
-                Dim normalcolor As Color = Color.FromArgb(229, 229, 229)
+                Dim topLeft = New Point((Point.Empty.X + 2), Point.Empty.Y)
+                Dim fillSize As Size = New Size((e.Item.Width - 4), e.Item.Size.Height)
+                Dim rectangle As Rectangle = New Rectangle(topLeft, fillSize)
+                Dim hoverColor As Color = Color.FromArgb(229, 229, 229)
                 ' One pixel less in height because DrawRectangle strokes one pixel past the given
                 ' height, which keeps the bottom edge inside the item.
-                Dim BorderBounds As Rectangle = New Rectangle(bounds.X, bounds.Y, (e.Item.Width - 4), (e.Item.Height - 1))
+                Dim BorderBounds As Rectangle = New Rectangle(topLeft.X, topLeft.Y, (e.Item.Width - 4), (e.Item.Height - 1))
                 Dim penborder As Pen = New Pen(Color.FromArgb(161, 161, 161), 1)
                 If e.Item.Selected And e.Item.Enabled Then
-                    Using backgroundBrush As New SolidBrush(normalcolor)
+                    Using backgroundBrush As New SolidBrush(hoverColor)
                         e.Graphics.FillRectangle(backgroundBrush, rectangle)
                     End Using
                     e.Graphics.DrawRectangle(penborder, BorderBounds)
@@ -63,29 +63,29 @@ Public Class ui_Main_MenuStrip_Renderer
                 End If
                 penborder.Dispose()
             Else
-                Dim bounds = New Point((Point.Empty.X + 1), Point.Empty.Y)
-                Dim sizemain As Size = New Size((e.Item.Width - 2), e.Item.Size.Height)
-                Dim rectangle As Rectangle = New Rectangle(bounds, sizemain)
+                Dim topLeft = New Point((Point.Empty.X + 1), Point.Empty.Y)
+                Dim fillSize As Size = New Size((e.Item.Width - 2), e.Item.Size.Height)
+                Dim rectangle As Rectangle = New Rectangle(topLeft, fillSize)
                 ' Pressed is tested before Selected, so an open top-level menu keeps its light
                 ' fill even while hovered.
                 If (e.Item.Pressed) Then
-                    Dim BorderRect As Pen = New Pen(Color.FromArgb(128, 128, 128), 1)
-                    Dim normalcolor As Color = Color.FromArgb(249, 249, 249)
-                    Using pressedbrush As New SolidBrush(normalcolor)
+                    Dim borderPen As Pen = New Pen(Color.FromArgb(128, 128, 128), 1)
+                    Dim pressedColor As Color = Color.FromArgb(249, 249, 249)
+                    Using pressedbrush As New SolidBrush(pressedColor)
                         e.Graphics.FillRectangle(pressedbrush, rectangle)
                     End Using
                     ' Only the side edges are drawn, with no top or bottom line.
-                    e.Graphics.DrawLine(BorderRect, 0, 0, 0, e.Item.Height)
-                    e.Graphics.DrawLine(BorderRect, e.Item.Width - 1, 0, e.Item.Width - 1, e.Item.Height)
-                    BorderRect.Dispose()
+                    e.Graphics.DrawLine(borderPen, 0, 0, 0, e.Item.Height)
+                    e.Graphics.DrawLine(borderPen, e.Item.Width - 1, 0, e.Item.Width - 1, e.Item.Height)
+                    borderPen.Dispose()
                 ElseIf (e.Item.Selected And e.Item.Enabled) Then
-                    Dim BorderRect As Pen = New Pen(Color.FromArgb(190, 190, 190), 1)
+                    Dim borderPen As Pen = New Pen(Color.FromArgb(190, 190, 190), 1)
                     Dim selectedcolor As Color = Color.FromArgb(69, 69, 69)
-                    Using pressedbrush As New SolidBrush(selectedcolor)
-                        e.Graphics.FillRectangle(pressedbrush, rectangle)
+                    Using selectedBrush As New SolidBrush(selectedcolor)
+                        e.Graphics.FillRectangle(selectedBrush, rectangle)
                     End Using
-                    e.Graphics.DrawRectangle(BorderRect, New Rectangle(0, 0, e.Item.Width - 1, e.Item.Height - 1))
-                    BorderRect.Dispose()
+                    e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, e.Item.Width - 1, e.Item.Height - 1))
+                    borderPen.Dispose()
                 End If
             End If
 
@@ -99,14 +99,14 @@ Public Class ui_Main_MenuStrip_Renderer
             If e.Item.IsOnDropDown Then
                 If e.Item.Enabled Then
                     ' A selected item gets its own larger font, released after drawing.
-                    Dim text As Font = If(e.Item.Selected, New Font(e.Item.Font.FontFamily, e.Item.Font.SizeInPoints + 2, FontStyle.Regular, GraphicsUnit.Point), e.Item.Font)
+                    Dim itemFont As Font = If(e.Item.Selected, New Font(e.Item.Font.FontFamily, e.Item.Font.SizeInPoints + 2, FontStyle.Regular, GraphicsUnit.Point), e.Item.Font)
                     Dim fc As Color = IIf(e.Item.Selected, Color.FromArgb(51, 51, 51), Color.FromArgb(51, 51, 51))
                     Using b As New SolidBrush(fc)
                         ' Text starts at x=38 to clear the image margin; separator lines start at
                         ' 34.
-                        e.Graphics.DrawString(e.Item.Text, text, b, 38, 0)
+                        e.Graphics.DrawString(e.Item.Text, itemFont, b, 38, 0)
                     End Using
-                    If e.Item.Selected Then text.Dispose()
+                    If e.Item.Selected Then itemFont.Dispose()
                 Else
                     Dim fc As Color = Color.FromArgb(172, 168, 153)
                     Using b As New SolidBrush(fc)
@@ -145,12 +145,12 @@ Public Class ui_Main_MenuStrip_Renderer
         If e.ToolStrip.IsDropDown Then
             Try
                 Dim ActualBorderColor As Color = Color.FromArgb(128, 128, 128)
-                Using KeylineBrush As New SolidBrush(ActualBorderColor), BorderColor As New Pen(ActualBorderColor, 1), barBorderColor As New Pen(Color.FromArgb(252, 252, 252), 1)
+                Using KeylineBrush As New SolidBrush(ActualBorderColor), borderPen As New Pen(ActualBorderColor, 1), innerLinePen As New Pen(Color.FromArgb(252, 252, 252), 1)
                     ' The lighter line sits one pixel inside the left edge and starts 2 px lower.
-                    e.Graphics.DrawLine(barBorderColor, e.AffectedBounds.X + 1, e.AffectedBounds.Y + 2, e.AffectedBounds.X + 1, e.AffectedBounds.Height)
-                    e.Graphics.DrawLine(BorderColor, e.AffectedBounds.X, e.AffectedBounds.Y, e.AffectedBounds.X, e.AffectedBounds.Height)
-                    e.Graphics.DrawLine(BorderColor, e.AffectedBounds.X, e.AffectedBounds.Height - 1, e.AffectedBounds.Width, e.AffectedBounds.Height - 1)
-                    e.Graphics.DrawLine(BorderColor, e.AffectedBounds.Width - 1, e.AffectedBounds.Y, e.AffectedBounds.Width - 1, e.AffectedBounds.Height)
+                    e.Graphics.DrawLine(innerLinePen, e.AffectedBounds.X + 1, e.AffectedBounds.Y + 2, e.AffectedBounds.X + 1, e.AffectedBounds.Height)
+                    e.Graphics.DrawLine(borderPen, e.AffectedBounds.X, e.AffectedBounds.Y, e.AffectedBounds.X, e.AffectedBounds.Height)
+                    e.Graphics.DrawLine(borderPen, e.AffectedBounds.X, e.AffectedBounds.Height - 1, e.AffectedBounds.Width, e.AffectedBounds.Height - 1)
+                    e.Graphics.DrawLine(borderPen, e.AffectedBounds.Width - 1, e.AffectedBounds.Y, e.AffectedBounds.Width - 1, e.AffectedBounds.Height)
                 End Using
             Catch ex As Exception
             End Try
