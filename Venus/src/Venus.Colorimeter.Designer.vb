@@ -484,7 +484,7 @@ Partial Public Class Venus
         Me.Main_TabControl.Controls.Add(Me.TabPage_Adv_ManualAdjust)
         Me.Main_TabControl.Font = New System.Drawing.Font("Gill Sans MT", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Main_TabControl.ItemSize = New System.Drawing.Size(130, 32)
-        Me.Main_TabControl.Location = New System.Drawing.Point(X_AXIS_START, 23)
+        Me.Main_TabControl.Location = New System.Drawing.Point(15, 23)
         Me.Main_TabControl.Margin = New System.Windows.Forms.Padding(0)
         Me.Main_TabControl.Name = "Main_TabControl"
         Me.Main_TabControl.Padding = New System.Drawing.Point(35, 5)
@@ -539,7 +539,7 @@ Partial Public Class Venus
         Me.CM_cTPValue_Lab.Location = New System.Drawing.Point(109, 29)
         Me.CM_cTPValue_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_cTPValue_Lab.Name = "CM_cTPValue_Lab"
-        Me.CM_cTPValue_Lab.Size = New System.Drawing.Size(71, X_SPACING_DELTA_0_1)
+        Me.CM_cTPValue_Lab.Size = New System.Drawing.Size(71, 24)
         Me.CM_cTPValue_Lab.TabIndex = 38
         Me.CM_cTPValue_Lab.Text = "White"
         Me.CM_cTPValue_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -549,7 +549,7 @@ Partial Public Class Venus
         Me.CM_cLevelValue_Lab.BackColor = System.Drawing.Color.Transparent
         Me.CM_cLevelValue_Lab.Location = New System.Drawing.Point(237, 29)
         Me.CM_cLevelValue_Lab.Name = "CM_cLevelValue_Lab"
-        Me.CM_cLevelValue_Lab.Size = New System.Drawing.Size(40, X_SPACING_DELTA_0_1)
+        Me.CM_cLevelValue_Lab.Size = New System.Drawing.Size(40, 24)
         Me.CM_cLevelValue_Lab.TabIndex = 40
         Me.CM_cLevelValue_Lab.Text = "255"
         Me.CM_cLevelValue_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -560,7 +560,7 @@ Partial Public Class Venus
         Me.CM_cIDValue_Lab.Location = New System.Drawing.Point(373, 29)
         Me.CM_cIDValue_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_cIDValue_Lab.Name = "CM_cIDValue_Lab"
-        Me.CM_cIDValue_Lab.Size = New System.Drawing.Size(34, X_SPACING_DELTA_0_1)
+        Me.CM_cIDValue_Lab.Size = New System.Drawing.Size(34, 24)
         Me.CM_cIDValue_Lab.TabIndex = 43
         Me.CM_cIDValue_Lab.Text = "1"
         Me.CM_cIDValue_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -573,7 +573,7 @@ Partial Public Class Venus
         Me.CM_cID_Lab.Location = New System.Drawing.Point(283, 29)
         Me.CM_cID_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_cID_Lab.Name = "CM_cID_Lab"
-        Me.CM_cID_Lab.Size = New System.Drawing.Size(97, X_SPACING_DELTA_0_1)
+        Me.CM_cID_Lab.Size = New System.Drawing.Size(97, 24)
         Me.CM_cID_Lab.TabIndex = 42
         Me.CM_cID_Lab.Text = "顯示器 ID："
         Me.CM_cID_Lab.TextAlign = System.Drawing.ContentAlignment.BottomRight
@@ -586,7 +586,7 @@ Partial Public Class Venus
         Me.CM_cTP_Lab.Location = New System.Drawing.Point(20, 29)
         Me.CM_cTP_Lab.Margin = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.CM_cTP_Lab.Name = "CM_cTP_Lab"
-        Me.CM_cTP_Lab.Size = New System.Drawing.Size(99, X_SPACING_DELTA_0_1)
+        Me.CM_cTP_Lab.Size = New System.Drawing.Size(99, 24)
         Me.CM_cTP_Lab.TabIndex = 37
         Me.CM_cTP_Lab.Text = "Test Pattern:"
         Me.CM_cTP_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -598,7 +598,7 @@ Partial Public Class Venus
         Me.CM_cLevel_Lab.Location = New System.Drawing.Point(180, 29)
         Me.CM_cLevel_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_cLevel_Lab.Name = "CM_cLevel_Lab"
-        Me.CM_cLevel_Lab.Size = New System.Drawing.Size(60, X_SPACING_DELTA_0_1)
+        Me.CM_cLevel_Lab.Size = New System.Drawing.Size(60, 24)
         Me.CM_cLevel_Lab.TabIndex = 39
         Me.CM_cLevel_Lab.Text = "級別："
         Me.CM_cLevel_Lab.TextAlign = System.Drawing.ContentAlignment.BottomRight
@@ -829,7 +829,7 @@ Partial Public Class Venus
         Me.CM_lTPValue_Lab.Location = New System.Drawing.Point(109, 29)
         Me.CM_lTPValue_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_lTPValue_Lab.Name = "CM_lTPValue_Lab"
-        Me.CM_lTPValue_Lab.Size = New System.Drawing.Size(71, X_SPACING_DELTA_0_1)
+        Me.CM_lTPValue_Lab.Size = New System.Drawing.Size(71, 24)
         Me.CM_lTPValue_Lab.TabIndex = 45
         Me.CM_lTPValue_Lab.Text = "White"
         Me.CM_lTPValue_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -839,7 +839,7 @@ Partial Public Class Venus
         Me.CM_lLevelValue_Lab.BackColor = System.Drawing.Color.Transparent
         Me.CM_lLevelValue_Lab.Location = New System.Drawing.Point(237, 29)
         Me.CM_lLevelValue_Lab.Name = "CM_lLevelValue_Lab"
-        Me.CM_lLevelValue_Lab.Size = New System.Drawing.Size(40, X_SPACING_DELTA_0_1)
+        Me.CM_lLevelValue_Lab.Size = New System.Drawing.Size(40, 24)
         Me.CM_lLevelValue_Lab.TabIndex = 47
         Me.CM_lLevelValue_Lab.Text = "255"
         Me.CM_lLevelValue_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -850,8 +850,8 @@ Partial Public Class Venus
         Me.CM_lIDValue_Lab.Location = New System.Drawing.Point(373, 29)
         Me.CM_lIDValue_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_lIDValue_Lab.Name = "CM_lIDValue_Lab"
-        Me.CM_lIDValue_Lab.Size = New System.Drawing.Size(34, X_SPACING_DELTA_0_1)
-        Me.CM_lIDValue_Lab.TabIndex = BRIGHTNESS_CONTRAST_DEFAULT_VALUE
+        Me.CM_lIDValue_Lab.Size = New System.Drawing.Size(34, 24)
+        Me.CM_lIDValue_Lab.TabIndex = 50
         Me.CM_lIDValue_Lab.Text = "1"
         Me.CM_lIDValue_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         Me.CM_lIDValue_Lab.Visible = False
@@ -862,7 +862,7 @@ Partial Public Class Venus
         Me.CM_lID_Lab.Location = New System.Drawing.Point(283, 29)
         Me.CM_lID_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_lID_Lab.Name = "CM_lID_Lab"
-        Me.CM_lID_Lab.Size = New System.Drawing.Size(97, X_SPACING_DELTA_0_1)
+        Me.CM_lID_Lab.Size = New System.Drawing.Size(97, 24)
         Me.CM_lID_Lab.TabIndex = 49
         Me.CM_lID_Lab.Text = "Monitor ID :"
         Me.CM_lID_Lab.TextAlign = System.Drawing.ContentAlignment.BottomRight

@@ -12,7 +12,7 @@ Partial Class Venus
         Me.CM_lLevel_Lab.Location = New System.Drawing.Point(180, 29)
         Me.CM_lLevel_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.CM_lLevel_Lab.Name = "CM_lLevel_Lab"
-        Me.CM_lLevel_Lab.Size = New System.Drawing.Size(60, X_SPACING_DELTA_0_1)
+        Me.CM_lLevel_Lab.Size = New System.Drawing.Size(60, 24)
         Me.CM_lLevel_Lab.TabIndex = 46
         Me.CM_lLevel_Lab.Text = "Level :"
         Me.CM_lLevel_Lab.TextAlign = System.Drawing.ContentAlignment.BottomRight
@@ -23,7 +23,7 @@ Partial Class Venus
         Me.CM_lTP_Lab.Location = New System.Drawing.Point(20, 29)
         Me.CM_lTP_Lab.Margin = New System.Windows.Forms.Padding(3, 0, 0, 0)
         Me.CM_lTP_Lab.Name = "CM_lTP_Lab"
-        Me.CM_lTP_Lab.Size = New System.Drawing.Size(99, X_SPACING_DELTA_0_1)
+        Me.CM_lTP_Lab.Size = New System.Drawing.Size(99, 24)
         Me.CM_lTP_Lab.TabIndex = 44
         Me.CM_lTP_Lab.Text = "Test Pattern:"
         Me.CM_lTP_Lab.TextAlign = System.Drawing.ContentAlignment.BottomLeft
@@ -244,7 +244,7 @@ Partial Class Venus
         Me.PictureBox_CM_Title_DivLine.Location = New System.Drawing.Point(25, 55)
         Me.PictureBox_CM_Title_DivLine.Name = "PictureBox_CM_Title_DivLine"
         Me.PictureBox_CM_Title_DivLine.Size = New System.Drawing.Size(574, 2)
-        Me.PictureBox_CM_Title_DivLine.TabIndex = BRIGHTNESS_CONTRAST_DEFAULT_VALUE
+        Me.PictureBox_CM_Title_DivLine.TabIndex = 50
         Me.PictureBox_CM_Title_DivLine.TabStop = False
         '
         'Label_CM_Title
@@ -306,7 +306,7 @@ Partial Class Venus
         Me.TP_CT_GroupBox.Controls.Add(Me.TP_CT_Warm_RadioButton)
         Me.TP_CT_GroupBox.Controls.Add(Me.TP_CT_Neutral_RadioButton)
         Me.TP_CT_GroupBox.Controls.Add(Me.TP_CT_Cool_RadioButton)
-        Me.TP_CT_GroupBox.Location = New System.Drawing.Point(X_SPACING_DELTA_0_1, 266)
+        Me.TP_CT_GroupBox.Location = New System.Drawing.Point(24, 266)
         Me.TP_CT_GroupBox.Name = "TP_CT_GroupBox"
         Me.TP_CT_GroupBox.Size = New System.Drawing.Size(146, 99)
         Me.TP_CT_GroupBox.TabIndex = 26
@@ -333,7 +333,7 @@ Partial Class Venus
         Me.TP_CT_Neutral_Label.Margin = New System.Windows.Forms.Padding(0)
         Me.TP_CT_Neutral_Label.Name = "TP_CT_Neutral_Label"
         Me.TP_CT_Neutral_Label.Size = New System.Drawing.Size(57, 21)
-        Me.TP_CT_Neutral_Label.TabIndex = X_AXIS_START
+        Me.TP_CT_Neutral_Label.TabIndex = 15
         Me.TP_CT_Neutral_Label.Text = "Neutral"
         Me.TP_CT_Neutral_Label.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -341,7 +341,7 @@ Partial Class Venus
         '
         Me.TP_CT_Cool_Label.AutoSize = True
         Me.TP_CT_Cool_Label.BackColor = System.Drawing.Color.Transparent
-        Me.TP_CT_Cool_Label.Location = New System.Drawing.Point(38, X_SPACING_DELTA_0_1)
+        Me.TP_CT_Cool_Label.Location = New System.Drawing.Point(38, 24)
         Me.TP_CT_Cool_Label.Margin = New System.Windows.Forms.Padding(0)
         Me.TP_CT_Cool_Label.Name = "TP_CT_Cool_Label"
         Me.TP_CT_Cool_Label.Size = New System.Drawing.Size(40, 21)
@@ -362,7 +362,7 @@ Partial Class Venus
         'TP_CT_Neutral_RadioButton
         '
         Me.TP_CT_Neutral_RadioButton.AutoSize = True
-        Me.TP_CT_Neutral_RadioButton.Location = New System.Drawing.Point(21, BRIGHTNESS_CONTRAST_DEFAULT_VALUE)
+        Me.TP_CT_Neutral_RadioButton.Location = New System.Drawing.Point(21, 50)
         Me.TP_CT_Neutral_RadioButton.Name = "TP_CT_Neutral_RadioButton"
         Me.TP_CT_Neutral_RadioButton.Size = New System.Drawing.Size(14, 13)
         Me.TP_CT_Neutral_RadioButton.TabIndex = 1
@@ -383,7 +383,7 @@ Partial Class Venus
         '
         Me.TP_ID_v_Lab.Anchor = System.Windows.Forms.AnchorStyles.Left
         Me.TP_ID_v_Lab.Font = New System.Drawing.Font("Gill Sans MT", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TP_ID_v_Lab.Location = New System.Drawing.Point(504, X_SPACING_DELTA_0_1)
+        Me.TP_ID_v_Lab.Location = New System.Drawing.Point(504, 24)
         Me.TP_ID_v_Lab.Name = "TP_ID_v_Lab"
         Me.TP_ID_v_Lab.Size = New System.Drawing.Size(56, 21)
         Me.TP_ID_v_Lab.TabIndex = 25
@@ -394,10 +394,10 @@ Partial Class Venus
         '
         Me.TP_ID_Lab.Anchor = System.Windows.Forms.AnchorStyles.Left
         Me.TP_ID_Lab.Font = New System.Drawing.Font("Gill Sans MT", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TP_ID_Lab.Location = New System.Drawing.Point(418, X_SPACING_DELTA_0_1)
+        Me.TP_ID_Lab.Location = New System.Drawing.Point(418, 24)
         Me.TP_ID_Lab.Name = "TP_ID_Lab"
         Me.TP_ID_Lab.Size = New System.Drawing.Size(99, 21)
-        Me.TP_ID_Lab.TabIndex = X_SPACING_DELTA_0_1
+        Me.TP_ID_Lab.TabIndex = 24
         Me.TP_ID_Lab.Text = "Monitor ID : "
         Me.TP_ID_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -712,7 +712,7 @@ Partial Class Venus
         Me.TP_White_Lab.Location = New System.Drawing.Point(3, 122)
         Me.TP_White_Lab.Name = "TP_White_Lab"
         Me.TP_White_Lab.Size = New System.Drawing.Size(108, 20)
-        Me.TP_White_Lab.TabIndex = X_AXIS_START
+        Me.TP_White_Lab.TabIndex = 15
         Me.TP_White_Lab.Text = "White"
         Me.TP_White_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -817,7 +817,7 @@ Partial Class Venus
         Me.MA_WithoutMesure_CheckBox.Location = New System.Drawing.Point(11, 285)
         Me.MA_WithoutMesure_CheckBox.Name = "MA_WithoutMesure_CheckBox"
         Me.MA_WithoutMesure_CheckBox.Size = New System.Drawing.Size(168, 25)
-        Me.MA_WithoutMesure_CheckBox.TabIndex = X_SPACING_DELTA_0_1
+        Me.MA_WithoutMesure_CheckBox.TabIndex = 24
         Me.MA_WithoutMesure_CheckBox.Text = "Without measurement"
         Me.MA_WithoutMesure_CheckBox.UseVisualStyleBackColor = True
         '

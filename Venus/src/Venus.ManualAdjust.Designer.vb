@@ -26,7 +26,7 @@ Partial Class Venus
         Me.MA_X_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.MA_X_Lab.Name = "MA_X_Lab"
         Me.MA_X_Lab.Size = New System.Drawing.Size(78, 21)
-        Me.MA_X_Lab.TabIndex = X_AXIS_START
+        Me.MA_X_Lab.TabIndex = 15
         Me.MA_X_Lab.Text = "X"
         Me.MA_X_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -193,14 +193,14 @@ Partial Class Venus
         Me.PictureBox4.Location = New System.Drawing.Point(260, 146)
         Me.PictureBox4.Name = "PictureBox4"
         Me.PictureBox4.Size = New System.Drawing.Size(360, 1)
-        Me.PictureBox4.TabIndex = X_SPACING_DELTA_0_1
+        Me.PictureBox4.TabIndex = 24
         Me.PictureBox4.TabStop = False
         '
         'MA_ID_v_Lab
         '
         Me.MA_ID_v_Lab.Anchor = System.Windows.Forms.AnchorStyles.Left
         Me.MA_ID_v_Lab.Font = New System.Drawing.Font("Gill Sans MT", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MA_ID_v_Lab.Location = New System.Drawing.Point(504, X_SPACING_DELTA_0_1)
+        Me.MA_ID_v_Lab.Location = New System.Drawing.Point(504, 24)
         Me.MA_ID_v_Lab.Name = "MA_ID_v_Lab"
         Me.MA_ID_v_Lab.Size = New System.Drawing.Size(56, 21)
         Me.MA_ID_v_Lab.TabIndex = 23
@@ -211,7 +211,7 @@ Partial Class Venus
         '
         Me.MA_ID_Lab.Anchor = System.Windows.Forms.AnchorStyles.Left
         Me.MA_ID_Lab.Font = New System.Drawing.Font("Gill Sans MT", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MA_ID_Lab.Location = New System.Drawing.Point(418, X_SPACING_DELTA_0_1)
+        Me.MA_ID_Lab.Location = New System.Drawing.Point(418, 24)
         Me.MA_ID_Lab.Name = "MA_ID_Lab"
         Me.MA_ID_Lab.Size = New System.Drawing.Size(99, 21)
         Me.MA_ID_Lab.TabIndex = 22
@@ -291,7 +291,7 @@ Partial Class Venus
         Me.MA_ValueMin_v_Lab.Anchor = System.Windows.Forms.AnchorStyles.None
         Me.MA_ValueMin_v_Lab.BackColor = System.Drawing.Color.Transparent
         Me.MA_ValueMin_v_Lab.Font = New System.Drawing.Font("Gill Sans MT", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MA_ValueMin_v_Lab.Location = New System.Drawing.Point(44, X_SPACING_DELTA_0_1)
+        Me.MA_ValueMin_v_Lab.Location = New System.Drawing.Point(44, 24)
         Me.MA_ValueMin_v_Lab.Margin = New System.Windows.Forms.Padding(0)
         Me.MA_ValueMin_v_Lab.Name = "MA_ValueMin_v_Lab"
         Me.MA_ValueMin_v_Lab.Size = New System.Drawing.Size(29, 16)
@@ -815,7 +815,7 @@ Partial Class Venus
         Me.MA_BOffset_RaBtn.Margin = New System.Windows.Forms.Padding(0)
         Me.MA_BOffset_RaBtn.Name = "MA_BOffset_RaBtn"
         Me.MA_BOffset_RaBtn.Size = New System.Drawing.Size(20, 20)
-        Me.MA_BOffset_RaBtn.TabIndex = X_SPACING_DELTA_0_1
+        Me.MA_BOffset_RaBtn.TabIndex = 24
         Me.MA_BOffset_RaBtn.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.MA_BOffset_RaBtn.UseVisualStyleBackColor = True
         '

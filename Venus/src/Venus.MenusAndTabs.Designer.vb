@@ -90,7 +90,7 @@ Partial Public Class Venus
         Me.Label_Tab_Advance.TextAlign = System.Drawing.ContentAlignment.BottomCenter
         Me.Panel_Tab_TVWall.BackgroundImage = My.Resources.Resources.tab_TV_Wall_click
         Me.Panel_Tab_TVWall.Controls.Add(Me.Label_Tab_TVWall)
-        Me.Panel_Tab_TVWall.Location = New System.Drawing.Point(X_AXIS_START, 0)
+        Me.Panel_Tab_TVWall.Location = New System.Drawing.Point(15, 0)
         Me.Panel_Tab_TVWall.Margin = New System.Windows.Forms.Padding(0)
         Me.Panel_Tab_TVWall.Name = "Panel_Tab_TVWall"
         Me.Panel_Tab_TVWall.Size = New System.Drawing.Size(135, 38)
@@ -121,7 +121,7 @@ Partial Public Class Venus
         Me.Panel_Advance_Buttons.Margin = New System.Windows.Forms.Padding(0)
         Me.Panel_Advance_Buttons.Name = "Panel_Advance_Buttons"
         Me.Panel_Advance_Buttons.Size = New System.Drawing.Size(148, 224)
-        Me.Panel_Advance_Buttons.TabIndex = X_SPACING_DELTA_0_1
+        Me.Panel_Advance_Buttons.TabIndex = 24
         Me.Label_fakeButton_ManualAdjust.BackColor = System.Drawing.Color.Transparent
         Me.Label_fakeButton_ManualAdjust.Font = New System.Drawing.Font("Gill Sans MT", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label_fakeButton_ManualAdjust.ForeColor = System.Drawing.Color.White
@@ -198,7 +198,7 @@ Partial Public Class Venus
         Me.PictureBox_Tab_CoverPage_Left.TabIndex = 22
         Me.PictureBox_Tab_CoverPage_Left.TabStop = False
         Me.PictureBox_Tab_CoverPage_BottomLeft.BackgroundImage = My.Resources.Resources.tab_coverpage_bg_bottom
-        Me.PictureBox_Tab_CoverPage_BottomLeft.Location = New System.Drawing.Point(X_AXIS_START, 478)
+        Me.PictureBox_Tab_CoverPage_BottomLeft.Location = New System.Drawing.Point(15, 478)
         Me.PictureBox_Tab_CoverPage_BottomLeft.Margin = New System.Windows.Forms.Padding(0)
         Me.PictureBox_Tab_CoverPage_BottomLeft.Name = "PictureBox_Tab_CoverPage_BottomLeft"
         Me.PictureBox_Tab_CoverPage_BottomLeft.Size = New System.Drawing.Size(638, 5)
@@ -219,7 +219,7 @@ Partial Public Class Venus
         Me.PictureBox_Tab_CoverPage_Right.TabIndex = 19
         Me.PictureBox_Tab_CoverPage_Right.TabStop = False
         Me.PictureBox_Tab_CoverPage_TopLeft.BackgroundImage = My.Resources.Resources.tab_coverpage_bg_top
-        Me.PictureBox_Tab_CoverPage_TopLeft.Location = New System.Drawing.Point(X_AXIS_START, 5)
+        Me.PictureBox_Tab_CoverPage_TopLeft.Location = New System.Drawing.Point(15, 5)
         Me.PictureBox_Tab_CoverPage_TopLeft.Margin = New System.Windows.Forms.Padding(0)
         Me.PictureBox_Tab_CoverPage_TopLeft.Name = "PictureBox_Tab_CoverPage_TopLeft"
         Me.PictureBox_Tab_CoverPage_TopLeft.Size = New System.Drawing.Size(643, 38)
@@ -231,7 +231,7 @@ Partial Public Class Venus
         Me.PictureBox_TabBG_Left.Location = New System.Drawing.Point(0, 0)
         Me.PictureBox_TabBG_Left.Name = "PictureBox_TabBG_Left"
         Me.PictureBox_TabBG_Left.Size = New System.Drawing.Size(10, 495)
-        Me.PictureBox_TabBG_Left.TabIndex = X_AXIS_START
+        Me.PictureBox_TabBG_Left.TabIndex = 15
         Me.PictureBox_TabBG_Left.TabStop = False
         Me.PictureBox_TabBG_Middle.BackColor = System.Drawing.Color.FromArgb(CType(CType(67, Byte), Integer), CType(CType(67, Byte), Integer), CType(CType(67, Byte), Integer))
         Me.PictureBox_TabBG_Middle.BackgroundImage = My.Resources.Resources.tab_bg_middle

@@ -118,7 +118,7 @@ Partial Class Venus
         Me.PictureBox_Status_DivLine2.Location = New System.Drawing.Point(9, 250)
         Me.PictureBox_Status_DivLine2.Margin = New System.Windows.Forms.Padding(0)
         Me.PictureBox_Status_DivLine2.Name = "PictureBox_Status_DivLine2"
-        Me.PictureBox_Status_DivLine2.Size = New System.Drawing.Size(Y_AXIS_START, 2)
+        Me.PictureBox_Status_DivLine2.Size = New System.Drawing.Size(209, 2)
         Me.PictureBox_Status_DivLine2.TabIndex = 9
         Me.PictureBox_Status_DivLine2.TabStop = False
         '
@@ -129,7 +129,7 @@ Partial Class Venus
         Me.PictureBox_Status_DivLine1.Location = New System.Drawing.Point(9, 170)
         Me.PictureBox_Status_DivLine1.Margin = New System.Windows.Forms.Padding(0)
         Me.PictureBox_Status_DivLine1.Name = "PictureBox_Status_DivLine1"
-        Me.PictureBox_Status_DivLine1.Size = New System.Drawing.Size(Y_AXIS_START, 2)
+        Me.PictureBox_Status_DivLine1.Size = New System.Drawing.Size(209, 2)
         Me.PictureBox_Status_DivLine1.TabIndex = 8
         Me.PictureBox_Status_DivLine1.TabStop = False
         '
@@ -236,8 +236,8 @@ Partial Class Venus
         Me.PictureBox_Status_DivLine0.Location = New System.Drawing.Point(9, 70)
         Me.PictureBox_Status_DivLine0.Margin = New System.Windows.Forms.Padding(0)
         Me.PictureBox_Status_DivLine0.Name = "PictureBox_Status_DivLine0"
-        Me.PictureBox_Status_DivLine0.Size = New System.Drawing.Size(Y_AXIS_START, 2)
-        Me.PictureBox_Status_DivLine0.TabIndex = X_AXIS_START
+        Me.PictureBox_Status_DivLine0.Size = New System.Drawing.Size(209, 2)
+        Me.PictureBox_Status_DivLine0.TabIndex = 15
         Me.PictureBox_Status_DivLine0.TabStop = False
         '
         'PictureBox_Status_Middle

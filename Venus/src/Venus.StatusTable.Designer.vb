@@ -19,9 +19,9 @@ Partial Public Class Venus
         Me.TableLayoutPanel6.Controls.Add(Me.States_PrjStatus_v_Lab, 1, 18)
         Me.TableLayoutPanel6.Controls.Add(Me.States_Source_Lab, 0, 17)
         Me.TableLayoutPanel6.Controls.Add(Me.States_Source_v_Lab, 1, 17)
-        Me.TableLayoutPanel6.Controls.Add(Me.States_TarGA_Lab, 0, X_AXIS_START)
+        Me.TableLayoutPanel6.Controls.Add(Me.States_TarGA_Lab, 0, 15)
         Me.TableLayoutPanel6.Controls.Add(Me.States_TarCT_Lab, 0, 14)
-        Me.TableLayoutPanel6.Controls.Add(Me.States_TarGA_v_Lab, 1, X_AXIS_START)
+        Me.TableLayoutPanel6.Controls.Add(Me.States_TarGA_v_Lab, 1, 15)
         Me.TableLayoutPanel6.Controls.Add(Me.States_TarCT_v_Lab, 1, 14)
         Me.TableLayoutPanel6.Controls.Add(Me.States_TarBL_Lab, 0, 16)
         Me.TableLayoutPanel6.Controls.Add(Me.States_MeterStatus_Lab, 0, 12)
@@ -101,7 +101,7 @@ Partial Public Class Venus
         Me.States_TarBL_v_Lab.Location = New System.Drawing.Point(119, 321)
         Me.States_TarBL_v_Lab.Name = "States_TarBL_v_Lab"
         Me.States_TarBL_v_Lab.Size = New System.Drawing.Size(35, 18)
-        Me.States_TarBL_v_Lab.TabIndex = X_AXIS_START
+        Me.States_TarBL_v_Lab.TabIndex = 15
         Me.States_TarBL_v_Lab.Text = "Auto"
         Me.States_TarBL_v_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -168,7 +168,7 @@ Partial Public Class Venus
         Me.States_Cols_v_Lab.ForeColor = System.Drawing.Color.White
         Me.States_Cols_v_Lab.Location = New System.Drawing.Point(119, 41)
         Me.States_Cols_v_Lab.Name = "States_Cols_v_Lab"
-        Me.States_Cols_v_Lab.Size = New System.Drawing.Size(X_AXIS_START, 18)
+        Me.States_Cols_v_Lab.Size = New System.Drawing.Size(15, 18)
         Me.States_Cols_v_Lab.TabIndex = 10
         Me.States_Cols_v_Lab.Text = "2"
         Me.States_Cols_v_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -195,7 +195,7 @@ Partial Public Class Venus
         Me.States_ID_Lab.Location = New System.Drawing.Point(3, 81)
         Me.States_ID_Lab.Name = "States_ID_Lab"
         Me.States_ID_Lab.Size = New System.Drawing.Size(68, 18)
-        Me.States_ID_Lab.TabIndex = X_AXIS_START
+        Me.States_ID_Lab.TabIndex = 15
         Me.States_ID_Lab.Text = "Monitor ID"
         Me.States_ID_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -207,7 +207,7 @@ Partial Public Class Venus
         Me.States_ID_v_Lab.ForeColor = System.Drawing.Color.White
         Me.States_ID_v_Lab.Location = New System.Drawing.Point(119, 81)
         Me.States_ID_v_Lab.Name = "States_ID_v_Lab"
-        Me.States_ID_v_Lab.Size = New System.Drawing.Size(X_AXIS_START, 18)
+        Me.States_ID_v_Lab.Size = New System.Drawing.Size(15, 18)
         Me.States_ID_v_Lab.TabIndex = 16
         Me.States_ID_v_Lab.Text = "1"
         Me.States_ID_v_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -221,7 +221,7 @@ Partial Public Class Venus
         Me.States_PrjStatus_Lab.Location = New System.Drawing.Point(3, 361)
         Me.States_PrjStatus_Lab.Name = "States_PrjStatus_Lab"
         Me.States_PrjStatus_Lab.Size = New System.Drawing.Size(82, 18)
-        Me.States_PrjStatus_Lab.TabIndex = X_AXIS_START
+        Me.States_PrjStatus_Lab.TabIndex = 15
         Me.States_PrjStatus_Lab.Text = "Project Status"
         Me.States_PrjStatus_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -505,7 +505,7 @@ Partial Public Class Venus
         Me.States_Rows_v_Lab.ForeColor = System.Drawing.Color.White
         Me.States_Rows_v_Lab.Location = New System.Drawing.Point(119, 61)
         Me.States_Rows_v_Lab.Name = "States_Rows_v_Lab"
-        Me.States_Rows_v_Lab.Size = New System.Drawing.Size(X_AXIS_START, 18)
+        Me.States_Rows_v_Lab.Size = New System.Drawing.Size(15, 18)
         Me.States_Rows_v_Lab.TabIndex = 8
         Me.States_Rows_v_Lab.Text = "3"
         Me.States_Rows_v_Lab.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -517,7 +517,7 @@ Partial Public Class Venus
         Me.PictureBox_Status_DivLine3.Location = New System.Drawing.Point(9, 310)
         Me.PictureBox_Status_DivLine3.Margin = New System.Windows.Forms.Padding(0)
         Me.PictureBox_Status_DivLine3.Name = "PictureBox_Status_DivLine3"
-        Me.PictureBox_Status_DivLine3.Size = New System.Drawing.Size(Y_AXIS_START, 2)
+        Me.PictureBox_Status_DivLine3.Size = New System.Drawing.Size(209, 2)
         Me.PictureBox_Status_DivLine3.TabIndex = 10
         Me.PictureBox_Status_DivLine3.TabStop = False
         '
@@ -648,7 +648,7 @@ Partial Public Class Venus
         Me.Label33.Location = New System.Drawing.Point(5, 194)
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(62, 13)
-        Me.Label33.TabIndex = X_AXIS_START
+        Me.Label33.TabIndex = 15
         Me.Label33.Text = "Monitor ID"
         '
         'Label34
@@ -768,7 +768,7 @@ Partial Public Class Venus
         Me.FlowLayoutPanel11.Location = New System.Drawing.Point(79, 64)
         Me.FlowLayoutPanel11.Name = "FlowLayoutPanel11"
         Me.FlowLayoutPanel11.Size = New System.Drawing.Size(130, 136)
-        Me.FlowLayoutPanel11.TabIndex = X_SPACING_DELTA_0_1
+        Me.FlowLayoutPanel11.TabIndex = 24
         '
         'TextBox5
         '
