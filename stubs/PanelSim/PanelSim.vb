@@ -68,7 +68,7 @@ Module PanelSim
             PowerOnStart = 24 + 4 * nID
         End Sub
 
-        Public Function R(ByVal nCode As Integer) As Integer
+        Public Function Register(ByVal nCode As Integer) As Integer
             Dim nValue As Integer = 0
             Reg.TryGetValue(nCode, nValue)
             Return nValue
@@ -76,7 +76,7 @@ Module PanelSim
 
         Public ReadOnly Property CT() As Integer
             Get
-                Return Math.Max(0, Math.Min(3, R(12)))
+                Return Math.Max(0, Math.Min(3, Register(12)))
             End Get
         End Property
     End Class
@@ -275,9 +275,9 @@ Module PanelSim
             Case 33
                 nValue = m.PowerOnStart + CInt(Math.Floor((DateTime.Now - m_Start).TotalMinutes))
             Case 13
-                nValue = m.R(24)
+                nValue = m.Register(24)
             Case Else
-                nValue = m.R(nCode)
+                nValue = m.Register(nCode)
         End Select
         reply = New Byte() {60, 0, 0, &H67, &HE4, nCode, nValue And &HFF, (nValue >> 8) And &HFF, 0, 0, 0, 0, 13}
         Return "GET " & nCode & " -> " & nValue
@@ -378,18 +378,18 @@ Module PanelSim
         Dim i As Integer
 
         For c As Integer = 0 To 2
-            If m.R(18) <> 0 Then
+            If m.Register(18) <> 0 Then
                 s(c) = 1
-            ElseIf m.R(16) = 0 Or m.R(16) = c + 1 Then
-                s(c) = m.R(17) / 255
+            ElseIf m.Register(16) = 0 Or m.Register(16) = c + 1 Then
+                s(c) = m.Register(17) / 255
             End If
-            v = s(c) * (m.R(2) / 50) * (m.R(9 + c) / 128) + (m.R(6 + c) - 128) / 512 + (m.R(1) - 50) / 200
+            v = s(c) * (m.Register(2) / 50) * (m.Register(9 + c) / 128) + (m.Register(6 + c) - 128) / 512 + (m.Register(1) - 50) / 200
             v = Math.Max(0, Math.Min(1, v)) * (LUT_SIZE - 1)
             i = Math.Min(CInt(Math.Floor(v)), LUT_SIZE - 2)
             v = (table(c, i) + (v - i) * (table(c, i + 1) - table(c, i))) / LUT_MAX
             d(c) = Math.Max(0, Math.Min(1, v)) ^ m.Gamma(c)
         Next
-        Dim fScale As Double = m.Lmax * (m.R(15) + (m.R(14) - m.R(15)) * m.R(24) / 100) / 255
+        Dim fScale As Double = m.Lmax * (m.Register(15) + (m.Register(14) - m.Register(15)) * m.Register(24) / 100) / 255
         For r As Integer = 0 To 2
             v = 0
             For c As Integer = 0 To 2
