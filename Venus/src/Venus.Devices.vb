@@ -63,7 +63,7 @@ Partial Public Class Venus
                 ' Each screen becomes the command target before it is queried. The SetMonitorID
                 ' call after the loop puts the target back on the current screen.
                 m_CmdMonitorID = nMonitorIndex
-                nRet = m_clsColorCalibration.clsComPortServ.GETFunction(36, cModelName)
+                nRet = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_CUSTOMER_MODEL_NAME, cModelName)
                 ' 255 means no response. The model name and target Lv are read only from screens
                 ' that answered.
                 If nRet = 255 Then
@@ -74,7 +74,7 @@ Partial Public Class Venus
                     m_TVWall_items(nMonitorIndex).SetModel_Name(cModelName)
 
                     nTargetLv = 0
-                    nTargetLv = m_clsColorCalibration.clsComPortServ.GETFunction(34)
+                    nTargetLv = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_TARGET_LUMINANCE)
                     m_TVWall_items(nMonitorIndex).SetTargetLv(nTargetLv)
                 End If
             Next nMonitorIndex
@@ -88,7 +88,7 @@ Partial Public Class Venus
             '   Only Current .
             '------------------------------------------------------------
         Else
-            nRet = m_clsColorCalibration.clsComPortServ.GETFunction(36, cModelName)
+            nRet = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_CUSTOMER_MODEL_NAME, cModelName)
             If nRet = 255 Then
                 'No Response
                 m_TVWall_items(GetCurrentMonitorID()).SetRS232Connect(False)
@@ -97,7 +97,7 @@ Partial Public Class Venus
                 m_TVWall_items(GetCurrentMonitorID()).SetModel_Name(cModelName)
 
                 nTargetLv = 0
-                nTargetLv = m_clsColorCalibration.clsComPortServ.GETFunction(34)
+                nTargetLv = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_TARGET_LUMINANCE)
                 m_TVWall_items(GetCurrentMonitorID()).SetTargetLv(nTargetLv)
             End If
             DoConnection = True
@@ -248,13 +248,13 @@ Partial Public Class Venus
         If m_TVWall_items(m_CurrnetMonitorID).GetRS232Connect() Then
             ' 0 means no source. For 1, a second query chooses internal (0) or external (anything
             ' else). Any other value raises RS232 102.
-            nRet = m_clsColorCalibration.clsComPortServ.GETFunction(5)
+            nRet = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_SOURCE_STATUS)
             ' The 400 ms wait runs after the first query, whatever it returned.
             m_clsColorCalibration.clsComPortServ.Wait(400)
             If nRet = 0 Then
                 m_TVWall_items(m_CurrnetMonitorID).SetSourceStatus(SourceStatus_t.NoSource)
             ElseIf nRet = 1 Then
-                If m_clsColorCalibration.clsComPortServ.GETFunction(18) = 0 Then
+                If m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_PATTERN_EN) = 0 Then
                     m_TVWall_items(m_CurrnetMonitorID).SetSourceStatus(SourceStatus_t.Internal)
                 Else
                     m_TVWall_items(m_CurrnetMonitorID).SetSourceStatus(SourceStatus_t.External)
@@ -390,7 +390,7 @@ Partial Public Class Venus
                     ' Set CT to User Mode 
                     '-------------------------------------------
                     m_clsColorCalibration.SetColorParameter()       'CT index and matrix slot of the project's CT, as DoRestore uses
-                    m_clsColorCalibration.clsComPortServ.SETFunction(CUInt(m_clsColorCalibration.m_eCTIdx), 12)
+                    m_clsColorCalibration.clsComPortServ.SETFunction(CUInt(m_clsColorCalibration.m_eCTIdx), cls_ColorCalibration.USER_CT_SELECT)
                     ' The CT is set to user mode and given 200 ms before the gamma table is read.
                     ' A failed SetGammaTable raises Tool 101.
                     m_clsColorCalibration.clsComPortServ.Wait(200)
@@ -501,7 +501,7 @@ Partial Public Class Venus
         Try
             ' A failed status query or a failed write both come back as an exception, not as
             ' False.
-            nPrjStatus = m_clsColorCalibration.clsComPortServ.GETFunction(21) 'get project Status
+            nPrjStatus = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_GET_SN) 'get project Status
             ' The file name is built from the project, the screen's project status, the monitor
             ' ID, the target CT and the gamma. Single.ToString follows the current culture, so
             ' gamma 2.2 with CT 6500 ends in "_CT6500_G2.2.lut" on one machine and "_G2,2" on

@@ -1062,8 +1062,7 @@ Partial Public Class Venus
                     ' SETFunction runs, so the broadcast target must be in place before the send.
                     Me.m_CmdMonitorID = 99
                 End If
-                ' &H20 is the function code passed to SETFunction, and pattern is its value.
-                Me.m_clsColorCalibration.clsComPortServ.SETFunction(pattern, &H20)
+                Me.m_clsColorCalibration.clsComPortServ.SETFunction(pattern, cls_ColorCalibration.USER_CENTER_PATTERN)
 
                 ' Every path that takes the isAll branch ends with SetMonitorID(1), including a
                 ' successful send, a missing RS232 connection and a caught MyException.
