@@ -265,21 +265,21 @@ Partial Public Class Venus
         End If
     End Sub
     Public Sub CheckDeviceStatus(ByVal CheckItem As CheckDevice_t)
-        Dim nTarget As Integer = 0
+        Dim nFirstItem As Integer = 0
         Dim bIsConnectAll As Boolean = False
         '--------------------------------------------
         '   decide from which index to check
         '--------------------------------------------
         If CheckItem <> CheckDevice_t.All Then
-            nTarget = CheckItem                 'only check one item
+            nFirstItem = CheckItem              'only check one item
         End If
 
         Try
             Dim i As Integer
             ' CheckDevice_t.All must stay the highest value. With All the loop runs from 0, so
-            ' comPort [0] is always checked before Meter [1]. With a single item, nTarget equals
+            ' comPort [0] is always checked before Meter [1]. With a single item, nFirstItem equals
             ' CheckItem and only that case runs.
-            For i = nTarget To CheckItem    'firstindex to lastindex
+            For i = nFirstItem To CheckItem 'firstindex to lastindex
 
                 Select Case i
                     Case CheckDevice_t.All
@@ -376,7 +376,7 @@ Partial Public Class Venus
     Public Function SetBackup()
         Dim cLineData As String = ""
 
-        Dim bIsMode1 As Boolean = False
+        Dim bIsWrite As Boolean = False
         Dim bResult As Boolean = False
         Try
 
@@ -399,14 +399,14 @@ Partial Public Class Venus
                     ' Set Gamma Table
                     '-------------------------------------------
                     m_GammaTable = New String(2) {"", "", ""}      'reading appends to the lines
-                    If m_clsColorCalibration.SetGammaTable(bIsMode1, cLineData) = False Then    'Set Gamma Table (0~4096,0~4096,0~4096) 
+                    If m_clsColorCalibration.SetGammaTable(bIsWrite, cLineData) = False Then    'Set Gamma Table (0~4096,0~4096,0~4096) 
                         Throw New MyException(MyException.Err_Class_t.Tool, 101)
                     End If
                 Else
                     Throw New MyException(MyException.Err_Class_t.Tool, 102)
                 End If
 
-                m_clsColorCalibration.SetPWMValue(bIsMode1, cLineData)          'Set PWM Value
+                m_clsColorCalibration.SetPWMValue(bIsWrite, cLineData)          'Set PWM Value
 
 
                 MAValue_Update(True, 0)                'Set RGB Gain & Offset  
@@ -495,18 +495,18 @@ Partial Public Class Venus
 
     Public Function DoBackup(ByRef cBackupName As String)
         DoBackup = False
-        Dim nPrjStatus As Integer = 0
+        Dim nSerialNo As Integer = 0
         Dim cFileName As String = ""
 
         Try
-            ' A failed status query or a failed write both come back as an exception, not as
+            ' A failed query or a failed write both come back as an exception, not as
             ' False.
-            nPrjStatus = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_GET_SN) 'get project Status
-            ' The file name is built from the project, the screen's project status, the monitor
+            nSerialNo = m_clsColorCalibration.clsComPortServ.GETFunction(cls_ColorCalibration.USER_GET_SN) 'get serial number
+            ' The file name is built from the project, the screen's serial number, the monitor
             ' ID, the target CT and the gamma. Single.ToString follows the current culture, so
             ' gamma 2.2 with CT 6500 ends in "_CT6500_G2.2.lut" on one machine and "_G2,2" on
             ' another.
-            cFileName = "\Output\" + m_cProjectName + "_S" + Format(nPrjStatus, "00000") + "_M" + Format(m_CurrnetMonitorID, CStr(0)) + "_CT" + m_nTargetCT.ToString() + "_G" + m_sTargetGamma.ToString() + ".lut"
+            cFileName = "\Output\" + m_cProjectName + "_S" + Format(nSerialNo, "00000") + "_M" + Format(m_CurrnetMonitorID, CStr(0)) + "_CT" + m_nTargetCT.ToString() + "_G" + m_sTargetGamma.ToString() + ".lut"
 
             ' This writes whatever m_cBackupData holds, which SetBackup builds. Passing False
             ' overwrites an existing file of the same name. Encoding.Default is the system ANSI
