@@ -1037,7 +1037,7 @@ Partial Public Class Venus
 #End Region
 
 #Region "Center Pattern"
-    Private Sub CenterPatternToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CenterPattern_MenuItem_lay2.Click
+    Private Sub CenterPattern_MenuItem_lay2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CenterPattern_MenuItem_lay2.Click
         CenterPattern_Frm.ShowDialog()
     End Sub
 
