@@ -506,7 +506,7 @@ Partial Public Class Venus
             ' ID, the target CT and the gamma. Single.ToString follows the current culture, so
             ' gamma 2.2 with CT 6500 ends in "_CT6500_G2.2.lut" on one machine and "_G2,2" on
             ' another.
-            cFileName = "\Output\" + m_cProjectName + "_S" + Format(nSerialNo, "00000") + "_M" + Format(m_CurrnetMonitorID, CStr(0)) + "_CT" + m_nTargetCT.ToString() + "_G" + m_sTargetGamma.ToString() + ".lut"
+            cFileName = "\Output\" + m_cProjectName + "_S" + Format(nSerialNo, "00000") + "_M" + Format(m_CurrnetMonitorID, "0") + "_CT" + m_nTargetCT.ToString() + "_G" + m_sTargetGamma.ToString() + ".lut"
 
             ' This writes whatever m_cBackupData holds, which SetBackup builds. Passing False
             ' overwrites an existing file of the same name. Encoding.Default is the system ANSI

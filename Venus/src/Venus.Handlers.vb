@@ -579,15 +579,15 @@ Partial Public Class Venus
             Me.Panel_Tab_TVWall.BackgroundImage = My.Resources.tab_TV_Wall_click
             Me.Panel_Tab_Advance.BackgroundImage = My.Resources.tab_Advance
 
-            Me.Label_Tab_TVWall.ForeColor = Color.FromArgb(CType(57, Byte), CType(57, Byte), CType(57, Byte))
-            Me.Label_Tab_Advance.ForeColor = Color.FromArgb(CType(214, Byte), CType(214, Byte), CType(214, Byte))
+            Me.Label_Tab_TVWall.ForeColor = Color.FromArgb(57, 57, 57)
+            Me.Label_Tab_Advance.ForeColor = Color.FromArgb(214, 214, 214)
         Else
             ' ////// Advance Tab /////////
             Me.Panel_Tab_TVWall.BackgroundImage = My.Resources.tab_TV_Wall
             Me.Panel_Tab_Advance.BackgroundImage = My.Resources.tab_Advance_click
 
-            Me.Label_Tab_TVWall.ForeColor = Color.FromArgb(CType(214, Byte), CType(214, Byte), CType(214, Byte))
-            Me.Label_Tab_Advance.ForeColor = Color.FromArgb(CType(57, Byte), CType(57, Byte), CType(57, Byte))
+            Me.Label_Tab_TVWall.ForeColor = Color.FromArgb(214, 214, 214)
+            Me.Label_Tab_Advance.ForeColor = Color.FromArgb(57, 57, 57)
         End If
 
         ' The Advance pages work on the current monitor; Manual adjust starts from its values.
