@@ -1291,17 +1291,17 @@ Public Class cls_ColorCalibration
     Private Function DisplayMovei1d3()
         Dim strMsg As String = ""
         Dim strResult As String = ""
-        Dim Color As Short = 3
+        Dim nCenterPattern As Short = 3
         Dim bIsWhite As Boolean = False
 
-        clsComPortServ.SETFunction(Color, USER_CENTER_PATTERN)
+        clsComPortServ.SETFunction(nCenterPattern, USER_CENTER_PATTERN)
 
         strMsg = Venus.RM.GetString("IDS_CalMsg_O_002") & " : ID = " & Venus.GetCurrentMonitorID
         strResult = CInt(MsgBox(strMsg, MsgBoxStyle.Question + MsgBoxStyle.YesNo))
 
-        Color = 0
+        nCenterPattern = 0
 
-        clsComPortServ.SETFunction(Color, USER_CENTER_PATTERN)    ' off
+        clsComPortServ.SETFunction(nCenterPattern, USER_CENTER_PATTERN)    ' off
 
         If strResult = MsgBoxResult.Yes Then
             Return True
@@ -1345,9 +1345,9 @@ Public Class cls_ColorCalibration
     ''' </summary>
     Private Function BL_Compensate()
         Dim bResult As Boolean = False
-        Dim gamma As New ColorCalibration.ColorCalibration
+        Dim GammaGen As New ColorCalibration.ColorCalibration
         Dim J As Integer = 0
-        Dim bIsOffset As Boolean = False
+        Dim bIsDone As Boolean = False
         Dim bIsAuto As Boolean = True
         Dim CalID As Integer = Venus.GetCurrentMonitorID
 
@@ -1379,7 +1379,7 @@ Public Class cls_ColorCalibration
                                     MsgBox(Venus.RM.GetString("IDS_WARNING") & "!ID : " & CalDataList(J).ID & Venus.RM.GetString("IDS_CalMsg_F_P_012"))
                                 Else
                                     Venus.SetMonitorID(CalDataList(J).ID)
-                                    m_nBLSetDefaultPWM = gamma.CalculatePWMValue(m_BLTargetLV, CalDataList(J).BLCoff_m, CalDataList(J).BLCoff_b)
+                                    m_nBLSetDefaultPWM = GammaGen.CalculatePWMValue(m_BLTargetLV, CalDataList(J).BLCoff_m, CalDataList(J).BLCoff_b)
                                     clsComPortServ.SETFunction(m_nBLSetDefaultPWM, USER_PWM_MAX)
 
                                     ' Warns when a monitor's last measured luminance differs from
@@ -1407,7 +1407,7 @@ Public Class cls_ColorCalibration
                             If Venus.m_TVWall_items(CalDataList(J).ID).GetRS232Connect = False Then
                                 MsgBox(Venus.RM.GetString("IDS_WARNING") & "!ID : " & CalDataList(J).ID & Venus.RM.GetString("IDS_CalMsg_F_P_012"))
                             Else
-                                m_nBLSetDefaultPWM = gamma.CalculatePWMValue(m_BLTargetLV, CalDataList(J).BLCoff_m, CalDataList(J).BLCoff_b)
+                                m_nBLSetDefaultPWM = GammaGen.CalculatePWMValue(m_BLTargetLV, CalDataList(J).BLCoff_m, CalDataList(J).BLCoff_b)
                                 clsComPortServ.SETFunction(m_nBLSetDefaultPWM, USER_PWM_MAX)
 
                                 If Math.Abs(CalDataList(J).LastLv - m_BLTargetLV) >= 100 Then
@@ -1420,10 +1420,10 @@ Public Class cls_ColorCalibration
                 End If
             End If
 
-            bIsOffset = True
+            bIsDone = True
             Venus.SetMonitorID(CalDataList(m_nCalCnt - 1).ID)
 
-            Return bIsOffset
+            Return bIsDone
         Catch ex As MyException
             Throw
         Catch ex As Exception
@@ -1526,7 +1526,7 @@ Public Class cls_ColorCalibration
         Dim FileName As String = ""
         Dim nCount As Integer = 0
         Dim strPrefix As String = ""
-        Dim nRet As Integer
+        Dim nFileNum As Integer
         Dim I As Integer, K As Integer
 
         If m_bIsCalAll Then
@@ -1539,23 +1539,23 @@ Public Class cls_ColorCalibration
 
         FileName = Mid(FileName, 1, InStrRev(FileName, ".")) & "csv"
 
-        nRet = FreeFile()
-        FileOpen(nRet, FileName, OpenMode.Output, OpenAccess.Write, OpenShare.[Shared])
+        nFileNum = FreeFile()
+        FileOpen(nFileNum, FileName, OpenMode.Output, OpenAccess.Write, OpenShare.[Shared])
 
-        WriteLine(nRet, "Level", "R", "G", "B")
+        WriteLine(nFileNum, "Level", "R", "G", "B")
 
         For I = 0 To 1023
-            Print(nRet, Format(I, "0000") & ",")
+            Print(nFileNum, Format(I, "0000") & ",")
 
             For K = 0 To 2
-                Print(nRet, CStr(m_GammaTable(K, I)) & ",")
+                Print(nFileNum, CStr(m_GammaTable(K, I)) & ",")
             Next K
 
-            PrintLine(nRet, "")
+            PrintLine(nFileNum, "")
 
         Next I
 
-        FileClose(nRet)
+        FileClose(nFileNum)
     End Sub
 
     Private Sub SaveRawData(ByRef ColorSel As UShort)
@@ -1564,7 +1564,7 @@ Public Class cls_ColorCalibration
         Dim FileName As String = ""
         Dim nCount As Integer = 0
         Dim strPrefix As String = ""
-        Dim nRet As Integer
+        Dim nFileNum As Integer
         Dim I As Integer, K As Integer
         Const LevelMax = 1040
         Const ColorMax = 9
@@ -1577,25 +1577,25 @@ Public Class cls_ColorCalibration
 
         FileName = Mid(FileName, 1, InStrRev(FileName, ".")) & "csv"
 
-        nRet = FreeFile()
-        FileOpen(nRet, FileName, OpenMode.Output, OpenAccess.Write, OpenShare.[Shared])
+        nFileNum = FreeFile()
+        FileOpen(nFileNum, FileName, OpenMode.Output, OpenAccess.Write, OpenShare.[Shared])
 
         Select Case ColorSel
             Case ColorType.White
-                WriteLine(nRet, "W")
-                WriteLine(nRet, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
+                WriteLine(nFileNum, "W")
+                WriteLine(nFileNum, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
             Case ColorType.Red
-                WriteLine(nRet, "R")
-                WriteLine(nRet, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
+                WriteLine(nFileNum, "R")
+                WriteLine(nFileNum, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
             Case ColorType.Green
-                WriteLine(nRet, "G")
-                WriteLine(nRet, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
+                WriteLine(nFileNum, "G")
+                WriteLine(nFileNum, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
             Case ColorType.Blue
-                WriteLine(nRet, "B")
-                WriteLine(nRet, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
+                WriteLine(nFileNum, "B")
+                WriteLine(nFileNum, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z")
             Case ColorType.All
-                WriteLine(nRet, "", "", "W", "", "", "", "", "", "R", "", "", "G", "", "", "B", "")
-                WriteLine(nRet, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z", "X", "Y", "Z", "X", "Y", "Z", "X", "Y", "Z")
+                WriteLine(nFileNum, "", "", "W", "", "", "", "", "", "R", "", "", "G", "", "", "B", "")
+                WriteLine(nFileNum, m_nMeasureCnt, "Level", "x", "y", "L", "X", "Y", "Z", "X", "Y", "Z", "X", "Y", "Z", "X", "Y", "Z")
 
         End Select
 
@@ -1603,26 +1603,26 @@ Public Class cls_ColorCalibration
         ' G and B. That is 17 fields plus a trailing comma. The second header row starts with the
         ' sample count.
         For I = 0 To m_nMeasureCnt - 1
-            Print(nRet, Format(I, "000") & ",")
+            Print(nFileNum, Format(I, "000") & ",")
 
-            Print(nRet, CStr(m_nRefLevel(I)) & ",")
+            Print(nFileNum, CStr(m_nRefLevel(I)) & ",")
 
             For K = 0 To 3
                 If K = 0 Then
-                    Print(nRet, CalDataList(m_nCalCnt - 1).RawData(K, I).sx & ",")           'x
-                    Print(nRet, CalDataList(m_nCalCnt - 1).RawData(K, I).sy & ",")           'y
-                    Print(nRet, CalDataList(m_nCalCnt - 1).RawData(K, I).Lv & ",")           'Lv
+                    Print(nFileNum, CalDataList(m_nCalCnt - 1).RawData(K, I).sx & ",")           'x
+                    Print(nFileNum, CalDataList(m_nCalCnt - 1).RawData(K, I).sy & ",")           'y
+                    Print(nFileNum, CalDataList(m_nCalCnt - 1).RawData(K, I).Lv & ",")           'Lv
                 End If
-                Print(nRet, CalDataList(m_nCalCnt - 1).RawData(K, I).X & ",")            'X
-                Print(nRet, CalDataList(m_nCalCnt - 1).RawData(K, I).Y & ",")            'Y
-                Print(nRet, CalDataList(m_nCalCnt - 1).RawData(K, I).Z & ",")            'Z
+                Print(nFileNum, CalDataList(m_nCalCnt - 1).RawData(K, I).X & ",")            'X
+                Print(nFileNum, CalDataList(m_nCalCnt - 1).RawData(K, I).Y & ",")            'Y
+                Print(nFileNum, CalDataList(m_nCalCnt - 1).RawData(K, I).Z & ",")            'Z
             Next K
 
-            PrintLine(nRet, "")
+            PrintLine(nFileNum, "")
 
         Next I
 
-        FileClose(nRet)
+        FileClose(nFileNum)
     End Sub
 
     Public Sub SetGammaRange(ByVal AdjRange As Short)               'AdjRange group max count =31
@@ -1870,8 +1870,8 @@ Public Class cls_ColorCalibration
         Dim gammaDelta As sColor
 
         Dim I As Integer
-        Dim J As Integer
-        Dim Y As Integer
+        Dim nOffset As Integer
+        Dim nLength As Integer
         Dim xDeltaX As Single = 0       'For Tool Delta 
         Dim yDeltaY As Single = 0       'For Tool Delta 
         Dim GammaValue_Adj(m_Gamma_Table_Num_Max) As sColor
@@ -1880,10 +1880,10 @@ Public Class cls_ColorCalibration
 
         gammaDelta = New sColor
 
-        J = 0
-        Y = m_Gamma_Table_Num_Max
+        nOffset = 0
+        nLength = m_Gamma_Table_Num_Max
 
-        Dim X As Integer = 0
+        Dim nAdjustCnt As Integer = 0
         Dim Status As Boolean = False
 
         Try
@@ -1896,7 +1896,7 @@ Public Class cls_ColorCalibration
             GammaGen.ERROR_RANGE_X = ERROR_RANGE_X
             GammaGen.ERROR_RANGE_Y = ERROR_RANGE_Y
 
-            X = 0
+            nAdjustCnt = 0
             clsComPortServ.PatternOut(ColorType.White, AdjustLevel)
             For I = 0 To AdjTimes
                 CheckCalCancel()
@@ -1916,19 +1916,19 @@ Public Class cls_ColorCalibration
 
                 If Math.Abs(yDeltaY) >= GammaGen.ERROR_RANGE_Y Or Math.Abs(xDeltaX) >= GammaGen.ERROR_RANGE_X Then
                     'Error out of range, adjust gamma table
-                    If X = 0 Then               'Default value
+                    If nAdjustCnt = 0 Then               'Default value
                         'Get new GammaTable
-                        J = Math.Max((m_Gamma_Table_Num_Max / 2), (AdjustLevel * 4 - m_Gamma_Table_Num_Max / 2))
-                        If J = 0 Then Y = m_Gamma_Table_Num_Max / 2
+                        nOffset = Math.Max((m_Gamma_Table_Num_Max / 2), (AdjustLevel * 4 - m_Gamma_Table_Num_Max / 2))
+                        If nOffset = 0 Then nLength = m_Gamma_Table_Num_Max / 2
 
                         ' The window starts at Max(m_Gamma_Table_Num_Max / 2, AdjustLevel * 4 -
                         ' m_Gamma_Table_Num_Max / 2), rounded to an Integer. Example with 31:
                         ' level 128 gives 512 - 15.5 = 496.5, stored as 496, for a window of
                         ' 496..527; level 2 gives 15.5, stored as 16. The window is read only
                         ' before the first correction, so later corrections accumulate.
-                        GetGammaTable(J, Y, GammaValue_Adj)
+                        GetGammaTable(nOffset, nLength, GammaValue_Adj)
 
-                        GetGammaTable(J, Y, GammaValue_R)
+                        GetGammaTable(nOffset, nLength, GammaValue_R)
 
                     End If
 
@@ -1983,23 +1983,23 @@ Public Class cls_ColorCalibration
                     ' passes 0 and 1 are single-axis and passes 2..5 combined. Each correction is
                     ' applied to the window in memory, summed into gammaDelta and written to the
                     ' panel.
-                    GammaGen.AdjustGammaTable(J, Y, GammaValue_Adj, Delta)
+                    GammaGen.AdjustGammaTable(nOffset, nLength, GammaValue_Adj, Delta)
 
                     gammaDelta.Red = gammaDelta.Red + Delta.Red
                     gammaDelta.Green = gammaDelta.Green + Delta.Green
                     gammaDelta.Blue = gammaDelta.Blue + Delta.Blue
 
                     'Write new GammaTable to IC
-                    clsComPortServ.SETGammaLUTFunction(GammaValue_Adj, J, m_Gamma_CRC_Num_Max, m_Gamma_Table_Num_Max)
+                    clsComPortServ.SETGammaLUTFunction(GammaValue_Adj, nOffset, m_Gamma_CRC_Num_Max, m_Gamma_Table_Num_Max)
 
-                    X = X + 1
+                    nAdjustCnt = nAdjustCnt + 1
                 Else
-                    If X <> 0 Then
+                    If nAdjustCnt <> 0 Then
                         ' This three-argument overload copies the tuned window back into
                         ' m_GammaTable so later saves include it. If no reading converges, the
                         ' panel keeps the last written window while m_GammaTable keeps the untuned
                         ' values.
-                        SetGammaTable(J, Y, GammaValue_Adj)
+                        SetGammaTable(nOffset, nLength, GammaValue_Adj)
                     End If
 
                     Status = True
@@ -2218,25 +2218,24 @@ Public Class cls_ColorCalibration
         Dim DataArray(3, 2) As UShort       ' R, G, B Color data array. each color have 3 value.
         Dim preDataArray(2, 2) As UShort
         Dim nType As Integer = 0
-        Dim flag1 As Single = 1
-        Dim flag2 As Single = 1
+        Dim sngStepX As Single = 1
+        Dim sngStepY As Single = 1
         Dim dDeltaX As Single = 1
         Dim dDeltaY As Single = 1
         Dim BStatus(2) As GamutAdjStatus_t              'Judging data come true. 
         Dim sumDataArray(2) As Integer
-        Dim nRecoverRatio As Single = 1
+        Dim sngRecoverRatio As Single = 1
         Dim sngRatioStep As Single = 0
-        Dim Max_Data As Integer = 256
+        Dim nMaxRowSum As Integer = 256
         Dim sumColorArray(2) As Integer
         Dim bIsAdjust As Boolean = True
         Dim nCount As Integer = 0
-        ' sngTarGetDelta_y (0.007) is the tolerance on both x and y of each primary.
-        ' sngTarGetDelta_x (0.003) is the tolerance on both x and y of white.
-        Dim sngTarGetDelta_y As Single = 0.007
-        Dim sngTarGetDelta_x As Single = 0.003
+        ' Each tolerance applies to both x and y.
+        Dim sngPrimaryTolerance As Single = 0.007
+        Dim sngWhiteTolerance As Single = 0.003
         Dim sngErrorAdjustMAX As Single
-        Dim nTempData As Single
-        Dim Flag As Integer
+        Dim sngNewValue As Single
+        Dim nStep As Integer
         Dim nAdjColor As Integer
         Dim xy_default As sxy
         Dim I As Integer
@@ -2284,7 +2283,7 @@ Public Class cls_ColorCalibration
                 ' makes it 1.007, more than any gap between two chromaticity coordinates in 0..1,
                 ' so the primary loops stop on the next pass.
                 If nCount > 15 Then
-                    sngTarGetDelta_y = sngTarGetDelta_y + 1
+                    sngPrimaryTolerance = sngPrimaryTolerance + 1
                     nCount = 0
                 End If
 
@@ -2292,8 +2291,8 @@ Public Class cls_ColorCalibration
                     ' Adjust the R, G, B primaries to the target gamut.
                     For I = 1 To 3
                         nType = 0
-                        flag1 = 1.0
-                        flag2 = 1.0
+                        sngStepX = 1.0
+                        sngStepY = 1.0
 
                         clsComPortServ.PatternOut(I, 255)
                         clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
@@ -2307,69 +2306,69 @@ Public Class cls_ColorCalibration
 
                         ' Red's x is steered through DataArray(2,0) and its y through
                         ' DataArray(1,0). Green uses (0,1) for x and (2,1) for y, and blue uses
-                        ' (0,2) for x and (1,2) for y. Each step moves one element by Flag, which
+                        ' (0,2) for x and (1,2) for y. Each step moves one element by nStep, which
                         ' is 1 on every path here.
-                        While Math.Abs(dDeltaX) > sngTarGetDelta_y Or Math.Abs(dDeltaY) > sngTarGetDelta_y
+                        While Math.Abs(dDeltaX) > sngPrimaryTolerance Or Math.Abs(dDeltaY) > sngPrimaryTolerance
 
-                            Flag = 1
-                            While Math.Abs(dDeltaX) > sngTarGetDelta_y
+                            nStep = 1
+                            While Math.Abs(dDeltaX) > sngPrimaryTolerance
 
                                 If I = 1 Then
                                     If dDeltaX >= 0 Then
-                                        flag1 = Flag
+                                        sngStepX = nStep
                                     Else
-                                        flag1 = 0 - Flag
+                                        sngStepX = 0 - nStep
                                     End If
 
-                                    ' nTempData is Single, so a step below zero shows up here as
+                                    ' sngNewValue is Single, so a step below zero shows up here as
                                     ' -1 instead of overflowing the UShort element. The GoTo then
                                     ' skips the assignment and the element stays at 0.
-                                    nTempData = DataArray(2, I - 1) + flag1
+                                    sngNewValue = DataArray(2, I - 1) + sngStepX
 
-                                    If nTempData < 0 Then
-                                        GoTo TempReturn1
+                                    If sngNewValue < 0 Then
+                                        GoTo ApplyXStep
                                     Else
-                                        DataArray(2, I - 1) = DataArray(2, I - 1) + flag1
+                                        DataArray(2, I - 1) = DataArray(2, I - 1) + sngStepX
                                     End If
 
                                 ElseIf I = 2 Then
                                     If dDeltaX >= 0 Then
-                                        flag1 = 0 - Flag
+                                        sngStepX = 0 - nStep
                                     Else
-                                        flag1 = Flag
+                                        sngStepX = nStep
                                     End If
 
-                                    nTempData = DataArray(0, I - 1) + flag1
+                                    sngNewValue = DataArray(0, I - 1) + sngStepX
 
-                                    If nTempData < 0 Then
-                                        GoTo TempReturn1
+                                    If sngNewValue < 0 Then
+                                        GoTo ApplyXStep
                                     Else
-                                        DataArray(0, I - 1) = DataArray(0, I - 1) + flag1
+                                        DataArray(0, I - 1) = DataArray(0, I - 1) + sngStepX
                                     End If
 
                                 ElseIf I = 3 Then
                                     If dDeltaX >= 0 Then
-                                        flag1 = 0 - Flag
+                                        sngStepX = 0 - nStep
                                     Else
-                                        flag1 = Flag
+                                        sngStepX = nStep
                                     End If
 
-                                    nTempData = DataArray(0, I - 1) + flag1
+                                    sngNewValue = DataArray(0, I - 1) + sngStepX
 
-                                    If nTempData < 0 Then
-                                        GoTo TempReturn1
+                                    If sngNewValue < 0 Then
+                                        GoTo ApplyXStep
                                     Else
-                                        DataArray(0, I - 1) = DataArray(0, I - 1) + flag1
+                                        DataArray(0, I - 1) = DataArray(0, I - 1) + sngStepX
                                     End If
 
                                 End If
-TempReturn1:
+ApplyXStep:
                                 clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
                                 clsComPortServ.Wait(200)
                                 Venus.i1d3Measure()
 
-                                If dDeltaX * (Venus.i1d3.sx - m_TarRGB(I - 1).x) < 0 And Flag = 5 Then
-                                    Flag = 1
+                                If dDeltaX * (Venus.i1d3.sx - m_TarRGB(I - 1).x) < 0 And nStep = 5 Then
+                                    nStep = 1
                                 End If
 
                                 dDeltaX = Venus.i1d3.sx - m_TarRGB(I - 1).x
@@ -2380,7 +2379,7 @@ TempReturn1:
                                 ' again. Once that term passes 255, the matrix is copied and the
                                 ' GoTo leaves the whole Do loop. This skips white restore and
                                 ' verification, so CalibrationResult stays False.
-                                If nTempData < 0 Then
+                                If sngNewValue < 0 Then
                                     DataArray(I - 1, I - 1) = DataArray(I - 1, I - 1) + 10
 
                                     If DataArray(I - 1, I - 1) > 255 Then
@@ -2390,10 +2389,10 @@ TempReturn1:
                                             Next sngColumn
                                         Next sngRow
 
-                                        GoTo TempReturn
+                                        GoTo GamutDone
                                     End If
 
-                                    nTempData = 0
+                                    sngNewValue = 0
                                     clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
                                     clsComPortServ.Wait(200)
                                     Venus.i1d3Measure()
@@ -2404,60 +2403,60 @@ TempReturn1:
 
                             dDeltaY = Venus.i1d3.sy - m_TarRGB(I - 1).y
                             nType = 0
-                            sngErrorAdjustMAX = sngTarGetDelta_y
-                            Flag = 1
+                            sngErrorAdjustMAX = sngPrimaryTolerance
+                            nStep = 1
 
                             While Math.Abs(dDeltaY) > sngErrorAdjustMAX
 
                                 If I = 1 Then
                                     If dDeltaY >= 0 Then
-                                        flag2 = 0 - Flag
+                                        sngStepY = 0 - nStep
                                     Else
-                                        flag2 = Flag
+                                        sngStepY = nStep
                                     End If
 
-                                    nTempData = DataArray(1, I - 1) + flag2
+                                    sngNewValue = DataArray(1, I - 1) + sngStepY
 
-                                    If nTempData < 0 Then
-                                        GoTo TempReturn2
+                                    If sngNewValue < 0 Then
+                                        GoTo ApplyYStep
                                     Else
-                                        DataArray(1, I - 1) = DataArray(1, I - 1) + flag2
+                                        DataArray(1, I - 1) = DataArray(1, I - 1) + sngStepY
                                     End If
 
                                 ElseIf I = 2 Then
 
                                     If dDeltaY >= 0 Then
-                                        flag2 = Flag
+                                        sngStepY = nStep
                                     Else
-                                        flag2 = 0 - Flag
+                                        sngStepY = 0 - nStep
                                     End If
 
-                                    nTempData = DataArray(2, I - 1) + flag2
+                                    sngNewValue = DataArray(2, I - 1) + sngStepY
 
-                                    If nTempData < 0 Then
-                                        GoTo TempReturn2
+                                    If sngNewValue < 0 Then
+                                        GoTo ApplyYStep
                                     Else
-                                        DataArray(2, I - 1) = DataArray(2, I - 1) + flag2
+                                        DataArray(2, I - 1) = DataArray(2, I - 1) + sngStepY
                                     End If
 
                                 ElseIf I = 3 Then
 
                                     If dDeltaY >= 0 Then
-                                        flag2 = 0 - Flag
+                                        sngStepY = 0 - nStep
                                     Else
-                                        flag2 = Flag
+                                        sngStepY = nStep
                                     End If
 
-                                    nTempData = DataArray(1, I - 1) + flag2
+                                    sngNewValue = DataArray(1, I - 1) + sngStepY
 
-                                    If nTempData < 0 Then
-                                        GoTo TempReturn2
+                                    If sngNewValue < 0 Then
+                                        GoTo ApplyYStep
                                     Else
-                                        DataArray(1, I - 1) = DataArray(1, I - 1) + flag2
+                                        DataArray(1, I - 1) = DataArray(1, I - 1) + sngStepY
                                     End If
 
                                 End If
-TempReturn2:
+ApplyYStep:
                                 clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
                                 clsComPortServ.Wait(200)
                                 Venus.i1d3Measure()
@@ -2465,7 +2464,7 @@ TempReturn2:
                                 dDeltaY = Venus.i1d3.sy - m_TarRGB(I - 1).y
                                 nType = nType + 1
 
-                                If nTempData < 0 Then
+                                If sngNewValue < 0 Then
                                     DataArray(I - 1, I - 1) = DataArray(I - 1, I - 1) + 10
 
                                     If DataArray(I - 1, I - 1) > 255 Then
@@ -2475,10 +2474,10 @@ TempReturn2:
                                             Next sngColumn
                                         Next sngRow
 
-                                        GoTo TempReturn
+                                        GoTo GamutDone
                                     End If
 
-                                    nTempData = 0
+                                    sngNewValue = 0
                                     clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
                                     clsComPortServ.Wait(200)
                                     Venus.i1d3Measure()
@@ -2529,7 +2528,7 @@ TempReturn2:
 
                     clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
 
-                    While Math.Abs(dDeltaX) > sngTarGetDelta_x Or Math.Abs(dDeltaY) > sngTarGetDelta_x
+                    While Math.Abs(dDeltaX) > sngWhiteTolerance Or Math.Abs(dDeltaY) > sngWhiteTolerance
 
                         ' White is restored by scaling whole matrix columns: column 3 is steered
                         ' by y, column 1 by x and column 2 by y. Each column gets a coarse pass
@@ -2555,7 +2554,7 @@ TempReturn2:
                                     sngRatioStep = 0.01
                                 End If
 
-                                ' nRecoverRatio is one value shared by all three columns and both
+                                ' sngRecoverRatio is one value shared by all three columns and both
                                 ' passes. It is never reset, so a column starts from the ratio the
                                 ' previous one ended with. Example: a snapshot of 120 at ratio
                                 ' 1.02 gives 122.4, stored as 122 in the UShort element.
@@ -2563,13 +2562,13 @@ TempReturn2:
                                     While Math.Abs(dDeltaY) >= sngErrorAdjustMAX
 
                                         If dDeltaY >= 0 Then
-                                            nRecoverRatio = nRecoverRatio + sngRatioStep
+                                            sngRecoverRatio = sngRecoverRatio + sngRatioStep
                                         Else
-                                            nRecoverRatio = nRecoverRatio - sngRatioStep
+                                            sngRecoverRatio = sngRecoverRatio - sngRatioStep
                                         End If
 
                                         For K = 0 To 2
-                                            DataArray(K, nAdjColor - 1) = preDataArray(K, nAdjColor - 1) * nRecoverRatio
+                                            DataArray(K, nAdjColor - 1) = preDataArray(K, nAdjColor - 1) * sngRecoverRatio
                                         Next K
 
                                         clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
@@ -2582,13 +2581,13 @@ TempReturn2:
                                     While Math.Abs(dDeltaX) >= sngErrorAdjustMAX
 
                                         If dDeltaX >= 0 Then
-                                            nRecoverRatio = nRecoverRatio - sngRatioStep
+                                            sngRecoverRatio = sngRecoverRatio - sngRatioStep
                                         Else
-                                            nRecoverRatio = nRecoverRatio + sngRatioStep
+                                            sngRecoverRatio = sngRecoverRatio + sngRatioStep
                                         End If
 
                                         For K = 0 To 2
-                                            DataArray(K, nAdjColor - 1) = preDataArray(K, nAdjColor - 1) * nRecoverRatio
+                                            DataArray(K, nAdjColor - 1) = preDataArray(K, nAdjColor - 1) * sngRecoverRatio
                                         Next K
 
                                         clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
@@ -2601,13 +2600,13 @@ TempReturn2:
                                     While Math.Abs(dDeltaY) >= sngErrorAdjustMAX
 
                                         If dDeltaY >= 0 Then
-                                            nRecoverRatio = nRecoverRatio - sngRatioStep
+                                            sngRecoverRatio = sngRecoverRatio - sngRatioStep
                                         Else
-                                            nRecoverRatio = nRecoverRatio + sngRatioStep
+                                            sngRecoverRatio = sngRecoverRatio + sngRatioStep
                                         End If
 
                                         For K = 0 To 2
-                                            DataArray(K, nAdjColor - 1) = preDataArray(K, nAdjColor - 1) * nRecoverRatio
+                                            DataArray(K, nAdjColor - 1) = preDataArray(K, nAdjColor - 1) * sngRecoverRatio
                                         Next K
 
                                         clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, DataArray)
@@ -2645,11 +2644,11 @@ TempReturn2:
                         End If
 
                         If I = 0 Then
-                            If Math.Abs(dDeltaX) > sngTarGetDelta_x Or Math.Abs(dDeltaY) > sngTarGetDelta_x Then
+                            If Math.Abs(dDeltaX) > sngWhiteTolerance Or Math.Abs(dDeltaY) > sngWhiteTolerance Then
                                 CalibrationResult = False
                             End If
                         Else
-                            If Math.Abs(dDeltaX) > sngTarGetDelta_y Or Math.Abs(dDeltaY) > sngTarGetDelta_y Then
+                            If Math.Abs(dDeltaX) > sngPrimaryTolerance Or Math.Abs(dDeltaY) > sngPrimaryTolerance Then
                                 CalibrationResult = False
                             End If
                         End If
@@ -2669,16 +2668,16 @@ TempReturn2:
                         ' sums 300, 250 and 240 give a factor of 220/300 ≈ 0.733, so the rows sum
                         ' to 220, about 183 and about 176. The scaled matrix is then verified
                         ' again, and a miss repeats the Do loop with it.
-                        Max_Data = 0
+                        nMaxRowSum = 0
                         For I = 0 To 2
-                            If sumColorArray(I) > Max_Data Then
-                                Max_Data = sumColorArray(I)
+                            If sumColorArray(I) > nMaxRowSum Then
+                                nMaxRowSum = sumColorArray(I)
                             End If
                         Next I
 
                         For I = 0 To 2
                             For J = 0 To 2
-                                DataArray(I, J) = DataArray(I, J) * (220 / Max_Data)
+                                DataArray(I, J) = DataArray(I, J) * (220 / nMaxRowSum)
                             Next J
                         Next I
 
@@ -2698,11 +2697,11 @@ TempReturn2:
                             End If
 
                             If I = 0 Then
-                                If Math.Abs(dDeltaX) > sngTarGetDelta_x Or Math.Abs(dDeltaY) > sngTarGetDelta_x Then
+                                If Math.Abs(dDeltaX) > sngWhiteTolerance Or Math.Abs(dDeltaY) > sngWhiteTolerance Then
                                     CalibrationResult = False
                                 End If
                             Else
-                                If Math.Abs(dDeltaX) > sngTarGetDelta_y Or Math.Abs(dDeltaY) > sngTarGetDelta_y Then
+                                If Math.Abs(dDeltaX) > sngPrimaryTolerance Or Math.Abs(dDeltaY) > sngPrimaryTolerance Then
                                     CalibrationResult = False
                                 End If
                             End If
@@ -2714,7 +2713,7 @@ TempReturn2:
                 End If
 
             Loop While CalibrationResult = False
-TempReturn:
+GamutDone:
 
             'Save to NVRAM
             If SaveGammaToNVRAM(m_Err_Msg) = False Then
