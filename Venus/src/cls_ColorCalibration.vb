@@ -924,9 +924,9 @@ Public Class cls_ColorCalibration
                         ' Tables that are not 12-bit are widened by shifting left 4 bits and
                         ' setting the low 4 bits. Example: 512 becomes 512 * 16 Or 15 = 8207, and
                         ' SaveAdjGammaTable shifts right by 4 to get 512 back.
-                        m_GammaTable(0, I - 1) = (CType(clsGammaGen.R(I) * 16, Int32) Or &HF)
-                        m_GammaTable(1, I - 1) = (CType(clsGammaGen.G(I) * 16, Int32) Or &HF)
-                        m_GammaTable(2, I - 1) = (CType(clsGammaGen.B(I) * 16, Int32) Or &HF)
+                        m_GammaTable(0, I - 1) = (clsGammaGen.R(I) * 16 Or &HF)
+                        m_GammaTable(1, I - 1) = (clsGammaGen.G(I) * 16 Or &HF)
+                        m_GammaTable(2, I - 1) = (clsGammaGen.B(I) * 16 Or &HF)
                     End If
                 Next
                 SaveGammaData()
@@ -1836,7 +1836,7 @@ Public Class cls_ColorCalibration
                 For LevelIdx As Integer = 0 To 1023
 
                     If LevelIdx = 0 Then                    'Whether switch off
-                        m_GammaTable(ColorIdx, LevelIdx) = CShort(0)
+                        m_GammaTable(ColorIdx, LevelIdx) = 0
                     Else
                         If Venus.m_LUTBit_12 = 1 Then            ' Raw -> Bits(12)
                             m_GammaTable(ColorIdx, LevelIdx) = arrResult(ColorIdx)(LevelIdx)
@@ -2065,7 +2065,7 @@ Public Class cls_ColorCalibration
             If Venus.m_LUTBit_12 = 1 Then        '12bit
                 GammaTable = GammaTable & CType(m_GammaTable(0, I), UInt16).ToString & ","
             Else                                    '10bit
-                GammaTable = GammaTable & CType((CType(m_GammaTable(0, I), UInt16) >> 4), UInt16).ToString & ","
+                GammaTable = GammaTable & (CType(m_GammaTable(0, I), UInt16) >> 4).ToString & ","
             End If
         Next
         GammaTable = GammaTable & "};" & vbNewLine
@@ -2074,7 +2074,7 @@ Public Class cls_ColorCalibration
             If Venus.m_LUTBit_12 = 1 Then
                 GammaTable = GammaTable & CType(m_GammaTable(1, I), UInt16).ToString & ","
             Else
-                GammaTable = GammaTable & CType((CType(m_GammaTable(1, I), UInt16) >> 4), UInt16).ToString & ","
+                GammaTable = GammaTable & (CType(m_GammaTable(1, I), UInt16) >> 4).ToString & ","
             End If
         Next
         GammaTable = GammaTable & "};" & vbNewLine
@@ -2083,7 +2083,7 @@ Public Class cls_ColorCalibration
             If Venus.m_LUTBit_12 = 1 Then
                 GammaTable = GammaTable & CType(m_GammaTable(2, I), UInt16).ToString & ","
             Else
-                GammaTable = GammaTable & CType((CType(m_GammaTable(2, I), UInt16) >> 4), UInt16).ToString & ","
+                GammaTable = GammaTable & (CType(m_GammaTable(2, I), UInt16) >> 4).ToString & ","
             End If
         Next
         GammaTable = GammaTable & "};" & vbNewLine
