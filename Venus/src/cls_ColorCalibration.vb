@@ -80,7 +80,7 @@ Public Class cls_ColorCalibration
     End Enum
 
     ''' <summary>
-    ''' Values are sent as USER_CT_SELECT; SetPanelToLinearGamma sends 3 (Custom) as a literal.
+    ''' Values are sent as USER_CT_SELECT.
     ''' </summary>
     Public Enum OSD_CTSelType As UShort
         Cool
@@ -959,7 +959,7 @@ Public Class cls_ColorCalibration
             Venus.CheckDeviceStatus(Venus.CheckDevice_t.All)
 
             ' Uploads in blocks of 32 entries; Lut is sized to one block.
-            SetGammaRange(31)
+            SetGammaRange(GAMMA_TABLE_UNIT_MAX)
             ReDim Lut(m_Gamma_Table_Num_Max)
             ' Both flags are True, so the table is written and LoadGammaTable's file dialog is
             ' skipped. The m_GammaTable built in ProduceLUT is what goes to the panel.
@@ -1060,11 +1060,11 @@ Public Class cls_ColorCalibration
                     MsgBox(Venus.RM.GetString("IDS_Cal_Done"))
                 Else
 
-                    ' MsgBox returns 6 for Yes. The counter is raised and the next ID chosen as
-                    ' the state moves to Prepare. A count above m_nTVWallTotal is an error.
+                    ' On Yes the counter is raised and the next ID chosen as the state moves to
+                    ' Prepare. A count above m_nTVWallTotal is an error.
                     If m_nCalCnt < Venus.m_nTVWallTotal Then 'Change the next cal sequence. 
                         ResMsg = MsgBox(Venus.RM.GetString("IDS_CalMsg_F_ALUT_005"), MsgBoxStyle.YesNo)
-                        If ResMsg = 6 Then
+                        If ResMsg = MsgBoxResult.Yes Then
                             eNextState = CalStateType.Prepare                'Set in only flow next state 
                             m_nCalCnt = m_nCalCnt + 1
                             SetCalID()
@@ -1223,7 +1223,7 @@ Public Class cls_ColorCalibration
                     Else
                         If m_nCalCnt < Venus.m_nTVWallTotal Then 'Change the next cal sequence. 
                             ResMsg = MsgBox(Venus.RM.GetString("IDS_CalMsg_F_ALUT_005"), MsgBoxStyle.YesNo)
-                            If ResMsg = 6 Then
+                            If ResMsg = MsgBoxResult.Yes Then
                                 eNextState = CalStateType.Prepare                'Set in only flow next state 
                                 m_nCalCnt = m_nCalCnt + 1
                                 SetCalID()
@@ -1285,13 +1285,13 @@ Public Class cls_ColorCalibration
     End Sub
 
     ''' <summary>
-    ''' Shows center pattern 3 (CenterPatternType_t.Combine) while the operator places the sensor,
-    ''' then sends 0 (Disable) whatever the answer. Returns True only for Yes.
+    ''' Shows the Combine center pattern while the operator places the sensor, then sends Disable
+    ''' whatever the answer. Returns True only for Yes.
     ''' </summary>
     Private Function DisplayMovei1d3()
         Dim strMsg As String = ""
         Dim strResult As String = ""
-        Dim nCenterPattern As Short = 3
+        Dim nCenterPattern As Short = CenterPatternType_t.Combine
         Dim bIsWhite As Boolean = False
 
         clsComPortServ.SETFunction(nCenterPattern, USER_CENTER_PATTERN)
@@ -1299,7 +1299,7 @@ Public Class cls_ColorCalibration
         strMsg = Venus.RM.GetString("IDS_CalMsg_O_002") & " : ID = " & Venus.GetCurrentMonitorID
         strResult = CInt(MsgBox(strMsg, MsgBoxStyle.Question + MsgBoxStyle.YesNo))
 
-        nCenterPattern = 0
+        nCenterPattern = CenterPatternType_t.Disable
 
         clsComPortServ.SETFunction(nCenterPattern, USER_CENTER_PATTERN)    ' off
 
@@ -1471,8 +1471,8 @@ Public Class cls_ColorCalibration
     End Sub
 
     ''' <summary>
-    ''' Puts the panel in a known state: Standard mode, PWM max 255, backlight 100, CT select 3
-    ''' (OSD_CTSelType.Custom), brightness and contrast 50. It ends on full white, so the next
+    ''' Puts the panel in a known state: Standard mode, PWM max 255, backlight 100, CT select
+    ''' Custom, brightness and contrast 50. It ends on full white, so the next
     ''' luminance reading is at level 255. Returns True or throws; other exceptions are reported as
     ''' 101.
     ''' </summary>
@@ -1484,15 +1484,15 @@ Public Class cls_ColorCalibration
             SetLog("->Set enviroment to linear gamma  ")
 
             clsComPortServ.SETFunction(PictureModeType.Standard, USER_PICTURE_MODE)
-            clsComPortServ.PatternOut(0, 0)
+            clsComPortServ.PatternOut(ColorType.White, 0)
 
             clsComPortServ.SetPWMMax(255)
             clsComPortServ.SETFunction(100, USER_BACKLIGHT)
-            clsComPortServ.SETFunction(3, USER_CT_SELECT)
+            clsComPortServ.SETFunction(OSD_CTSelType.Custom, USER_CT_SELECT)
             clsComPortServ.SETFunction(50, USER_BRIGHTNES)
             clsComPortServ.SETFunction(50, USER_CONTRAST)
 
-            clsComPortServ.PatternOut(0, 255)
+            clsComPortServ.PatternOut(ColorType.White, 255)
 
             bWrState = True
 
@@ -1679,10 +1679,10 @@ Public Class cls_ColorCalibration
             Dim nCTSelected As UShort
 
             If Not bIsWrite Then
-                SetGammaRange(31)
+                SetGammaRange(GAMMA_TABLE_UNIT_MAX)
                 ' J takes 0, 32, ..., 992.
-                For J = 0 To 1023 Step 31 + 1
-                    clsComPortServ.GETGammaLUTFunction(J, J + 31 + 1, m_Lut, m_Gamma_CRC_Num_Max, m_Gamma_Table_Num_Max)
+                For J = 0 To 1023 Step GAMMA_TABLE_UNIT_MAX + 1
+                    clsComPortServ.GETGammaLUTFunction(J, J + GAMMA_TABLE_UNIT_MAX + 1, m_Lut, m_Gamma_CRC_Num_Max, m_Gamma_Table_Num_Max)
                 Next
 
                 For J = 0 To 1023
@@ -1715,7 +1715,7 @@ Public Class cls_ColorCalibration
                 Next J
 
                 ''Write Gamma
-                SetGammaRange(31)
+                SetGammaRange(GAMMA_TABLE_UNIT_MAX)
 
                 For J = 0 To 1024 - m_Gamma_Table_Num_Max Step m_Gamma_Table_Num_Max + 1 'J goes 0, 32, 64 ... 992
                     For I = 0 To m_Gamma_Table_Num_Max
@@ -2256,7 +2256,7 @@ Public Class cls_ColorCalibration
 
             '*to check  W is OK 
             If m_bFirstAdjGamut Then
-                clsComPortServ.PatternOut(0, 255)
+                clsComPortServ.PatternOut(ColorType.White, 255)
                 clsComPortServ.SET3x3MatrixFunction(m_nCTSelect, TargetRGB)
                 clsComPortServ.Wait(200)
                 Venus.i1d3Measure()
@@ -2520,7 +2520,7 @@ ApplyYStep:
                     Next I
 
                     ' Restore the white point.
-                    clsComPortServ.PatternOut(0, 255)
+                    clsComPortServ.PatternOut(ColorType.White, 255)
                     clsComPortServ.Wait(200)
                     Venus.i1d3Measure()
                     dDeltaX = Venus.i1d3.sx - xy_default.x
