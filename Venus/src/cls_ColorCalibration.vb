@@ -995,7 +995,7 @@ Public Class cls_ColorCalibration
         SetCalInfo(Venus.RM.GetString("IDS_CalMsg_F_ALUT_001"), True)
 
         Try
-            Dim strFileName As String = ""
+            Dim strGammaText As String = ""
             Dim bRet As Boolean = False
             Dim bResult As Boolean = False
 
@@ -1018,7 +1018,7 @@ Public Class cls_ColorCalibration
 
             SetLog("Export LUT to file ...")
 
-            SaveAdjGammaTable(strFileName, m_xyLvGT)
+            SaveAdjGammaTable(strGammaText, m_xyLvGT)
 
             If m_bIsCalAll Then
                 strFinalPath = "\Gamma\" & Venus.m_cProjectName & "_" & Date.Now.ToString("yyyyMMdd_HHmmss") & "_" & CInt(m_xyLvGT(4)).ToString() & "_" & m_nCalCnt.ToString & ".txt"
