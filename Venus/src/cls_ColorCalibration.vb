@@ -924,9 +924,9 @@ Public Class cls_ColorCalibration
                         ' Tables that are not 12-bit are widened by shifting left 4 bits and
                         ' setting the low 4 bits. Example: 512 becomes 512 * 16 Or 15 = 8207, and
                         ' SaveAdjGammaTable shifts right by 4 to get 512 back.
-                        m_GammaTable(0, I - 1) = (clsGammaGen.R(I) * 16 Or &HF)
-                        m_GammaTable(1, I - 1) = (clsGammaGen.G(I) * 16 Or &HF)
-                        m_GammaTable(2, I - 1) = (clsGammaGen.B(I) * 16 Or &HF)
+                        m_GammaTable(0, I - 1) = (CType(clsGammaGen.R(I) * 16, Int32) Or &HF)
+                        m_GammaTable(1, I - 1) = (CType(clsGammaGen.G(I) * 16, Int32) Or &HF)
+                        m_GammaTable(2, I - 1) = (CType(clsGammaGen.B(I) * 16, Int32) Or &HF)
                     End If
                 Next
                 SaveGammaData()
