@@ -78,7 +78,7 @@ Public Class ProjectTests
                      Assert.Equal(3, m.m_nCol)
                      Assert.Equal(9300, m.m_nTargetCT)
                      Assert.Equal(2.4!, m.m_sTargetGamma)
-                     Assert.Equal("250", m.m_sTargetBL)
+                     Assert.Equal("250", m.m_cTargetBL)
                      Assert.Equal(1, m.m_nGamutCal)
                      Assert.Equal(7, m.m_TVWall_items.Count)
                      Assert.Equal("D93", m.States_TarCT_v_Lab.Text)

@@ -608,7 +608,7 @@ Partial Public Class Venus
     End Sub
 
     Public Function CheckTargetBLIsAuto() As Boolean
-        Return m_sTargetBL = "Auto"
+        Return m_cTargetBL = "Auto"
     End Function
 
     ''' <summary>

@@ -618,7 +618,7 @@ Partial Public Class Venus
                 m_nCol = m_ProjectFrm.Cols
                 m_nTargetCT = m_ProjectFrm.TargetCT
                 m_sTargetGamma = m_ProjectFrm.TargetGamma
-                m_sTargetBL = m_ProjectFrm.TargetBL
+                m_cTargetBL = m_ProjectFrm.TargetBL
                 m_nGamutCal = m_ProjectFrm.GamutCal
                 m_cProjectFile = ""
 
@@ -724,7 +724,7 @@ Partial Public Class Venus
         If CheckTargetBLIsAuto() = True Then
             Me.States_TarBL_v_Lab.Text = RM.GetString("IDS_Auto")
         Else
-            Me.States_TarBL_v_Lab.Text = m_sTargetBL
+            Me.States_TarBL_v_Lab.Text = m_cTargetBL
         End If
         If m_nGamutCal = 1 Then
             Me.States_GamutCalibration_v_Lab.Text = RM.GetString("IDS_Enable")
@@ -767,8 +767,8 @@ Partial Public Class Venus
         Dim nTargetCT As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "TargetCT", cFile))
         Dim sTargetGamma As Single = CSng(GetProjectNumber(PROJECT_SECTION, "TargetGamma", cFile))
         Dim nGamutCal As Integer = CInt(GetProjectNumber(PROJECT_SECTION, "GamutCal", cFile))
-        Dim sTargetBL As String = GetIniInfo(PROJECT_SECTION, "TargetBL", cFile).Trim()
-        If sTargetBL = "" Then
+        Dim cTargetBL As String = GetIniInfo(PROJECT_SECTION, "TargetBL", cFile).Trim()
+        If cTargetBL = "" Then
             Throw New MyException(MyException.Err_Class_t.Project, 201)
         End If
 
@@ -798,7 +798,7 @@ Partial Public Class Venus
         m_nCol = nCol
         m_nTargetCT = nTargetCT
         m_sTargetGamma = sTargetGamma
-        m_sTargetBL = sTargetBL
+        m_cTargetBL = cTargetBL
         m_nGamutCal = nGamutCal
         m_cProjectFile = cFile
 
@@ -863,7 +863,7 @@ Partial Public Class Venus
             WriteProjectValue(PROJECT_SECTION, "Cols", CStr(m_nCol), cFile)
             WriteProjectValue(PROJECT_SECTION, "TargetCT", CStr(m_nTargetCT), cFile)
             WriteProjectValue(PROJECT_SECTION, "TargetGamma", m_sTargetGamma.ToString(Globalization.CultureInfo.InvariantCulture), cFile)
-            WriteProjectValue(PROJECT_SECTION, "TargetBL", m_sTargetBL, cFile)
+            WriteProjectValue(PROJECT_SECTION, "TargetBL", m_cTargetBL, cFile)
             WriteProjectValue(PROJECT_SECTION, "GamutCal", CStr(m_nGamutCal), cFile)
 
             For nID = 1 To m_nTVWallTotal

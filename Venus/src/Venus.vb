@@ -226,7 +226,7 @@ Partial Public Class Venus
     ''' Unlike the other targets this one is a String, so it is stored and compared as text, not as
     ''' a number.
     ''' </summary>
-    Public m_sTargetBL As String
+    Public m_cTargetBL As String
     Public m_nGamutCal As Integer
 
     Public m_nTVWallTotal As Integer

@@ -1136,7 +1136,7 @@ Public Class cls_ColorCalibration
             SetLog("ID = " & Format(CalDataList(m_nCalCnt - 1).ID, "00"))
             SetLog("SN = " & Format(CalDataList(m_nCalCnt - 1).SN, "00000"))
             SetLog("Target CIE xy = " & m_CT.x.ToString & " , " & m_CT.y.ToString)
-            SetLog("Target brightness = " & Venus.m_sTargetBL)
+            SetLog("Target brightness = " & Venus.m_cTargetBL)
             SetLog("Warm up time = " & nStableTime.ToString)
             SetLog("Calibrate all = " & m_bIsCalAll.ToString)
             SetLog("===============================" & vbNewLine)
@@ -1392,7 +1392,7 @@ Public Class cls_ColorCalibration
                         Next
                     End If
                 Else
-                    SetCalInfo(Venus.RM.GetString("IDS_CalMsg_F_P_008") & Venus.RM.GetString("IDS_CalMsg_F_P_009") & Venus.m_sTargetBL.ToString, True)
+                    SetCalInfo(Venus.RM.GetString("IDS_CalMsg_F_P_008") & Venus.RM.GetString("IDS_CalMsg_F_P_009") & Venus.m_cTargetBL.ToString, True)
                     Throw New MyException(MyException.Err_Class_t.Calibration, 121)
                 End If
             Else
@@ -1461,7 +1461,7 @@ Public Class cls_ColorCalibration
                 End If
 
             Else
-                m_BLTargetLV = Venus.m_sTargetBL
+                m_BLTargetLV = Venus.m_cTargetBL
             End If
         Else
             m_BLTargetLV = 0
