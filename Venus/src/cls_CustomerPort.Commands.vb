@@ -214,7 +214,7 @@ Partial Public Class cls_CustomerPort
                     bIn.Add(buf(i))
                 Next
                 nIdle = 0
-                If bIn.Count >= nReplyLen AndAlso bIn(bIn.Count - 1) = SEND_GET_LUTPACKTET_LEGTH_MAX Then Exit Do
+                If bIn.Count >= nReplyLen AndAlso bIn(bIn.Count - 1) = 13 Then Exit Do
             Else
                 If nIdle >= 10 Or nElapsed >= WaitTimes Then Exit Do
                 Wait(WaitInterval)

@@ -153,7 +153,7 @@ Partial Public Class cls_CustomerPort
         ' Splits the monitor ID into two ASCII digits. For example, ID 23 gives tens '2' (50) and
         ' units '3' (51).
         SlaveAddr(1) = CInt(Math.Floor(Venus.GetCmdMonitorID / 10))
-        SlaveAddr(0) = Venus.GetCmdMonitorID Mod SEND_GET_GAMUT_TABLE_LENGTH_MAX
+        SlaveAddr(0) = Venus.GetCmdMonitorID Mod 10
         If CmdCode = &HE4 Then
             Code(0) = Length
             Code(1) = 48 + SlaveAddr(1)
@@ -172,7 +172,7 @@ Partial Public Class cls_CustomerPort
             Next
 
             Code(Code.Length - 2) = Venus.m_FWRun
-            Code(Code.Length - 1) = SEND_GET_LUTPACKTET_LEGTH_MAX
+            Code(Code.Length - 1) = 13
         End If
     End Sub
     ''' <summary>
@@ -187,9 +187,9 @@ Partial Public Class cls_CustomerPort
         Dim cIndex As Short = 0
         Dim SlaveAddr(1) As Integer
         SlaveAddr(1) = CInt(Math.Floor(Venus.GetCmdMonitorID / 10))
-        SlaveAddr(0) = Venus.GetCmdMonitorID Mod SEND_GET_GAMUT_TABLE_LENGTH_MAX
+        SlaveAddr(0) = Venus.GetCmdMonitorID Mod 10
         Dim sum As UInt64 = 0
-        Dim Gamma_Payload_Start As Short = SEND_GET_GAMUT_TABLE_LENGTH_MAX
+        Dim Gamma_Payload_Start As Short = 10
 
         Code(0) = OpCode 'Cmd
         Code(1) = 48 + SlaveAddr(1) 'CID[2]
@@ -246,7 +246,7 @@ Partial Public Class cls_CustomerPort
         Else
             Code(Code.Length - 2) = Venus.m_FWRun
         End If
-        Code(Code.Length - 1) = SEND_GET_LUTPACKTET_LEGTH_MAX
+        Code(Code.Length - 1) = 13
     End Sub
 
     ''' <summary>
@@ -261,7 +261,7 @@ Partial Public Class cls_CustomerPort
         Dim cIndex As Short = 0
         Dim SlaveAddr(1) As Integer
         SlaveAddr(1) = CInt(Math.Floor(Venus.GetCmdMonitorID / 10))
-        SlaveAddr(0) = Venus.GetCmdMonitorID Mod SEND_GET_GAMUT_TABLE_LENGTH_MAX
+        SlaveAddr(0) = Venus.GetCmdMonitorID Mod 10
         Dim sum As UInt64 = 0
 
         Code(0) = OpCode 'Cmd
@@ -297,7 +297,7 @@ Partial Public Class cls_CustomerPort
         Next
 
         Code(Code.Length - 2) = Venus.m_FWRun
-        Code(Code.Length - 1) = SEND_GET_LUTPACKTET_LEGTH_MAX
+        Code(Code.Length - 1) = 13
     End Sub
     ''' <summary>
     ''' Keeps the part of bIn from the first start byte through the last 13 and replaces bIn with
@@ -325,12 +325,12 @@ Partial Public Class cls_CustomerPort
                 End If
             Next
         End If
-        If bIn(bIn.Length - 1) = SEND_GET_LUTPACKTET_LEGTH_MAX Then
+        If bIn(bIn.Length - 1) = 13 Then
             InBuf_tail = bIn.Length - 1
         Else
             For j = bIn.Length - 1 To 0 Step -1
                 InBuf_tail = j
-                If (bIn(j) = SEND_GET_LUTPACKTET_LEGTH_MAX) Then
+                If (bIn(j) = 13) Then
                     Exit For
                 End If
             Next
