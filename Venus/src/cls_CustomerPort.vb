@@ -84,18 +84,18 @@ Partial Public Class cls_CustomerPort
 
     Public Sub SetInternalPattern(ByVal bEnable As Boolean) Implements cls_ComPortServ.SetInternalPattern
         If (bEnable = True) Then
-            SETFunction(&H1S, &H13S)
-            SETFunction(&H0S, &H12S)
+            SETFunction(&H1S, cls_ColorCalibration.USER_PATTERN_NOSOURCE)
+            SETFunction(&H0S, cls_ColorCalibration.USER_PATTERN_EN)
             Wait(2000)  'wait for fw update internal pattern table
             ' Runs after the wait, so the level register is written once the pattern table is
             ' ready.
-            SETFunction(&H0S, &H11S)
+            SETFunction(&H0S, cls_ColorCalibration.USER_PATTERN_LEVEL)
             If Venus.m_TVWall_items(Venus.GetCurrentMonitorID).GetModel_Name() = "PH550" Then 'PH550 has no internal pattern, need set cmd 0x29 to 00
                 SETFunction(&H0S, &H29S)
             End If
         Else
-            SETFunction(&H0S, &H13S)
-            SETFunction(&H1S, &H12S)
+            SETFunction(&H0S, cls_ColorCalibration.USER_PATTERN_NOSOURCE)
+            SETFunction(&H1S, cls_ColorCalibration.USER_PATTERN_EN)
             If Venus.m_TVWall_items(Venus.GetCurrentMonitorID).GetModel_Name() = "PH550" Then 'PH550 has no internal pattern, need get cmd 0x29
                 If (GETFunction(41) = &H0S) Then SETFunction(&H1S, &H29S)
             End If
@@ -108,7 +108,7 @@ Partial Public Class cls_CustomerPort
         LastColorID = Venus.GetCmdMonitorID
         ' A nonzero value in register 0x12 means the internal pattern is off, so it is switched on
         ' before drawing.
-        If (GETFunction(&H12S) <> 0S) Then
+        If (GETFunction(cls_ColorCalibration.USER_PATTERN_EN) <> 0S) Then
             SetInternalPattern(True)
         End If
 
@@ -117,27 +117,27 @@ Partial Public Class cls_CustomerPort
                 ' Resends the colour selection only when it changes. The level below is sent on
                 ' every call.
                 If LastColor <> Color Then
-                    SETFunction(&H0S, &H10S)
+                    SETFunction(&H0S, cls_ColorCalibration.USER_PATTERN_COLOR)
                     LastColor = Color
                 End If
             Case 1 'Red
                 If LastColor <> Color Then
-                    SETFunction(&H1S, &H10S)
+                    SETFunction(&H1S, cls_ColorCalibration.USER_PATTERN_COLOR)
                     LastColor = Color
                 End If
             Case 2 'Green
                 If LastColor <> Color Then
-                    SETFunction(&H2S, &H10S)
+                    SETFunction(&H2S, cls_ColorCalibration.USER_PATTERN_COLOR)
                     LastColor = Color
                 End If
             Case 3 'Blue
                 If LastColor <> Color Then
-                    SETFunction(&H3S, &H10S)
+                    SETFunction(&H3S, cls_ColorCalibration.USER_PATTERN_COLOR)
                     LastColor = Color
                 End If
         End Select
 
-        SETFunction(Level, &H11S)
+        SETFunction(Level, cls_ColorCalibration.USER_PATTERN_LEVEL)
 
     End Sub
     Public Sub SETCusFunction(ByRef SetValue() As Byte) Implements cls_ComPortServ.SETCusFunction
@@ -406,17 +406,17 @@ Partial Public Class cls_CustomerPort
 
     End Function
     Public Sub SetBacklight(ByVal iValue As Short) Implements cls_ComPortServ.SetBacklight
-        SETFunction(iValue, &HDS)
+        SETFunction(iValue, cls_ColorCalibration.USER_PWM_VALUE)
     End Sub
     Public Sub SetPWMMax(ByVal iValue As Short) Implements cls_ComPortServ.SetPWMMax
-        SETFunction(iValue, &HES)
+        SETFunction(iValue, cls_ColorCalibration.USER_PWM_MAX)
     End Sub
     Public Sub SetPWMMin(ByVal iValue As Short) Implements cls_ComPortServ.SetPWMMin
-        SETFunction(iValue, &HFS)
+        SETFunction(iValue, cls_ColorCalibration.USER_PWM_MIN)
     End Sub
 
     Public Sub SetSaveGammaToNVRAM(ByVal CTType As cls_ColorCalibration.CTMappingType) Implements cls_ComPortServ.SetSaveGammaToNVRAM
-        SETFunction(CTType, &H16S)
+        SETFunction(CTType, cls_ColorCalibration.USER_SAVEGAMMATONVRAMA)
     End Sub
 
     Public Sub SetToUserMode() Implements cls_ComPortServ.SetToUserMode

@@ -79,8 +79,8 @@ Public Class cls_RalrivoComPort : Implements cls_ComPortServ
     Public Sub PatternOut(ByVal Color As Integer, ByVal Level As Integer) Implements cls_ComPortServ.PatternOut
         ' Mode 1333 is cleared before every pattern, not only on the first call as in SetRGB_ST. A
         ' NAK returns -1, so the mode is not cleared then.
-        If GETFunction(1333) = 1 Then
-            Call SETFunction(0, 1333)
+        If GETFunction(cls_ColorCalibration.ST_PATTERN_EN) = 1 Then
+            Call SETFunction(0, cls_ColorCalibration.ST_PATTERN_EN)
         End If
         '1>Send RGB to Source.
         If m_SourceSel = cls_ColorCalibration.SourceSelType.ST_FactoryMode Then
@@ -382,11 +382,11 @@ Repeat:
         ' Only the first call after Initial leaves these modes. Later calls go straight to the
         ' color.
         If bIsInitial Then
-            If GETFunction(1360) <> 0 Then
-                Call SETFunction(0, 1360)  'Exit internal mode
+            If GETFunction(cls_ColorCalibration.ST_PATTERN_NOSOURCE) <> 0 Then
+                Call SETFunction(0, cls_ColorCalibration.ST_PATTERN_NOSOURCE)  'Exit internal mode
             End If
-            If GETFunction(1333) <> 0 Then
-                Call SETFunction(0, 1333)  'Exit HD0D Control mode
+            If GETFunction(cls_ColorCalibration.ST_PATTERN_EN) <> 0 Then
+                Call SETFunction(0, cls_ColorCalibration.ST_PATTERN_EN)  'Exit HD0D Control mode
             End If
 
             bIsInitial = False
@@ -397,17 +397,17 @@ Repeat:
             ' Channel 1331 (0 white .. 3 blue) is set before level 1332. An unknown color sends
             ' nothing.
             Case "W"
-                Call SETFunction(0, 1331)
-                Call SETFunction(iLevel, 1332)
+                Call SETFunction(0, cls_ColorCalibration.ST_COLOR)
+                Call SETFunction(iLevel, cls_ColorCalibration.ST_COLOR_LEVEL)
             Case "R"
-                Call SETFunction(1, 1331)
-                Call SETFunction(iLevel, 1332)
+                Call SETFunction(1, cls_ColorCalibration.ST_COLOR)
+                Call SETFunction(iLevel, cls_ColorCalibration.ST_COLOR_LEVEL)
             Case "G"
-                Call SETFunction(2, 1331)
-                Call SETFunction(iLevel, 1332)
+                Call SETFunction(2, cls_ColorCalibration.ST_COLOR)
+                Call SETFunction(iLevel, cls_ColorCalibration.ST_COLOR_LEVEL)
             Case "B"
-                Call SETFunction(3, 1331)
-                Call SETFunction(iLevel, 1332)
+                Call SETFunction(3, cls_ColorCalibration.ST_COLOR)
+                Call SETFunction(iLevel, cls_ColorCalibration.ST_COLOR_LEVEL)
         End Select
     End Sub
 
@@ -610,7 +610,7 @@ Process_data:
     ''' <param name="iValue"></param>
     ''' <remarks></remarks>
     Public Sub SetBacklight(ByVal iValue As Short) Implements cls_ComPortServ.SetBacklight
-        Call SETFunction(iValue, 1075) ' Backlight [CF]
+        Call SETFunction(iValue, cls_ColorCalibration.BL_BACKLIGHT) ' Backlight [CF]
     End Sub
 
     ''' <summary>
@@ -619,7 +619,7 @@ Process_data:
     ''' <param name="iValue"></param>
     ''' <remarks></remarks>
     Public Sub SetPWMMax(ByVal iValue As Short) Implements cls_ComPortServ.SetPWMMax
-        Call SETFunction(iValue, 1326)
+        Call SETFunction(iValue, cls_ColorCalibration.BL_PWM_MAX)
     End Sub
 
     ''' <summary>
@@ -628,7 +628,7 @@ Process_data:
     ''' <param name="iValue"></param>
     ''' <remarks></remarks>
     Public Sub SetPWMMin(ByVal iValue As Short) Implements cls_ComPortServ.SetPWMMin
-        Call SETFunction(iValue, 1327)
+        Call SETFunction(iValue, cls_ColorCalibration.BL_PWM_MIN)
     End Sub
 
     ''' <summary>
@@ -651,7 +651,7 @@ Process_data:
     ''' <remarks></remarks>
     Public Sub SetSaveGammaToNVRAM(ByVal CTType As cls_ColorCalibration.CTMappingType) Implements cls_ComPortServ.SetSaveGammaToNVRAM
         ' The mapping type's numeric value is the payload of setting 1362.
-        Call SETFunction(CTType, 1362)
+        Call SETFunction(CTType, cls_ColorCalibration.ST_SAVEGAMMATONVRAMA)
     End Sub
 
     ''' <summary>
@@ -669,7 +669,7 @@ Process_data:
     End Sub
 
     Public Sub SetToUserMode() Implements cls_ComPortServ.SetToUserMode
-        Call SETFunction(0, 1109)
+        Call SETFunction(0, cls_ColorCalibration.ST_USER_RS232)
     End Sub
     ''' <summary>
     ''' to enable or disable internal pattern
