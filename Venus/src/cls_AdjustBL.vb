@@ -25,7 +25,7 @@ Public Class cls_AdjustBL
         ' Steps one level at a time, for at most 20 writes. A write to the maximum or minimum
         ' register happens on every pass.
         Do
-            If OP_Code = &H52F Then
+            If OP_Code = cls_ColorCalibration.BL_PWM_MIN Then
                 Venus.m_clsColorCalibration.clsComPortServ.SetPWMMin(iPWM)
             Else
                 Venus.m_clsColorCalibration.clsComPortServ.SetPWMMax(iPWM)
@@ -178,7 +178,7 @@ Check:
 
         '*** Using algorithm to calculate PWM Max and PWM Min when backlight adjust range is high ,Otherwise using Adjust PWM Min/Max method to adjust luminance. 
         If AdjType = AdjBLType.PWM_Max Then             '*** Adjusting PWM MAX ***
-            MinPWM_Code = &H52E
+            MinPWM_Code = cls_ColorCalibration.BL_PWM_MAX
             If Not CheckPWMMaxValue(TargetLV - ErrorRange) Then GoTo EndOf_Algorithm
             Do
 Check:
@@ -218,7 +218,7 @@ Check:
             ' The minimum search always starts at 1. The level computed by SetBLCoff is not used
             ' here.
             iPWM = 1
-            MinPWM_Code = &H52F
+            MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN
 CheckMin:
             If Not CheckPWMMinValue(TargetLV + ErrorRange) Then GoTo EndOf_Algorithm
             Do
@@ -258,7 +258,7 @@ CheckMin:
             For cnt = 0 To 9
                 TPWM = Get_PWM_Adjust_Detail(TargetLV, Best_PWM, MinPWM_Code, Detail_Lv)
                 Best_PWM = TPWM
-                If MinPWM_Code = &H52F Then
+                If MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
                     Venus.m_clsColorCalibration.clsComPortServ.SetPWMMin(TPWM)
                 Else
                     Venus.m_clsColorCalibration.clsComPortServ.SetPWMMax(TPWM)
@@ -273,9 +273,9 @@ CheckMin:
                 Else
                     ' Each direction gets one switch. isAdjust_PWMMin records that the other level
                     ' was already tried, and a second miss falls through to RefixThis.
-                    If MinPWM_Code = &H52F Then
+                    If MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
                         Venus.m_clsColorCalibration.SetLog("Detail Adjust Min Fail..")
-                        MinPWM_Code = &H52E
+                        MinPWM_Code = cls_ColorCalibration.BL_PWM_MAX
                         If isAdjust_PWMMin = True Then
                             GoTo RefixThis
                         End If
@@ -288,7 +288,7 @@ CheckMin:
                         GoTo Check
                     Else
                         Venus.m_clsColorCalibration.SetLog("Detail Adjust Max Fail..")
-                        MinPWM_Code = &H52F
+                        MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN
                         If isAdjust_PWMMin = False Then
                             Best_PWM = -1
                             iPWM = Venus.m_clsColorCalibration.m_BLAdj_PWM_Min
@@ -310,7 +310,7 @@ EndOf_Algorithm:
         ' assignment.
         LvDiff = TargetLV - Detail_Lv
         If Math.Abs(LvDiff) <= ErrorRange Then
-            If MinPWM_Code = &H52F Then
+            If MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
                 Venus.m_clsColorCalibration.SetLog("Finish Lux: " & Detail_Lv & ", PWM Min= " & TPWM & ", Delta Lux = " & LvDiff & ", Error range = " & ErrorRange)
             Else
                 Venus.m_clsColorCalibration.SetLog("Finish Lux: " & Detail_Lv & ", PWM Max= " & TPWM & ", Delta Lux = " & LvDiff & ", Error range = " & ErrorRange)
