@@ -8,8 +8,8 @@ Public Class cls_AdjustBL
     ''' reading accepted.
     ''' </summary>
     Private m_LvDiffRange As Single = 1.5 '*** If backlight bright is less than and equal this value, had backlight bleeding issue , It will been warning message.
-    Private PWM_Max As Integer = 0
-    Private PWM_Min As Integer = 0
+    Private m_PWM_Max As Integer = 0
+    Private m_PWM_Min As Integer = 0
     '[Enum] AdjBLType
     Public Enum AdjBLType As UShort
         PWM_Max = 0
@@ -67,7 +67,7 @@ Public Class cls_AdjustBL
 
         Dim Lv As Single
         SetPWM()
-        Venus.m_clsColorCalibration.clsComPortServ.SetPWMMax(PWM_Max)
+        Venus.m_clsColorCalibration.clsComPortServ.SetPWMMax(m_PWM_Max)
         Lv = Get_Lv()
         If TargetLv > Lv Then
             Venus.m_clsColorCalibration.SetLog("Warning : Current max lux = " & Lv & " , the backlight is not enough bright")
@@ -83,7 +83,7 @@ Public Class cls_AdjustBL
     Private Function CheckPWMMinValue(ByVal TargetLv As Single) As Boolean
         Dim Lv As Single
         SetPWM()
-        Venus.m_clsColorCalibration.clsComPortServ.SetPWMMin(PWM_Min)
+        Venus.m_clsColorCalibration.clsComPortServ.SetPWMMin(m_PWM_Min)
         Lv = Get_Lv()
         If TargetLv < Lv Then
             Venus.m_clsColorCalibration.SetLog("Warning : Current min lux = " & Lv & " , the backlight is not enough dark")
@@ -97,7 +97,7 @@ Public Class cls_AdjustBL
 
     Public Function Get_Lv() As Single
         Dim i As Integer = 0
-        Dim Lv_x(), Aver_Lv() As Single
+        Dim Lv_x(), Lv_Diff() As Single
         Dim Aver_Value As Single
         Dim MesaureCnt As Integer
         Dim AutoIncrease As Integer = 0
@@ -105,7 +105,7 @@ Public Class cls_AdjustBL
 
         MesaureCnt = 10   '*** User must set 10 time in this function
         ReDim Lv_x(MesaureCnt - 1)
-        ReDim Aver_Lv(MesaureCnt - 1)
+        ReDim Lv_Diff(MesaureCnt - 1)
         Aver_Value = 0
         AutoIncrease = 0
 Check:
@@ -123,9 +123,9 @@ Check:
                 Throw New MyException(MyException.Err_Class_t.Calibration, &H6F)
             End If
             If i > 0 Then
-                Aver_Lv(i) = Math.Abs(Lv_x(i) - Lv_x(i - 1))
+                Lv_Diff(i) = Math.Abs(Lv_x(i) - Lv_x(i - 1))
                 If i > 1 Then
-                    Aver_Value = (Aver_Lv(i) + Aver_Lv(i - 1)) / 2     '*** Get average value to check backlight bleeding
+                    Aver_Value = (Lv_Diff(i) + Lv_Diff(i - 1)) / 2     '*** Get average value to check backlight bleeding
                     If Aver_Value <= LvDiffRange Then
                         Return Lv_x(i)
                     End If
@@ -144,20 +144,20 @@ Check:
 
     Sub SetPWM()
         ' Only model "PH550" uses the configured maximum. Other models use 0xFF.
-        PWM_Min = Venus.m_clsColorCalibration.m_BLAdj_PWM_Min
+        m_PWM_Min = Venus.m_clsColorCalibration.m_BLAdj_PWM_Min
         If Venus.m_TVWall_items(Venus.GetCurrentMonitorID).GetModel_Name = "PH550" Then
-            PWM_Max = Venus.m_clsColorCalibration.m_BLAdj_PWM_Max
+            m_PWM_Max = Venus.m_clsColorCalibration.m_BLAdj_PWM_Max
         Else
-            PWM_Max = &HFF
+            m_PWM_Max = &HFF
         End If
-        Venus.m_clsColorCalibration.SetLog("Set PWM Max = " & PWM_Max & "... ")
+        Venus.m_clsColorCalibration.SetLog("Set PWM Max = " & m_PWM_Max & "... ")
     End Sub
 #End Region
 
 #Region "Adjust backlight luminance"
     Public Function AdjBL(ByRef AdjType As UInt16, ByRef iPWM As UInt16, ByVal TargetLV As Single, ByVal ErrorRange As Integer, ByRef IsRoughlyAdjust As Boolean) As Object
-        Dim MinPWM_Code As Integer
-        Dim isAdjust_PWMMin As Boolean = False
+        Dim PWM_Code As Integer
+        Dim IsOtherLevelTried As Boolean = False
         Dim cnt As Integer
         Dim LvDiff As Single
         Dim AdjResult As Boolean
@@ -166,7 +166,7 @@ Check:
         Dim TPWM As Integer
         Dim Best_PWM As Integer = -1
 
-        isAdjust_PWMMin = False
+        IsOtherLevelTried = False
         AdjResult = False
         LvDiff = 0
         SetPWM()
@@ -178,7 +178,7 @@ Check:
 
         '*** Using algorithm to calculate PWM Max and PWM Min when backlight adjust range is high ,Otherwise using Adjust PWM Min/Max method to adjust luminance. 
         If AdjType = AdjBLType.PWM_Max Then             '*** Adjusting PWM MAX ***
-            MinPWM_Code = cls_ColorCalibration.BL_PWM_MAX
+            PWM_Code = cls_ColorCalibration.BL_PWM_MAX
             If Not CheckPWMMaxValue(TargetLV - ErrorRange) Then GoTo EndOf_Algorithm
             Do
 Check:
@@ -218,7 +218,7 @@ Check:
             ' The minimum search always starts at 1. The level computed by SetBLCoff is not used
             ' here.
             iPWM = 1
-            MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN
+            PWM_Code = cls_ColorCalibration.BL_PWM_MIN
 CheckMin:
             If Not CheckPWMMinValue(TargetLV + ErrorRange) Then GoTo EndOf_Algorithm
             Do
@@ -256,9 +256,9 @@ CheckMin:
         Else
             Venus.m_clsColorCalibration.SetLog("(Detail) Adjust backlight ...")            '*** 1. start adjust backlight to meet target Lv value
             For cnt = 0 To 9
-                TPWM = Get_PWM_Adjust_Detail(TargetLV, Best_PWM, MinPWM_Code, Detail_Lv)
+                TPWM = Get_PWM_Adjust_Detail(TargetLV, Best_PWM, PWM_Code, Detail_Lv)
                 Best_PWM = TPWM
-                If MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
+                If PWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
                     Venus.m_clsColorCalibration.clsComPortServ.SetPWMMin(TPWM)
                 Else
                     Venus.m_clsColorCalibration.clsComPortServ.SetPWMMax(TPWM)
@@ -271,28 +271,28 @@ CheckMin:
                 If Math.Abs(TargetLV - Detail_Lv) <= ErrorRange Then
                     Exit For
                 Else
-                    ' Each direction gets one switch. isAdjust_PWMMin records that the other level
+                    ' Each direction gets one switch. IsOtherLevelTried records that the other level
                     ' was already tried, and a second miss falls through to RefixThis.
-                    If MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
+                    If PWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
                         Venus.m_clsColorCalibration.SetLog("Detail Adjust Min Fail..")
-                        MinPWM_Code = cls_ColorCalibration.BL_PWM_MAX
-                        If isAdjust_PWMMin = True Then
+                        PWM_Code = cls_ColorCalibration.BL_PWM_MAX
+                        If IsOtherLevelTried = True Then
                             GoTo RefixThis
                         End If
                         Best_PWM = -1
                         iPWM = Venus.m_clsColorCalibration.m_BLAdj_PWM_Max
-                        isAdjust_PWMMin = True
+                        IsOtherLevelTried = True
                         Venus.m_clsColorCalibration.SetLog("Change to adjust PWM Max")
                         ' This re-enters the coarse loop for the maximum level with Best_PWM
                         ' cleared, so a new coarse match is searched.
                         GoTo Check
                     Else
                         Venus.m_clsColorCalibration.SetLog("Detail Adjust Max Fail..")
-                        MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN
-                        If isAdjust_PWMMin = False Then
+                        PWM_Code = cls_ColorCalibration.BL_PWM_MIN
+                        If IsOtherLevelTried = False Then
                             Best_PWM = -1
                             iPWM = Venus.m_clsColorCalibration.m_BLAdj_PWM_Min
-                            isAdjust_PWMMin = True
+                            IsOtherLevelTried = True
                             Venus.m_clsColorCalibration.SetLog("Change to adjust PWM Min")
                             GoTo CheckMin
                         End If
@@ -301,7 +301,7 @@ CheckMin:
 RefixThis:
                 ' The next round starts from the value read back from the panel for the current
                 ' code, not from the last detail result.
-                Best_PWM = Venus.m_clsColorCalibration.clsComPortServ.GETFunction(MinPWM_Code)
+                Best_PWM = Venus.m_clsColorCalibration.clsComPortServ.GETFunction(PWM_Code)
             Next
         End If
 EndOf_Algorithm:
@@ -310,7 +310,7 @@ EndOf_Algorithm:
         ' assignment.
         LvDiff = TargetLV - Detail_Lv
         If Math.Abs(LvDiff) <= ErrorRange Then
-            If MinPWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
+            If PWM_Code = cls_ColorCalibration.BL_PWM_MIN Then
                 Venus.m_clsColorCalibration.SetLog("Finish Lux: " & Detail_Lv & ", PWM Min= " & TPWM & ", Delta Lux = " & LvDiff & ", Error range = " & ErrorRange)
             Else
                 Venus.m_clsColorCalibration.SetLog("Finish Lux: " & Detail_Lv & ", PWM Max= " & TPWM & ", Delta Lux = " & LvDiff & ", Error range = " & ErrorRange)
@@ -327,19 +327,19 @@ EndOf_Algorithm:
     ''' stays at the midpoint after the three measurements.
     ''' </summary>
     Private Function SetBLCoff(ByRef iPWM As Integer, ByVal TargetLv As Integer) As Boolean
-        Dim myComm As New ColorCalibration.ColorCalibration
+        Dim myCalc As New ColorCalibration.ColorCalibration
         Dim i As Integer = 0
         Dim PWM(2) As Single
         Dim Lv(2) As Single
         Dim MaxBL As Integer = 0
-        Dim Tmp_PWMMin As Integer = 0
-        Dim Tmp_PWMMid As Integer = 0
+        Dim LowPWM As Integer = 0
+        Dim MidPWM As Integer = 0
 
         ' The three fit points are the top level, the configured minimum plus 40, and their
         ' midpoint. With minimum 20 and top 0xFF, the points are 255, 60 and 158 (157.5 rounds to
         ' even).
-        Tmp_PWMMin = Venus.m_clsColorCalibration.m_BLAdj_PWM_Min + 40
-        Tmp_PWMMid = 0
+        LowPWM = Venus.m_clsColorCalibration.m_BLAdj_PWM_Min + 40
+        MidPWM = 0
 
         If Venus.m_TVWall_items(Venus.GetCurrentMonitorID).GetModel_Name = "PH550" Then
             MaxBL = Venus.m_clsColorCalibration.m_BLAdj_PWM_Max
@@ -348,8 +348,8 @@ EndOf_Algorithm:
         End If
 
         '*** Iniyialize data
-        Tmp_PWMMid = (MaxBL + Tmp_PWMMin) / 2
-        PWM = {MaxBL, Tmp_PWMMin, Tmp_PWMMid}
+        MidPWM = (MaxBL + LowPWM) / 2
+        PWM = {MaxBL, LowPWM, MidPWM}
 
         '*** Calculate luminance when setting different backlight level
         For i = 0 To 2 Step 1                 '*** 3 points 
@@ -358,13 +358,13 @@ EndOf_Algorithm:
         Next
 
         '*** Using 3 point to calculate regression coefficient 
-        myComm.SetBacklightCurveCoefficient(3, PWM, Lv)
+        myCalc.SetBacklightCurveCoefficient(3, PWM, Lv)
 
         '*** Set regression cofficient into file, It will be used in converting algorithm luminance to backlight PWM value 
-        Venus.m_clsColorCalibration.CalDataList(Venus.m_clsColorCalibration.CalCnt - 1).SetBLCoff(myComm.BLCurve_m, myComm.BLCurve_b)
+        Venus.m_clsColorCalibration.CalDataList(Venus.m_clsColorCalibration.CalCnt - 1).SetBLCoff(myCalc.BLCurve_m, myCalc.BLCurve_b)
 
         '*** Convert luminance to backlight PWM 
-        iPWM = myComm.CalculatePWMValue(TargetLv, Venus.m_clsColorCalibration.CalDataList(Venus.m_clsColorCalibration.CalCnt - 1).BLCoff_m, Venus.m_clsColorCalibration.CalDataList(Venus.m_clsColorCalibration.CalCnt - 1).BLCoff_b)
+        iPWM = myCalc.CalculatePWMValue(TargetLv, Venus.m_clsColorCalibration.CalDataList(Venus.m_clsColorCalibration.CalCnt - 1).BLCoff_m, Venus.m_clsColorCalibration.CalDataList(Venus.m_clsColorCalibration.CalCnt - 1).BLCoff_b)
 
         '*** Error handling when converting
         If iPWM > Venus.m_clsColorCalibration.m_BLAdj_PWM_Max Or iPWM < Venus.m_clsColorCalibration.m_BLAdj_PWM_Min Then
