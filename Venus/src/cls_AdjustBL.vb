@@ -118,9 +118,9 @@ Check:
             Venus.i1d3Measure()
             Lv_x(i) = Venus.i1d3.Lv
             ' LvDiffRange is also the lowest reading accepted. Any sample below it aborts the
-            ' whole measurement with error &H6F.
+            ' whole measurement with error 111.
             If Lv_x(i) < LvDiffRange Then
-                Throw New MyException(MyException.Err_Class_t.Calibration, &H6F)
+                Throw New MyException(MyException.Err_Class_t.Calibration, 111)
             End If
             If i > 0 Then
                 Lv_Diff(i) = Math.Abs(Lv_x(i) - Lv_x(i - 1))
@@ -137,9 +137,9 @@ Check:
         ' 7.5, and the floor checked above rises with it.
         LvDiffRange = LvDiffRange + 3            '*** Change m_LvDiffRange value because it still can't get fine Lv value.
         AutoIncrease = AutoIncrease + 1
-        ' The pass runs three times in all before error &H78 is thrown.
+        ' The pass runs three times in all before error 120 is thrown.
         If AutoIncrease <= 2 Then GoTo Check
-        Throw New MyException(MyException.Err_Class_t.Calibration, &H78)
+        Throw New MyException(MyException.Err_Class_t.Calibration, 120)
     End Function
 
     Sub SetPWM()
