@@ -20,7 +20,7 @@ Public Class cls_AdjustBL
     Private Function Get_PWM_Adjust_Detail(ByVal TargetLv As Single, ByVal iPWM As Integer, ByVal OP_Code As Integer, ByRef Lv As Single) As Integer
         Dim LvDiff As Single = 0
         Dim IsContinue As Boolean = False
-        Dim count As String = 0
+        Dim count As Integer = 0
         Dim tPWM As Integer
         ' Steps one level at a time, for at most 20 writes. A write to the maximum or minimum
         ' register happens on every pass.
