@@ -360,7 +360,7 @@ Partial Public Class cls_CustomerPort
         mMSCom.DiscardInBuffer()
         ' Writes one byte at a time, then waits 200 ms for the monitor to act.
         For i As Short = 0 To PCoutData.Length - 1
-            buf(0) = CType(PCoutData(i).ToString, Byte)
+            buf(0) = PCoutData(i)
             mMSCom.Write(buf, 0, 1)
         Next
         Wait(200)

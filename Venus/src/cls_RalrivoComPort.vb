@@ -289,8 +289,7 @@ Repeat:
             mMSCom.DiscardInBuffer()
 
             For ic = 1 To PCoutData.Length - 1
-                ' Goes through ToString and back to Byte; the byte written is the same.
-                cTemp(0) = PCoutData(ic).ToString
+                cTemp(0) = PCoutData(ic)
                 System.Windows.Forms.Application.DoEvents()
                 mMSCom.Write(cTemp, 0, 1)
                 System.Windows.Forms.Application.DoEvents()
