@@ -52,8 +52,6 @@ Public Class MyException
 	''' " followed by the IDS_ErrMsg_C_120 resource string. Any other code leaves msg empty.
 	''' </summary>
 	Public Sub New(ByRef Err_Class As Err_Class_t, ByRef Err_code As Integer)
-		Dim Err_prefix As String = ""
-
 		Select Case Err_Class
 			Case Err_Class_t.RS232
 				Select Case Err_code
@@ -195,8 +193,6 @@ Public Class MyException
 	''' prefixes include " - ", unlike the "[C120]" form.
 	''' </summary>
 	Public Sub New(ByRef Err_Class As Err_Class_t, ByRef Err_code As Integer, ByRef ErrMsg As String)
-		Dim Err_prefix As String = ""
-
 		Select Case Err_Class
 			Case Err_Class_t.RS232
 				Select Case Err_code

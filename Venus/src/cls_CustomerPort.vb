@@ -426,8 +426,6 @@ Partial Public Class cls_CustomerPort
     ''' Resends the remembered command after a device check. Make Pattern (0x24) is never resent.
     ''' </summary>
     Private Sub RecoverRS232(ByVal RecoverCmdType As RecoverCmd_t)
-        Dim s As Boolean = False
-
         Try
             If (m_OpCodeType_Tmp <> &H24) Then '0x24:Make Pattern
                 ' Marks the link as down before the device check.
