@@ -46,7 +46,7 @@ Public Interface cls_ComPortServ
 	''' <summary>
 	''' Get Function - String
 	''' </summary>
-	Function GETFunction(ByVal GetOPType As Short, ByRef a As String) As Integer
+	Function GETFunction(ByVal GetOPType As Short, ByRef Value As String) As Integer
 
 	''' <summary>
 	''' Set Gamma

@@ -45,10 +45,10 @@ Partial Public Class cls_CustomerPort
     End Function
 
     ''' <summary>
-    ''' Puts the text of bytes 6..21 of the reply in a and returns 0, or 255 when the monitor does
+    ''' Puts the text of bytes 6..21 of the reply in Value and returns 0, or 255 when the monitor does
     ''' not answer (DoConnection probes with it, so there is no recovery here).
     ''' </summary>
-    Public Function GETFunction(ByVal GetOPType As Short, ByRef a As String) As Integer Implements cls_ComPortServ.GETFunction
+    Public Function GETFunction(ByVal GetOPType As Short, ByRef Value As String) As Integer Implements cls_ComPortServ.GETFunction
         Dim PCoutData(SEND_GET_LUTPACKTET_LEGTH_MAX - 1) As Byte
         Dim bIn() As Byte
         Dim data(RECEIVE_GET_STRING_LENGTH_MAX - 8) As Integer
@@ -63,8 +63,8 @@ Partial Public Class cls_CustomerPort
         For i As Integer = 0 To data.Length - 1
             data(i) = bIn(6 + i)
         Next
-        a = TransArrayToString(data)
-        m_ErrMsg = "GET Command [PASS] Type: " & CStr(GetOPType) & " ,Value: " & a
+        Value = TransArrayToString(data)
+        m_ErrMsg = "GET Command [PASS] Type: " & CStr(GetOPType) & " ,Value: " & Value
         Return 0
     End Function
 

@@ -172,7 +172,7 @@ Repeat:
     ''' <summary>
     ''' This overload is not supported for this source. It only sets the error text and returns 0.
     ''' </summary>
-    Public Function GETFunction(ByVal GetOPType As Short, ByRef MappingType As String) As Integer Implements cls_ComPortServ.GETFunction
+    Public Function GETFunction(ByVal GetOPType As Short, ByRef Value As String) As Integer Implements cls_ComPortServ.GETFunction
         m_ErrMsg = "Error! Source is Ralrivo!!"
     End Function
 
