@@ -208,16 +208,16 @@ Repeat:
     ''' </summary>
     Private Sub ReadCRCTable()
         Dim i As Integer
-        Dim Str() As String
+        Dim sLines() As String
 
-        Str = Split(My.Resources.CRCHI, vbNewLine)
-        For i = 0 To Str.Length - 1
-            If Str(i) <> "" Then cCRCHiArray(i) = CByte(Str(i))
+        sLines = Split(My.Resources.CRCHI, vbNewLine)
+        For i = 0 To sLines.Length - 1
+            If sLines(i) <> "" Then cCRCHiArray(i) = CByte(sLines(i))
         Next i
 
-        Str = Split(My.Resources.CRCLO, vbNewLine)
-        For i = 0 To Str.Length - 1
-            If Str(i) <> "" Then cCRCLoArray(i) = CByte(Str(i))
+        sLines = Split(My.Resources.CRCLO, vbNewLine)
+        For i = 0 To sLines.Length - 1
+            If sLines(i) <> "" Then cCRCLoArray(i) = CByte(sLines(i))
         Next i
     End Sub
 
