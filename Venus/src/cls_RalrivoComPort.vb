@@ -230,7 +230,7 @@ Repeat:
         Dim cCRCHi, cCRCLo As Byte
         Dim uIndex As Byte
         Dim ui As Short
-        Dim i As Object = 0
+        Dim i As Integer = 0
         CRCCode(1) = &HBE
         CRCCode(2) = &HEF
         CRCCode(3) = &H3
@@ -261,8 +261,7 @@ Repeat:
         cCRCLo = &HFF
         i = 32
         ui = 1
-        ' Runs 32 times over slots 1..32, starting from &HFF/&HFF. i is an Object, and the loop
-        ' ends when it reaches 0.
+        ' Runs 32 times over slots 1..32, starting from &HFF/&HFF. The loop ends when i reaches 0.
         While i
             i -= 1
             uIndex = (cCRCHi Xor CRCCode(ui))
@@ -539,7 +538,7 @@ Process_data:
         Dim cCRCHi, cCRCLo As Byte
         Dim uiGammaCodeIndex As Short
         Dim uiNodeIndex As Short
-        Dim i As Object = 0
+        Dim i As Integer = 0
         ' Counts slots 8 through the end. Example: 257 slots gives 249, sent as byte 4 = 249 and
         ' byte 5 = 0.
         Dim Data_Length As Short = CRCCode.Length - 8
