@@ -9,12 +9,12 @@ Partial Public Class cls_CustomerPort
     Private Const SEND_GET_GAMUT_TABLE_LENGTH_MAX As Integer = 10
     Public mMSCom As IO.Ports.SerialPort
     Private m_ErrMsg As String
+    Private m_SourceSel As Short
+    Private m_OpCodeValue_Tmp As Integer
     ''' <summary>
     ''' Holds the last operation type, so RecoverRS232 can tell a Make Pattern command (0x24) from
     ''' others.
     ''' </summary>
-    Private m_SourceSel As Short
-    Private m_OpCodeValue_Tmp As Integer
     Private m_OpCodeType_Tmp As Integer
 
     Private m_GaValue_Tmp(31) As ColorCalibration.sColor
