@@ -441,13 +441,13 @@ Repeat:
                 m_ErrMsg = "SET Gamma Command [PASS],  " + CStr(Gamma_Offset) + " - " + vbTab + CStr(Gamma_Offset + GammaTable_Num_Max) + vbTab
 
             Case "ERR"
-                m_ErrMsg = "SET Gamma Command [ERR], ReturnStatus: " + CStr(ComStatus)
+                m_ErrMsg = "SET Gamma Command [ERR], ReturnStatus: " + ComStatus
             Case Else
                 If (ReturnCount < 10) Then
                     ReturnCount = ReturnCount + 1
                     GoTo Repeat
                 End If
-                m_ErrMsg = "SET Gamma Command [NAK], ReturnStatus: " + CStr(ComStatus)
+                m_ErrMsg = "SET Gamma Command [NAK], ReturnStatus: " + ComStatus
         End Select
     End Sub
 
@@ -488,7 +488,7 @@ Repeat:
                 GoTo Process_data
 
             Case "ERR"
-                m_ErrMsg = "GET Gamma Command [ERR], ReturnStatus: " + CStr(ComStatus)
+                m_ErrMsg = "GET Gamma Command [ERR], ReturnStatus: " + ComStatus
                 Exit Sub
 
             Case Else
@@ -496,7 +496,7 @@ Repeat:
                     ReturnCount = ReturnCount + 1
                     GoTo Repeat
                 End If
-                m_ErrMsg = "GET Gamma Command [NAK], ReturnStatus: " + CStr(ComStatus)
+                m_ErrMsg = "GET Gamma Command [NAK], ReturnStatus: " + ComStatus
                 Exit Sub
         End Select
 Process_data:
