@@ -319,43 +319,43 @@ Repeat:
     ''' </summary>
     Private Sub WaitForReply(ByRef Status As String, ByRef Data() As Short, ByRef ReturnNumber As Short)
         Dim cTempArray() As Byte
-        Dim TempVal As String
-        Dim ie As Integer
-        Dim ic, x As Short
+        Dim sStatusHex As String
+        Dim iWaitPass As Integer
+        Dim iBytesWaiting, x As Short
 
-        ie = 0
+        iWaitPass = 0
         cTempArray = New Byte() {0} 'This is to force the byte into a cTempArray() with 1 item
-        ic = mMSCom.BytesToRead
+        iBytesWaiting = mMSCom.BytesToRead
 
         'loop here
-        While (ic < ReturnNumber) And (ie <= WaitTimes)
+        While (iBytesWaiting < ReturnNumber) And (iWaitPass <= WaitTimes)
             System.Windows.Forms.Application.DoEvents()
-            ie += 1 'increment the loop counter to avoid an infinite loop
-            ic = mMSCom.BytesToRead
+            iWaitPass += 1 'increment the loop counter to avoid an infinite loop
+            iBytesWaiting = mMSCom.BytesToRead
         End While
         ' Sized to the bytes waiting at this point. With nothing waiting, this is an empty array.
-        ReDim cTempArray(ic - 1) 'Dimension the array to the number of bytes expected back from the port
-        If ic >= ReturnNumber Then
+        ReDim cTempArray(iBytesWaiting - 1) 'Dimension the array to the number of bytes expected back from the port
+        If iBytesWaiting >= ReturnNumber Then
             'get the bytes
             mMSCom.Read(cTempArray, 0, cTempArray.Length)
             ' Hex gives no leading zero, so &H06 compares as "6".
-            TempVal = Hex(Int(cTempArray(0)))
+            sStatusHex = Hex(Int(cTempArray(0)))
             'process returned data
-            If TempVal = "1D" And ic > 17 Then 'Read process ACK
+            If sStatusHex = "1D" And iBytesWaiting > 17 Then 'Read process ACK
                 Data(0) = Int(cTempArray(17))
                 Status = "ACK"
-            ElseIf TempVal = "6" Then 'Write process ACK
+            ElseIf sStatusHex = "6" Then 'Write process ACK
                 Status = "ACK"
-            ElseIf TempVal = "1C" Then
+            ElseIf sStatusHex = "1C" Then
                 Status = "Error"
-            ElseIf TempVal = "15" Then
+            ElseIf sStatusHex = "15" Then
                 Status = "NAK"
-            ElseIf TempVal = "1E" Then 'GET ACK, with data   (1EH for OSD-Action)
+            ElseIf sStatusHex = "1E" Then 'GET ACK, with data   (1EH for OSD-Action)
                 ' A reply longer than ReturnNumber yields only byte 1. A reply of exactly
                 ' ReturnNumber bytes is copied from byte 1 on, so Data(k) = reply byte k+1.
-                If ic > ReturnNumber Then
+                If iBytesWaiting > ReturnNumber Then
                     Data(0) = Int(cTempArray(1))
-                ElseIf ic = ReturnNumber Then
+                ElseIf iBytesWaiting = ReturnNumber Then
                     ' Copies Min(lengths) - 1 bytes, so a 1-byte reply copies nothing.
                     For x = 1 To Math.Min(Data.Length, cTempArray.Length) - 1
                         Data(x - 1) = Int(cTempArray(x))
@@ -365,7 +365,7 @@ Repeat:
             Else
                 Status = "NAK"
             End If
-        ElseIf ie > WaitTimes Then 'the loop timed out
+        ElseIf iWaitPass > WaitTimes Then 'the loop timed out
             Status = "NAK"
         End If
     End Sub
