@@ -66,7 +66,7 @@ Public Class cls_AdjustBL
     Private Function CheckPWMMaxValue(ByVal TargetLv As Single) As Boolean
 
         Dim Lv As Single
-        SetPWM()
+        LoadPWMLimits()
         Venus.m_clsColorCalibration.clsComPortServ.SetPWMMax(m_PWM_Max)
         Lv = Get_Lv()
         If TargetLv > Lv Then
@@ -82,7 +82,7 @@ Public Class cls_AdjustBL
     ''' </summary>
     Private Function CheckPWMMinValue(ByVal TargetLv As Single) As Boolean
         Dim Lv As Single
-        SetPWM()
+        LoadPWMLimits()
         Venus.m_clsColorCalibration.clsComPortServ.SetPWMMin(m_PWM_Min)
         Lv = Get_Lv()
         If TargetLv < Lv Then
@@ -142,7 +142,7 @@ Check:
         Throw New MyException(MyException.Err_Class_t.Calibration, 120)
     End Function
 
-    Sub SetPWM()
+    Sub LoadPWMLimits()
         ' Only model "PH550" uses the configured maximum. Other models use 0xFF.
         m_PWM_Min = Venus.m_clsColorCalibration.m_BLAdj_PWM_Min
         If Venus.m_TVWall_items(Venus.GetCurrentMonitorID).GetModel_Name = "PH550" Then
@@ -169,7 +169,7 @@ Check:
         IsOtherLevelTried = False
         AdjResult = False
         LvDiff = 0
-        SetPWM()
+        LoadPWMLimits()
         m_ErrorRange = ErrorRange
         AdjResult = False
         Venus.m_clsColorCalibration.clsComPortServ.PatternOut(0, &HFF)        '*** Display White-Window (WW) pattern
