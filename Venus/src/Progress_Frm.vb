@@ -55,7 +55,7 @@ Public Class Progress_Frm
     End Sub
     Private Sub SetCenterPattern(ByVal Enable As Boolean)
         Dim nPattern As Short
-        If Enable = True Then nPattern = &H3 Else nPattern = &H0
+        If Enable = True Then nPattern = cls_ColorCalibration.CenterPatternType_t.Combine Else nPattern = cls_ColorCalibration.CenterPatternType_t.Disable
         Venus.m_clsColorCalibration.clsComPortServ.SETFunction(nPattern, cls_ColorCalibration.USER_CENTER_PATTERN)
     End Sub
     Private Sub Progress_Frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
