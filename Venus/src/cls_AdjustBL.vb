@@ -135,7 +135,7 @@ Check:
         Next
         ' The wider threshold holds for the rest of this call only. It goes 1.5, then 4.5, then
         ' 7.5, and the floor checked above rises with it.
-        LvDiffRange = LvDiffRange + 3            '*** Change m_LvDiffRange value because it still can't get fine Lv value.
+        LvDiffRange = LvDiffRange + 3            '*** Widen LvDiffRange because it still can't get fine Lv value.
         AutoIncrease = AutoIncrease + 1
         ' The pass runs three times in all before error 120 is thrown.
         If AutoIncrease <= 2 Then GoTo Check

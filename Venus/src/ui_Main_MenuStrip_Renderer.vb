@@ -80,8 +80,8 @@ Public Class ui_Main_MenuStrip_Renderer
                     borderPen.Dispose()
                 ElseIf (e.Item.Selected And e.Item.Enabled) Then
                     Dim borderPen As Pen = New Pen(Color.FromArgb(190, 190, 190), 1)
-                    Dim selectedcolor As Color = Color.FromArgb(69, 69, 69)
-                    Using selectedBrush As New SolidBrush(selectedcolor)
+                    Dim selectedColor As Color = Color.FromArgb(69, 69, 69)
+                    Using selectedBrush As New SolidBrush(selectedColor)
                         e.Graphics.FillRectangle(selectedBrush, rectangle)
                     End Using
                     e.Graphics.DrawRectangle(borderPen, New Rectangle(0, 0, e.Item.Width - 1, e.Item.Height - 1))
